@@ -1,0 +1,54 @@
+Partial Class Form_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ComboBox_485_arm_delay As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_gprs_period As System.Windows.Forms.Label
+    Friend WithEvents TextBox_gprs_period As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_device_type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_port1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Port1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Server1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label_server1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Sirena_Len As System.Windows.Forms.TextBox
+    Friend WithEvents Label_sirena_len As System.Windows.Forms.Label
+    Friend WithEvents TextBox_vxod_timeout As System.Windows.Forms.TextBox
+    Friend WithEvents Label_vxod_timeout As System.Windows.Forms.Label
+    Friend WithEvents TextBox_filtr_len As System.Windows.Forms.TextBox
+    Friend WithEvents Label_filtr_len As System.Windows.Forms.Label
+    Friend WithEvents TextBox_filtr_AKB_len As System.Windows.Forms.TextBox
+    Friend WithEvents Label_filtr_AKB_len As System.Windows.Forms.Label
+    Friend WithEvents TextBox_radio_timeout As System.Windows.Forms.TextBox
+    Friend WithEvents Label_radio_timeout As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_termo_24h As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_termo_silent As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_output_gr1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_output_group_trevoga As System.Windows.Forms.Label
+    Friend WithEvents TextBox_output_len As System.Windows.Forms.TextBox
+    Friend WithEvents Label_output_len As System.Windows.Forms.Label
+    Friend WithEvents Label_invert As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_invert As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox_vxod_norma_event As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox_balance_ussd As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_balance_level As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox_dtmf_owner_denied As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_sms_owner_denied As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_dtmf_not_owner_denied As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_sms_not_owner_denied As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_output_group_armed As System.Windows.Forms.Label
+    Friend WithEvents Label_balance_ussd As System.Windows.Forms.Label
+    Friend WithEvents Label_balance_level As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_ring_vxod As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_sms_vxod As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_ring_radio As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_sms_radio As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_owner_sms_jumming As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox_jumming_beep As System.Windows.Forms.TextBox
+End Class

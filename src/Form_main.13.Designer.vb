@@ -1,0 +1,59 @@
+Partial Class Form_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_output_6_state As System.Windows.Forms.Label
+    Friend WithEvents Label_output_5_state As System.Windows.Forms.Label
+    Friend WithEvents Label_output_4_state As System.Windows.Forms.Label
+    Friend WithEvents Label_output_3_state As System.Windows.Forms.Label
+    Friend WithEvents Label_output_2_state As System.Windows.Forms.Label
+    Friend WithEvents Label_output_1_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_8_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_7_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_6_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_5_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_4_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_3_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_2_state As System.Windows.Forms.Label
+    Friend WithEvents Label_termo_1_state As System.Windows.Forms.Label
+
+    Friend WithEvents LinkLabel_tcp_server_midalio As System.Windows.Forms.LinkLabel
+    Friend WithEvents TextBox_gprs_password As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_gprs_username As System.Windows.Forms.TextBox
+    Friend WithEvents Label_gprs_password As System.Windows.Forms.Label
+    Friend WithEvents Label_gprs_username As System.Windows.Forms.Label
+    Friend WithEvents Label_220_state As System.Windows.Forms.Label
+    Friend WithEvents Label_tamper_state As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_radio_out As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_radio_out As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_ds1820_out As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_ds1820_out As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label_server_file_name As System.Windows.Forms.Label
+    Friend WithEvents TextBox_server_file_name As System.Windows.Forms.TextBox
+    Friend WithEvents Button_server_delete_file As System.Windows.Forms.Button
+    Friend WithEvents Button_server_download_file As System.Windows.Forms.Button
+    Friend WithEvents Button_server_upload_file As System.Windows.Forms.Button
+    Friend WithEvents RichTextBox2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents TextBox_owner_name As System.Windows.Forms.TextBox
+    Friend WithEvents Label_owner_name As System.Windows.Forms.Label
+    Friend WithEvents TextBox_ibutton_name As System.Windows.Forms.TextBox
+    Friend WithEvents Label_ibutton_name As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_vxod_proxodnoi As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_radio_proxodnoi As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_owner_sms_first As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_power As System.Windows.Forms.Label
+    Friend WithEvents Label_rf_data As System.Windows.Forms.Label
+    Friend WithEvents Timer_rf_data As System.Windows.Forms.Timer
+    Friend WithEvents Button_server As System.Windows.Forms.Button
+    Friend WithEvents Label_imei As System.Windows.Forms.Label
+    Friend WithEvents TextBox_imei As System.Windows.Forms.TextBox
+    Friend WithEvents Timer_check_data As System.Windows.Forms.Timer
+    Friend WithEvents Label_connection As System.Windows.Forms.Label
+    Friend WithEvents Label_code_ As System.Windows.Forms.Label
+    Friend WithEvents TextBox_code_ As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage_ext_type As System.Windows.Forms.TabPage
+    Friend WithEvents ComboBox_ext_type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_ext_type As System.Windows.Forms.Label
+    Friend WithEvents Label_ext As System.Windows.Forms.Label
+    Friend WithEvents TabPage_ext_input As System.Windows.Forms.TabPage
+End Class
