@@ -23,6 +23,16 @@ Partial Class Form_main
     Friend WithEvents Label_gprs_username As System.Windows.Forms.Label
     Friend WithEvents Label_220_state As System.Windows.Forms.Label
     Friend WithEvents Label_tamper_state As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_1 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_2 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_3 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_4 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_5 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_6 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_7 As System.Windows.Forms.Label
+    Friend WithEvents Lable_gr_8 As System.Windows.Forms.Label
+    Friend WithEvents Label_gr_24H_state As System.Windows.Forms.Label
+    Friend WithEvents Label_fire_state As System.Windows.Forms.Label
     Friend WithEvents ComboBox_radio_out As System.Windows.Forms.ComboBox
     Friend WithEvents Label_radio_out As System.Windows.Forms.Label
     Friend WithEvents ComboBox_ds1820_out As System.Windows.Forms.ComboBox

@@ -503,6 +503,8 @@ Partial Public Class Form_main
         End Try
     End Sub
 
+    Private Sub RefreshGUI(ByVal data As String)
+    End Sub
 
 #Region "Design elements"
 #End Region

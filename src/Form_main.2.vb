@@ -49,7 +49,6 @@ Partial Public Class Form_main
     ''' step when resizing.
     ''' </summary>
     Dim Config(8192) As Byte    ' содержимое конфига
-    Const Config_len As Integer = 8193
 #End Region
 
     Public Sub New()

@@ -256,7 +256,7 @@ Partial Public Class Form_main
         Dim com_ans, x As Integer 'принятые данные
         ' The link check runs only in TX_MODE_COMM_STATUS. In any other mode a tick does nothing
         ' and the timer stays enabled.
-        If WORK_MODE = TX_MODE_COMM_STATUS Then 'Активный тест связи по RS232
+        If Mode = TX_MODE_COMM_STATUS Then 'Активный тест связи по RS232
             com_ans = CheckData()
             ' Only RESULT_Disconnect_Lost ends the check. Any other result from CheckData leaves
             ' the timer running for the next tick.
@@ -271,10 +271,40 @@ Partial Public Class Form_main
 
     End Sub
     '-----------------------СЧИТЫВАНИЯ СОСТОЯНИЯ С ПУЛЬТА------------------------------------------
-    Private Sub Timer_rf_data_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_rf_data.Tick
+    Private Sub Timer_rf_data_state_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_rf_data.Tick
         ' The live state is refreshed only while Timer_rf_data is enabled; each tick calls
         ' Download_state once.
         Download_state()
+    End Sub
+
+    Private link_check_start As Date = Date.MinValue
+    Private link_lost_shown As Boolean = False
+
+    ''' <summary>
+    ''' Called on each Timer_check_data tick while the handshake reply is awaited. Gives
+    ''' RESULT_Disconnect_Lost once, when no reply came for 1 s, and 0 otherwise.
+    ''' </summary>
+    Private Function CheckData() As Integer
+        If link_check_start = Date.MinValue Then link_check_start = Now
+        If Not link_lost_shown AndAlso Now.Subtract(link_check_start).TotalMilliseconds >= 1000 Then
+            link_lost_shown = True
+            Return RESULT_Disconnect_Lost
+        End If
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Asks the panel for its input states when the cable is open and no other exchange runs;
+    ''' ReadData's Mode 4 branch shows the answer.
+    ''' </summary>
+    Private Sub Download_state()
+        Try
+            If COMconnected AndAlso port.IsOpen AndAlso (Mode = UsbIdleMode Or Mode = StateMode) Then
+                Mode = StateMode
+                port.SendCommand(State_Command)
+            End If
+        Catch ex As Exception
+        End Try
     End Sub
     '-----------------------ОТОБРАЖЕНИЕ СОСТОЯНИЙ ВХОДОВ--------------------------
     Private Sub state_port_scan_i(ByVal state_direct_scan As Integer, ByVal state_invert_scan As Integer, ByVal port_address_scan As Integer)
@@ -426,6 +456,15 @@ Partial Public Class Form_main
             DiodUpdate(brush_for_write, label_for_paint)
         End If
 
+    End Sub
+
+    ' рисует диод подписи кистью, как Panel_state_Paint
+    Private Sub DiodUpdate(ByVal brush_for_write As SolidBrush, ByVal label_for_paint As Label)
+        If label_for_paint Is Nothing OrElse label_for_paint.Parent Is Nothing Then Exit Sub
+        Using g As Graphics = label_for_paint.Parent.CreateGraphics()
+            g.FillEllipse(brush_for_write, STATE_LEFT_POS, label_for_paint.Top, DIOD_POS_W, DIOD_POS_W) 'зачернение кружка
+            g.DrawEllipse(Pens.Black, STATE_LEFT_POS, label_for_paint.Top, DIOD_POS_W, DIOD_POS_W) 'прорисовка кружка
+        End Using
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _

@@ -8,11 +8,6 @@ Partial Public Class Form_main
     ''' Compared with the device firmware version after the port is opened.
     ''' </summary>
     Const Version As String = "1.3.8"
-    Const END_OF_LINE As String = vbCrLf
-    ''' <summary>
-    ''' Also used in ReadData as the monitor window's character limit.
-    ''' </summary>
-    Const APN_ADDRESS_START As Integer = 4000
 
     Private Sub Form_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -313,6 +308,9 @@ Partial Public Class Form_main
         End Try
 
 
+    End Sub
+
+    Private Sub Monitoring_midalio(ByVal text As String)
     End Sub
 
     ''' <summary>

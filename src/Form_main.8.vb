@@ -1,12 +1,6 @@
 Partial Public Class Form_main
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' In this file these two constants serve only as the character-code bounds 0x40 and 0x41 of
-    ''' the name filter.
-    ''' </summary>
-    Const OWNER8_PHONE_W8 = &H40
-    Const PIN_CODE_W1 = &H41
 
     ''' <summary>
     ''' Setting Text inside its own TextChanged handler raises the event again. Each correction

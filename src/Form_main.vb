@@ -18,7 +18,6 @@ Partial Public Class Form_main
 
     'config variables
 
-    Const FTP_URI = "ftp://files.example/config/" 'server address 
     Const FTP_USERNAME = "device"  'user name
     Const FTP_PASSWORD = "YOUR_FTP_PASSWORD"  'user password
 
@@ -745,6 +744,18 @@ Partial Public Class Form_main
     Const UsbIdleMode As Integer = 5
     Const HandshakeMode As Integer = 6
     Const IMEIMode As Integer = 7
+    Const TX_MODE_COMM_STATUS As Integer = HandshakeMode ' ожидание ответа прибора после открытия порта
+    Const RESULT_Disconnect_Lost As Integer = 1 ' прибор не ответил за 1 с
+
+    ' панель состояний
+    Const DIOD_POS_W As Integer = 10
+    Const STATE_LEFT_POS As Integer = 5
+    Const BLOCK_2_STATE_TOP_POS As Integer = 25
+    Const BLOCK_3_DOWN_POS As Integer = 20
+    Const EXT0_START_N As Integer = 33
+    Private ReadOnly BLACK_SMALL_FONT_COLOR As Color = Color.Black
+    Private ReadOnly WHITE_SMALL_FONT_COLOR As Color = Color.White
+    Private ReadOnly NEGATIV_COLOR As Color = Color.LightPink
 
     ' commands
     Const Debug_Command As String = "d"
