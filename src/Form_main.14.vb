@@ -85,187 +85,7 @@ Partial Public Class Form_main
 
             If TextBox_server_file_name.Text.Length > 0 Then
                 refresh_config()
-
-                Dim arr_start_data_valid(8) As Boolean : Dim start_data_fervent As Byte = 0 : Dim start_data_fervent_byte As Byte
-
-                Dim str_path As String = Label_path.Text + "\" + TextBox_server_file_name.Text
-
-                Using writer As BinaryWriter = New BinaryWriter(File.Open(str_path, FileMode.Create))
-                    Dim temp As Byte
-
-                    Dim j As Integer = 0 : Dim i As Integer = 0 : Dim r As Integer
-                    Dim last_index As Integer = Config.Length - 1
-
-                    ' j + BLOCK_SIZE * i is the absolute index into Config. If Config is empty,
-                    ' last_index is -1, nothing is written, and download later rejects the empty
-                    ' file.
-                    Do While (j + BLOCK_SIZE * i) <= last_index
-
-                        temp = Config(j + BLOCK_SIZE * i)
-
-                        ' Each block opens with "sTar" and then the block number as two bytes,
-                        ' high byte first. Block 3 gives 00 03 and block 300 gives 01 2C.
-                        If j = 0 Then
-                            ' The checksum is reset at the start of every block so that it covers
-                            ' only that block's 1024 bytes.
-                            start_data_fervent = 0
-                            start_data_fervent_byte = Asc("s")
-                            writer.Write(start_data_fervent_byte)
-                            start_data_fervent_byte = Asc("T")
-                            writer.Write(start_data_fervent_byte)
-                            start_data_fervent_byte = Asc("a")
-                            writer.Write(start_data_fervent_byte)
-                            start_data_fervent_byte = Asc("r")
-                            writer.Write(start_data_fervent_byte)
-                            If i > 255 Then
-                                start_data_fervent_byte = i \ 256
-                                writer.Write(start_data_fervent_byte)
-                                start_data_fervent_byte = i Mod 256
-                                writer.Write(start_data_fervent_byte)
-                            Else
-                                start_data_fervent_byte = 0
-                                writer.Write(start_data_fervent_byte)
-                                start_data_fervent_byte = i
-                                writer.Write(start_data_fervent_byte)
-                            End If
-                        End If
-                        ' The checksum is taken over the raw Config byte before encoding. It is an
-                        ' XOR of the block's bytes, so &H01 and &H03 give &H02. The download side
-                        ' XORs the decoded bytes, so both sides agree.
-                        start_data_fervent = start_data_fervent Xor temp
-
-                        'reverse
-                        Dim number As Byte
-                        number = temp
-
-                        ' This block does not reverse the bit order. It inverts every bit and
-                        ' swaps the two nibbles, so &H12 becomes &HDE. Because both steps undo
-                        ' themselves, the identical block in the download handler turns &HDE back
-                        ' into &H12.
-                        r = number \ 128
-                        If r = 1 Then
-                            arr_start_data_valid(7) = True
-                        Else : arr_start_data_valid(7) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 64
-                        Else : number = number - 128
-                            r = number \ 64
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(6) = True
-                        Else : arr_start_data_valid(6) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 32
-                        Else : number = number - 64
-                            r = number \ 32
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(5) = True
-                        Else : arr_start_data_valid(5) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 16
-                        Else : number = number - 32
-                            r = number \ 16
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(4) = True
-                        Else : arr_start_data_valid(4) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 8
-                        Else : number = number - 16
-                            r = number \ 8
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(3) = True
-                        Else : arr_start_data_valid(3) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 4
-                        Else : number = number - 8
-                            r = number \ 4
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(2) = True
-                        Else : arr_start_data_valid(2) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 2
-                        Else : number = number - 4
-                            r = number \ 2
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(1) = True
-                        Else : arr_start_data_valid(1) = False
-                        End If
-                        If r = 0 Then
-                            r = number \ 1
-                        Else : number = number - 2
-                            r = number \ 1
-                        End If
-                        If r = 1 Then
-                            arr_start_data_valid(0) = True
-                        Else : arr_start_data_valid(0) = False
-                        End If
-
-                        r = 0
-                        If arr_start_data_valid(3) = False Then
-                            r = r + 128
-                        End If
-                        If arr_start_data_valid(2) = False Then
-                            r = r + 64
-                        End If
-                        If arr_start_data_valid(1) = False Then
-                            r = r + 32
-                        End If
-                        If arr_start_data_valid(0) = False Then
-                            r = r + 16
-                        End If
-                        If arr_start_data_valid(7) = False Then
-                            r = r + 8
-                        End If
-                        If arr_start_data_valid(6) = False Then
-                            r = r + 4
-                        End If
-                        If arr_start_data_valid(5) = False Then
-                            r = r + 2
-                        End If
-                        If arr_start_data_valid(4) = False Then
-                            r = r + 1
-                        End If
-                        temp = CByte(r)
-                        'reverse end
-
-                        writer.Write(temp)
-
-                        j = j + 1
-                        ' After the 1024th byte, this writes the block checksum unencoded and then
-                        ' the "EnD" marker. j is reset and i advances to the next block.
-                        If j = BLOCK_SIZE Then
-                            temp = start_data_fervent
-                            writer.Write(temp)
-
-                            j = 0
-                            i = i + 1
-
-                            start_data_fervent_byte = Asc("E")
-                            writer.Write(start_data_fervent_byte)
-                            start_data_fervent_byte = Asc("n")
-                            writer.Write(start_data_fervent_byte)
-                            start_data_fervent_byte = Asc("D")
-                            writer.Write(start_data_fervent_byte)
-                        End If
-
-                    Loop
-                End Using
-
-                ' FTP_done is cleared before the transfer so that a True value afterwards can only
-                ' come from this upload.
-                FTP_done = False
-                Call FtpUploadFile(str_path, FTP_URI + TextBox_server_file_name.Text, "FTP_USER", "FTP_PASSWORD")
+                upload_config(TextBox_server_file_name.Text)
             Else : MsgBox("Введите имя файла!")
             End If
         Catch ex As Exception
@@ -279,6 +99,190 @@ Partial Public Class Form_main
 
     End Sub
 
+    ' кодирует Config блоками в файл file_name и загружает его на FTP-сервер
+    Private Sub upload_config(ByVal file_name As String)
+        Dim arr_start_data_valid(8) As Boolean : Dim start_data_fervent As Byte = 0 : Dim start_data_fervent_byte As Byte
+
+        Dim str_path As String = Label_path.Text + "\" + file_name
+
+        Using writer As BinaryWriter = New BinaryWriter(File.Open(str_path, FileMode.Create))
+            Dim temp As Byte
+
+            Dim j As Integer = 0 : Dim i As Integer = 0 : Dim r As Integer
+            ' Eight full blocks of Config(0) to Config(8191), 8272 bytes, as the download
+            ' and the panel take them; the check byte Config(8192) is not sent.
+            Dim last_index As Integer = Config.Length - 2
+
+            ' j + BLOCK_SIZE * i is the absolute index into Config.
+            Do While (j + BLOCK_SIZE * i) <= last_index
+
+                temp = Config(j + BLOCK_SIZE * i)
+
+                ' Each block opens with "sTar" and then the block number as two bytes,
+                ' high byte first. Block 3 gives 00 03 and block 300 gives 01 2C.
+                If j = 0 Then
+                    ' The checksum is reset at the start of every block so that it covers
+                    ' only that block's 1024 bytes.
+                    start_data_fervent = 0
+                    start_data_fervent_byte = Asc("s")
+                    writer.Write(start_data_fervent_byte)
+                    start_data_fervent_byte = Asc("T")
+                    writer.Write(start_data_fervent_byte)
+                    start_data_fervent_byte = Asc("a")
+                    writer.Write(start_data_fervent_byte)
+                    start_data_fervent_byte = Asc("r")
+                    writer.Write(start_data_fervent_byte)
+                    If i > 255 Then
+                        start_data_fervent_byte = i \ 256
+                        writer.Write(start_data_fervent_byte)
+                        start_data_fervent_byte = i Mod 256
+                        writer.Write(start_data_fervent_byte)
+                    Else
+                        start_data_fervent_byte = 0
+                        writer.Write(start_data_fervent_byte)
+                        start_data_fervent_byte = i
+                        writer.Write(start_data_fervent_byte)
+                    End If
+                End If
+                ' The checksum is taken over the raw Config byte before encoding. It is an
+                ' XOR of the block's bytes, so &H01 and &H03 give &H02. The download side
+                ' XORs the decoded bytes, so both sides agree.
+                start_data_fervent = start_data_fervent Xor temp
+
+                'reverse
+                Dim number As Byte
+                number = temp
+
+                ' This block does not reverse the bit order. It inverts every bit and
+                ' swaps the two nibbles, so &H12 becomes &HDE. Because both steps undo
+                ' themselves, the identical block in the download handler turns &HDE back
+                ' into &H12.
+                r = number \ 128
+                If r = 1 Then
+                    arr_start_data_valid(7) = True
+                Else : arr_start_data_valid(7) = False
+                End If
+                If r = 0 Then
+                    r = number \ 64
+                Else : number = number - 128
+                    r = number \ 64
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(6) = True
+                Else : arr_start_data_valid(6) = False
+                End If
+                If r = 0 Then
+                    r = number \ 32
+                Else : number = number - 64
+                    r = number \ 32
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(5) = True
+                Else : arr_start_data_valid(5) = False
+                End If
+                If r = 0 Then
+                    r = number \ 16
+                Else : number = number - 32
+                    r = number \ 16
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(4) = True
+                Else : arr_start_data_valid(4) = False
+                End If
+                If r = 0 Then
+                    r = number \ 8
+                Else : number = number - 16
+                    r = number \ 8
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(3) = True
+                Else : arr_start_data_valid(3) = False
+                End If
+                If r = 0 Then
+                    r = number \ 4
+                Else : number = number - 8
+                    r = number \ 4
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(2) = True
+                Else : arr_start_data_valid(2) = False
+                End If
+                If r = 0 Then
+                    r = number \ 2
+                Else : number = number - 4
+                    r = number \ 2
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(1) = True
+                Else : arr_start_data_valid(1) = False
+                End If
+                If r = 0 Then
+                    r = number \ 1
+                Else : number = number - 2
+                    r = number \ 1
+                End If
+                If r = 1 Then
+                    arr_start_data_valid(0) = True
+                Else : arr_start_data_valid(0) = False
+                End If
+
+                r = 0
+                If arr_start_data_valid(3) = False Then
+                    r = r + 128
+                End If
+                If arr_start_data_valid(2) = False Then
+                    r = r + 64
+                End If
+                If arr_start_data_valid(1) = False Then
+                    r = r + 32
+                End If
+                If arr_start_data_valid(0) = False Then
+                    r = r + 16
+                End If
+                If arr_start_data_valid(7) = False Then
+                    r = r + 8
+                End If
+                If arr_start_data_valid(6) = False Then
+                    r = r + 4
+                End If
+                If arr_start_data_valid(5) = False Then
+                    r = r + 2
+                End If
+                If arr_start_data_valid(4) = False Then
+                    r = r + 1
+                End If
+                temp = CByte(r)
+                'reverse end
+
+                writer.Write(temp)
+
+                j = j + 1
+                ' After the 1024th byte, this writes the block checksum unencoded and then
+                ' the "EnD" marker. j is reset and i advances to the next block.
+                If j = BLOCK_SIZE Then
+                    temp = start_data_fervent
+                    writer.Write(temp)
+
+                    j = 0
+                    i = i + 1
+
+                    start_data_fervent_byte = Asc("E")
+                    writer.Write(start_data_fervent_byte)
+                    start_data_fervent_byte = Asc("n")
+                    writer.Write(start_data_fervent_byte)
+                    start_data_fervent_byte = Asc("D")
+                    writer.Write(start_data_fervent_byte)
+                End If
+
+            Loop
+        End Using
+
+        ' FTP_done is cleared before the transfer so that a True value afterwards can only
+        ' come from this upload.
+        FTP_done = False
+        Call FtpUploadFile(str_path, FTP_URI + file_name, FTP_USERNAME, FTP_PASSWORD)
+    End Sub
+
     Private Sub Button_server_download_file_Click(sender As System.Object, e As System.EventArgs) Handles Button_server_download_file.Click
         Try
             Button_server_delete_file.Enabled = False
@@ -286,222 +290,7 @@ Partial Public Class Form_main
             Button_server_upload_file.Enabled = False
 
             If TextBox_server_file_name.Text.Length > 0 Then
-                Dim str_path As String = Label_path.Text + "\" + TextBox_server_file_name.Text
-                ' FTPDownloadFile sets FTP_done only after the file is written locally. A local
-                ' write failure returns silently, and this check is the only sign of it.
-                FTP_done = False
-                Call FTPDownloadFile(str_path, FTP_URI + TextBox_server_file_name.Text, "FTP_USER", "FTP_PASSWORD")
-
-                Dim msg As String = "НЕВЕРНЫЙ ФОРМАТ ФАЙЛА!!!"
-                If FTP_done Then
-                    Dim arr_start_data_valid(8) As Boolean : Dim start_data_fervent As Byte : Dim start_data_fervent_byte As Byte
-
-                    Dim temp_i As Integer = 0
-                    Dim temp_j As Integer = 0
-                    Dim temp_k As Integer = 0
-
-                    Dim reader As BinaryReader = New BinaryReader(File.Open(str_path, FileMode.Open))
-                    Dim temp As Byte : Dim count As Integer
-
-                    count = reader.BaseStream.Length
-
-                    ' 8272 is 8 blocks of 1034 bytes: "sTar" (4), index (2), data (1024), checksum
-                    ' (1) and "EnD" (3). Only a file made from exactly 8192 Config bytes passes
-                    ' this check.
-                    If count <> 8272 Then
-                        MsgBox(msg)
-                        ' The reader is not yet inside the Using block, so it must be closed here
-                        ' explicitly. The later Exit Try calls leave through Using, which disposes
-                        ' it.
-                        reader.Close()
-                        Exit Try
-                    End If
-
-                    Using reader
-                        For temp_j = 0 To 7
-
-                            temp = reader.ReadByte
-                            If temp <> Asc("s") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            If temp <> Asc("T") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            If temp <> Asc("a") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            If temp <> Asc("r") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            ' Only blocks 0 to 7 are accepted, so the high index byte must be
-                            ' zero. The low byte must equal the block's position in the file.
-                            If temp <> 0 Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            If temp <> CByte(temp_j) Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-
-                            ' The checksum restarts for every block, matching how upload computes
-                            ' it.
-                            start_data_fervent = 0
-
-                            For temp_k = 0 To 1023
-                                temp = reader.ReadByte
-                                'reverse
-                                Dim number As Byte
-                                number = temp
-                                Dim r As Integer
-
-                                ' This is the same nibble swap plus inversion used on upload. It
-                                ' decodes because applying it twice gives back the original byte,
-                                ' for example &HDE -> &H12.
-                                r = number \ 128
-                                If r = 1 Then
-                                    arr_start_data_valid(7) = True
-                                Else : arr_start_data_valid(7) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 64
-                                Else : number = number - 128
-                                    r = number \ 64
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(6) = True
-                                Else : arr_start_data_valid(6) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 32
-                                Else : number = number - 64
-                                    r = number \ 32
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(5) = True
-                                Else : arr_start_data_valid(5) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 16
-                                Else : number = number - 32
-                                    r = number \ 16
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(4) = True
-                                Else : arr_start_data_valid(4) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 8
-                                Else : number = number - 16
-                                    r = number \ 8
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(3) = True
-                                Else : arr_start_data_valid(3) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 4
-                                Else : number = number - 8
-                                    r = number \ 4
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(2) = True
-                                Else : arr_start_data_valid(2) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 2
-                                Else : number = number - 4
-                                    r = number \ 2
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(1) = True
-                                Else : arr_start_data_valid(1) = False
-                                End If
-                                If r = 0 Then
-                                    r = number \ 1
-                                Else : number = number - 2
-                                    r = number \ 1
-                                End If
-                                If r = 1 Then
-                                    arr_start_data_valid(0) = True
-                                Else : arr_start_data_valid(0) = False
-                                End If
-
-                                r = 0
-                                If arr_start_data_valid(3) = False Then
-                                    r = r + 128
-                                End If
-                                If arr_start_data_valid(2) = False Then
-                                    r = r + 64
-                                End If
-                                If arr_start_data_valid(1) = False Then
-                                    r = r + 32
-                                End If
-                                If arr_start_data_valid(0) = False Then
-                                    r = r + 16
-                                End If
-                                If arr_start_data_valid(7) = False Then
-                                    r = r + 8
-                                End If
-                                If arr_start_data_valid(6) = False Then
-                                    r = r + 4
-                                End If
-                                If arr_start_data_valid(5) = False Then
-                                    r = r + 2
-                                End If
-                                If arr_start_data_valid(4) = False Then
-                                    r = r + 1
-                                End If
-                                temp = CByte(r)
-                                'reverse end
-
-                                start_data_fervent = start_data_fervent Xor temp
-
-                                ' Config is overwritten block by block as data is read. If a later
-                                ' block fails, the bytes from earlier blocks have already been
-                                ' replaced, but show_config is not called.
-                                Config(temp_i) = temp
-                                temp_i = temp_i + 1
-
-                            Next
-
-                            temp = reader.ReadByte
-                            If temp <> start_data_fervent Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-
-                            temp = reader.ReadByte
-                            If temp <> Asc("E") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            If temp <> Asc("n") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                            temp = reader.ReadByte
-                            If temp <> Asc("D") Then
-                                MsgBox(msg)
-                                Exit Try
-                            End If
-                        Next
-                    End Using
-                    ' This is reached only when all eight blocks pass the marker, index and
-                    ' checksum tests.
-                    show_config()
-                    MsgBox("Настройки считаны успешно")
-                End If
+                download_config(TextBox_server_file_name.Text)
             Else : MsgBox("Введите имя файла!")
             End If
         Catch ex As Exception
@@ -513,6 +302,230 @@ Partial Public Class Form_main
         Button_server_upload_file.Enabled = True
     End Sub
 
+    ' скачивает файл file_name с FTP-сервера, раскодирует его в Config и показывает настройки
+    Private Sub download_config(ByVal file_name As String)
+        Try
+            Dim str_path As String = Label_path.Text + "\" + file_name
+            ' FTPDownloadFile sets FTP_done only after the file is written locally. A local
+            ' write failure returns silently, and this check is the only sign of it.
+            FTP_done = False
+            Call FTPDownloadFile(str_path, FTP_URI + file_name, FTP_USERNAME, FTP_PASSWORD)
+
+            Dim msg As String = "НЕВЕРНЫЙ ФОРМАТ ФАЙЛА!!!"
+            If FTP_done Then
+                Dim arr_start_data_valid(8) As Boolean : Dim start_data_fervent As Byte : Dim start_data_fervent_byte As Byte
+
+                Dim temp_i As Integer = 0
+                Dim temp_j As Integer = 0
+                Dim temp_k As Integer = 0
+
+                Dim reader As BinaryReader = New BinaryReader(File.Open(str_path, FileMode.Open))
+                Dim temp As Byte : Dim count As Integer
+
+                count = reader.BaseStream.Length
+
+                ' 8272 is 8 blocks of 1034 bytes: "sTar" (4), index (2), data (1024), checksum
+                ' (1) and "EnD" (3). Only a file made from exactly 8192 Config bytes passes
+                ' this check.
+                If count <> 8272 Then
+                    MsgBox(msg)
+                    ' The reader is not yet inside the Using block, so it must be closed here
+                    ' explicitly. The later Exit Try calls leave through Using, which disposes
+                    ' it.
+                    reader.Close()
+                    Exit Try
+                End If
+
+                Using reader
+                    For temp_j = 0 To 7
+
+                        temp = reader.ReadByte
+                        If temp <> Asc("s") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        If temp <> Asc("T") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        If temp <> Asc("a") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        If temp <> Asc("r") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        ' Only blocks 0 to 7 are accepted, so the high index byte must be
+                        ' zero. The low byte must equal the block's position in the file.
+                        If temp <> 0 Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        If temp <> CByte(temp_j) Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+
+                        ' The checksum restarts for every block, matching how upload computes
+                        ' it.
+                        start_data_fervent = 0
+
+                        For temp_k = 0 To 1023
+                            temp = reader.ReadByte
+                            'reverse
+                            Dim number As Byte
+                            number = temp
+                            Dim r As Integer
+
+                            ' This is the same nibble swap plus inversion used on upload. It
+                            ' decodes because applying it twice gives back the original byte,
+                            ' for example &HDE -> &H12.
+                            r = number \ 128
+                            If r = 1 Then
+                                arr_start_data_valid(7) = True
+                            Else : arr_start_data_valid(7) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 64
+                            Else : number = number - 128
+                                r = number \ 64
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(6) = True
+                            Else : arr_start_data_valid(6) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 32
+                            Else : number = number - 64
+                                r = number \ 32
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(5) = True
+                            Else : arr_start_data_valid(5) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 16
+                            Else : number = number - 32
+                                r = number \ 16
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(4) = True
+                            Else : arr_start_data_valid(4) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 8
+                            Else : number = number - 16
+                                r = number \ 8
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(3) = True
+                            Else : arr_start_data_valid(3) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 4
+                            Else : number = number - 8
+                                r = number \ 4
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(2) = True
+                            Else : arr_start_data_valid(2) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 2
+                            Else : number = number - 4
+                                r = number \ 2
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(1) = True
+                            Else : arr_start_data_valid(1) = False
+                            End If
+                            If r = 0 Then
+                                r = number \ 1
+                            Else : number = number - 2
+                                r = number \ 1
+                            End If
+                            If r = 1 Then
+                                arr_start_data_valid(0) = True
+                            Else : arr_start_data_valid(0) = False
+                            End If
+
+                            r = 0
+                            If arr_start_data_valid(3) = False Then
+                                r = r + 128
+                            End If
+                            If arr_start_data_valid(2) = False Then
+                                r = r + 64
+                            End If
+                            If arr_start_data_valid(1) = False Then
+                                r = r + 32
+                            End If
+                            If arr_start_data_valid(0) = False Then
+                                r = r + 16
+                            End If
+                            If arr_start_data_valid(7) = False Then
+                                r = r + 8
+                            End If
+                            If arr_start_data_valid(6) = False Then
+                                r = r + 4
+                            End If
+                            If arr_start_data_valid(5) = False Then
+                                r = r + 2
+                            End If
+                            If arr_start_data_valid(4) = False Then
+                                r = r + 1
+                            End If
+                            temp = CByte(r)
+                            'reverse end
+
+                            start_data_fervent = start_data_fervent Xor temp
+
+                            ' Config is overwritten block by block as data is read. If a later
+                            ' block fails, the bytes from earlier blocks have already been
+                            ' replaced, but show_config is not called.
+                            Config(temp_i) = temp
+                            temp_i = temp_i + 1
+
+                        Next
+
+                        temp = reader.ReadByte
+                        If temp <> start_data_fervent Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+
+                        temp = reader.ReadByte
+                        If temp <> Asc("E") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        If temp <> Asc("n") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                        temp = reader.ReadByte
+                        If temp <> Asc("D") Then
+                            MsgBox(msg)
+                            Exit Try
+                        End If
+                    Next
+                End Using
+                ' This is reached only when all eight blocks pass the marker, index and
+                ' checksum tests.
+                show_config()
+                MsgBox("Настройки считаны успешно")
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
     Private Sub Button_server_delete_file_Click(sender As System.Object, e As System.EventArgs) Handles Button_server_delete_file.Click
         Try
             Button_server_delete_file.Enabled = False
@@ -522,7 +535,7 @@ Partial Public Class Form_main
             If TextBox_server_file_name.Text.Length > 0 Then
                 Dim str_path As String = Label_path.Text + "\" + TextBox_server_file_name.Text
                 FTP_done = False
-                Call FtpDeleteFile(FTP_URI + TextBox_server_file_name.Text, "FTP_USER", "FTP_PASSWORD")
+                Call FtpDeleteFile(FTP_URI + TextBox_server_file_name.Text, FTP_USERNAME, FTP_PASSWORD)
             Else : MsgBox("Введите имя файла!")
             End If
         Catch ex As Exception
@@ -757,6 +770,7 @@ Partial Public Class Form_main
                         AddHandler connClient_1.dataReceived, AddressOf messageReceived
                         clients.Add(connClient_1)
                         connClient_1.imei = TextBox_imei.Text
+                        connClient = connClient_1
 
                         connClient_1.SendMessage("{" + TextBox_imei.Text + "/COMMAND:;/MIDALIO-CONFIGURATOR}" + vbNewLine)
                         connClient_1.SendMessage("{" + TextBox_imei.Text + "/COMMAND:" + TextBox_code_.Text + "70;/MIDALIO-CONFIGURATOR}" + vbNewLine)

@@ -22,7 +22,26 @@ Partial Public Class Form_main
                 ' The length must exceed the prefix, so a bare "COMMAND:" is not treated as a
                 ' command.
                 If message.Length > COMMAND_PREF.Length AndAlso message.Substring(0, COMMAND_PREF.Length).Equals(COMMAND_PREF) Then
-
+                    ' ответ прибора на чтение (UPLOAD) или запись (DOWNLOAD) настроек через FTP
+                    If message.Contains("ERROR") And (uploadClicked Or downloadClicked) Then
+                        uploadClicked = False
+                        downloadClicked = False
+                        Button_upload.Enabled = True
+                        Button_download.Enabled = True
+                        MsgBox(message)
+                    ElseIf uploadClicked Then
+                        download_config(TextBox_imei.Text & "u")
+                        FtpDeleteFile(FTP_URI + TextBox_imei.Text & "u", FTP_USERNAME, FTP_PASSWORD)
+                        uploadClicked = False
+                        uploadDone = True
+                        Button_upload.Enabled = True
+                    ElseIf downloadClicked Then
+                        FtpDeleteFile(FTP_URI + TextBox_imei.Text & "d", FTP_USERNAME, FTP_PASSWORD)
+                        downloadClicked = False
+                        downloadDone = True
+                        Button_download.Enabled = True
+                        MsgBox("Настройки записаны успешно")
+                    End If
                 Else
                     Dim mp As New mesage_properties_str
                     mp.message = message

@@ -503,8 +503,46 @@ Partial Public Class Form_main
         End Try
     End Sub
 
+    ' Пакет состояния прибора без скобок, поля через запятую:
+    '  0 IMEI; 1 связь с прибором ("1");
+    '  2 флаги, 2 hex: бит 0 - охрана, бит 1 - тампер, бит 2 - сеть 220 В;
+    '  3 плата ext-0, 12 hex (plot_ext0_board); 4 розетки, 8 hex (plot_sockets);
+    '  5..8 платы расширения 1..4, по 8 hex (plot_ext_board);
+    '  9..16 термодатчики 1..8, по 2 hex (Calc_T, "80" - нет датчика);
+    '  17..19 АЦП 1..3, по 3 hex (0..FFF);
+    '  20 последний код радиоприемника; 21 вес, 8 hex (Calc_weight).
+    ' Пустое или неверное поле оставляет свою индикацию как есть.
     Private Sub RefreshGUI(ByVal data As String)
+        Dim f() As String = Split(data, ",")
+        Dim termo() As Label = {Label_termo_1_state, Label_termo_2_state, Label_termo_3_state, Label_termo_4_state, Label_termo_5_state, Label_termo_6_state, Label_termo_7_state, Label_termo_8_state}
+        Dim adc() As Label = {Label_adc1, Label_adc2, Label_adc3}
+        If is_hex(f, 2, 2) Then
+            Dim flags As String = hex_8bits(f(2))
+            Label_ohrana_state.Text = If(Mid(flags, 8, 1) = "1", "Охрана: ВКЛ", "Охрана: выкл")
+            Label_tamper_state.Text = If(Mid(flags, 7, 1) = "1", "Тампер: ТРЕВОГА", "Тампер: норма")
+            Label_220_state.Text = If(Mid(flags, 6, 1) = "1", "220В: есть", "220В: нет")
+        End If
+        If is_hex(f, 3, 12) Then plot_ext0_board(f(3))
+        If is_hex(f, 4, 8) Then plot_sockets(f(4))
+        For i = 1 To 4
+            If is_hex(f, 4 + i, 8) Then plot_ext_board(i, f(4 + i))
+        Next
+        For i = 0 To 7
+            If is_hex(f, 9 + i, 2) Then termo(i).Text = "Термо-" & (i + 1) & ": " & Calc_T(f(9 + i))
+        Next
+        For i = 0 To 2
+            If is_hex(f, 17 + i, 3) Then adc(i).Text = "ADC" & (i + 1) & ": " & Math.Round(Convert.ToInt32(f(17 + i), 16) * opora / max_adc, 2) & " В"
+        Next
+        If f.Length > 20 AndAlso f(20) <> "" Then
+            Label_rf_data.Text = "Радиоприемник: " & f(20)
+            Timer_rf_data.Enabled = True
+        End If
+        If is_hex(f, 21, 8) Then Label_current_data.Text = Calc_weight(f(21))
     End Sub
+
+    Private Function is_hex(ByVal f() As String, ByVal n As Integer, ByVal len As Integer) As Boolean
+        Return f.Length > n AndAlso System.Text.RegularExpressions.Regex.IsMatch(f(n), "^[0-9A-Fa-f]{" & len & "}$")
+    End Function
 
 #Region "Design elements"
 #End Region

@@ -310,7 +310,23 @@ Partial Public Class Form_main
 
     End Sub
 
+    Private monitor_rest As String = "" ' начало пакета, пришедшее в прошлом куске
+
+    ' каждый целый пакет "{...}" потока мониторинга идет в RefreshGUI, как пакеты GPRS
     Private Sub Monitoring_midalio(ByVal text As String)
+        monitor_rest &= text
+        Dim start As Integer = monitor_rest.IndexOf("{")
+        Dim finish As Integer = If(start < 0, -1, monitor_rest.IndexOf("}", start))
+        While finish > 0
+            Dim mp As New mesage_properties_str
+            mp.message = monitor_rest.Substring(start + 1, finish - start - 1)
+            mp.options = REFRESH_GUI
+            doGUI(mp)
+            monitor_rest = monitor_rest.Substring(finish + 1)
+            start = monitor_rest.IndexOf("{")
+            finish = If(start < 0, -1, monitor_rest.IndexOf("}", start))
+        End While
+        monitor_rest = If(start < 0, "", monitor_rest.Substring(start))
     End Sub
 
     ''' <summary>

@@ -139,4 +139,31 @@ Partial Public Class Form_main
         End Try
     End Sub
 
+    ' передача настроек в прибор: по кабелю или через FTP-сервер по GPRS
+    Private Sub Button_download_Click(sender As System.Object, e As System.EventArgs) Handles Button_download.Click
+        Try
+            refresh_config()
+            If COMconnected = True Then
+                File_Name_load = Label_path.Text + "\" + Replace(HW, ".", "_") + "_" + Replace(IMEI, ".", "_") + "_" + Replace(SW, ".", "_") + "_d_" + Format(Now, "dd-MM-yyyy-HH-mm-ss") + ".p_c"
+                Button_download.Enabled = False
+                Mode = DownloadConfigMode
+                port.SendCommand(DownloadConfig_Command)
+                port.SendData(Config)
+            ElseIf connected = True Then
+                Button_download.Enabled = False
+                downloadClicked = True
+                downloadDone = False
+                upload_config(TextBox_imei.Text & "d")
+                If FTP_done Then
+                    connClient.SendMessage("{" & TextBox_imei.Text & "/" & "COMMAND:" & TextBox_code_.Text & "DOWNLOAD" & TextBox_imei.Text & "d;/MIDALIO-CONFIGURATOR}" & vbCrLf)
+                Else
+                    downloadClicked = False
+                    Button_download.Enabled = True
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class
