@@ -61,6 +61,24 @@ Public Module FormHarness
         Return {c}.Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) AllControls(x)))
     End Function
 
+    ' a click on a label or a grid cell, as the user's click raises it
+    Public Sub ClickOn(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    ' a control line to the stand-in relay (stubs/): "#drop", "#damage", "#send <text>"
+    Public Sub TellStandIn(ByVal line As String)
+        Using c As New Net.Sockets.TcpClient("127.0.0.1", 31200)
+            Dim data = Text.Encoding.UTF8.GetBytes(line & vbCrLf)
+            c.GetStream().Write(data, 0, data.Length)
+            Threading.Thread.Sleep(200)
+        End Using
+    End Sub
+
     Public Function CallPrivate(ByVal f As Object, ByVal name As String, ParamArray args() As Object) As Object
         Return f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, args)
     End Function
