@@ -51,20 +51,24 @@ Public Class COM_port
         Dim Data(Port.ReadBufferSize) As Byte
         Dim bytes_read As Integer
 
-        While (Port.IsOpen)
-            bytes_read = Port.BytesToRead
+        Try
+            While (Port.IsOpen)
+                bytes_read = Port.BytesToRead
 
-            If bytes_read <> 0 Then '   if the vector is not empty
-                Port.Read(Data, 0, bytes_read) 'read bytes in a vector 
+                If bytes_read <> 0 Then '   if the vector is not empty
+                    Port.Read(Data, 0, bytes_read) 'read bytes in a vector 
 
-                ' The event is raised on the read thread, not the UI thread, and only the first
-                ' len bytes of RXBuffer are valid.
-                RaiseEvent DataReceived(Data, bytes_read) 'generate the event passing the vector information
-                ' A fresh array is used for each batch so a handler that keeps the previous one
-                ' does not see it overwritten.
-                Data = New Byte(Port.ReadBufferSize) {} 'Clean the buffer for next events
-            End If
-        End While
+                    ' The event is raised on the read thread, not the UI thread, and only the first
+                    ' len bytes of RXBuffer are valid.
+                    RaiseEvent DataReceived(Data, bytes_read) 'generate the event passing the vector information
+                    ' A fresh array is used for each batch so a handler that keeps the previous one
+                    ' does not see it overwritten.
+                    Data = New Byte(Port.ReadBufferSize) {} 'Clean the buffer for next events
+                End If
+            End While
+        Catch ex As IO.IOException
+            ' the port was closed between the check and the read: the thread ends
+        End Try
     End Sub
 
     ' this method verifies if port is open

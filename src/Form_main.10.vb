@@ -432,6 +432,20 @@ Partial Public Class Form_main
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Factory settings: set_default and refresh_config as the model change runs them, then the
+    ''' shown item's page is loaded again from the reset settings.
+    ''' </summary>
+    Private Sub Button_default_Click(sender As System.Object, e As System.EventArgs) Handles Button_default.Click
+        Try
+            set_default()
+            refresh_config()
+            show_node(TreeView_Config.SelectedNode)
+        Catch ex As System.Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 
     Private Sub TextBox_Server_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Server1.TextChanged
         Try

@@ -314,6 +314,63 @@ Partial Public Class Form_main
         vyxod_cfg(sensor - 1).group(7) = CheckBox_output_gr8.Checked
     End Sub
 
+    ''' <summary>
+    ''' Box grN writes group(N - 1) of the selected input.
+    ''' </summary>
+    Private Sub CheckBox_vxod_gr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_gr1.CheckedChanged, _
+        CheckBox_vxod_gr2.CheckedChanged, CheckBox_vxod_gr3.CheckedChanged, CheckBox_vxod_gr4.CheckedChanged, CheckBox_vxod_gr5.CheckedChanged, _
+        CheckBox_vxod_gr6.CheckedChanged, CheckBox_vxod_gr7.CheckedChanged, CheckBox_vxod_gr8.CheckedChanged
+        vxod_cfg(sensor - 1).group(gr_index(sender)) = sender.Checked
+    End Sub
+
+    Private Sub CheckBox_vxod_24h_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_24h.CheckedChanged
+        vxod_cfg(sensor - 1)._24h = CheckBox_vxod_24h.Checked
+    End Sub
+
+    Private Sub CheckBox_vxod_silent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_silent.CheckedChanged
+        vxod_cfg(sensor - 1).silent = CheckBox_vxod_silent.Checked
+    End Sub
+
+    Private Sub CheckBox_vxod_proxodnoi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_proxodnoi.CheckedChanged
+        vxod_cfg(sensor - 1).proxodnoi = CheckBox_vxod_proxodnoi.Checked
+    End Sub
+
+    Private Sub ComboBox_vxod_delay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_vxod_delay.SelectedIndexChanged
+        ' The index (0 to 7, tens of seconds) is the delay refresh_config adds below the flag bits.
+        vxod_cfg(sensor - 1).delay = ComboBox_vxod_delay.SelectedIndex
+    End Sub
+
+    ''' <summary>
+    ''' The alarm, restore and low-battery texts keep the codes 32 to 126 and len_text characters,
+    ''' as the ext0 input texts do.
+    ''' </summary>
+    Private Sub TextBox_vxod_ok_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_ok.TextChanged
+        Try
+            cut_text(TextBox_vxod_ok, Nothing, len_text)
+            vxod_cfg(sensor - 1).vxod_ok = TextBox_vxod_ok.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TextBox_vxod_no_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_no.TextChanged
+        Try
+            cut_text(TextBox_vxod_no, Nothing, len_text)
+            vxod_cfg(sensor - 1).vxod_no = TextBox_vxod_no.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TextBox_vxod_low_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_low.TextChanged
+        Try
+            cut_text(TextBox_vxod_low, Nothing, len_text)
+            vxod_cfg(sensor - 1).vxod_low = TextBox_vxod_low.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
     Private Sub CheckBox_vxod_norma_event_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_norma_event.CheckedChanged
         vxod_cfg(sensor - 1).norma_event = CheckBox_vxod_norma_event.Checked
     End Sub
@@ -383,6 +440,32 @@ Partial Public Class Form_main
 
     Private Sub CheckBox_ring_radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_ring_radio.CheckedChanged
         radio_cfg(sensor - 1).ring = CheckBox_ring_radio.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Box grN writes group(N - 1) of the selected radio sensor.
+    ''' </summary>
+    Private Sub CheckBox_radio_gr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_radio_gr1.CheckedChanged, _
+        CheckBox_radio_gr2.CheckedChanged, CheckBox_radio_gr3.CheckedChanged, CheckBox_radio_gr4.CheckedChanged, CheckBox_radio_gr5.CheckedChanged, _
+        CheckBox_radio_gr6.CheckedChanged, CheckBox_radio_gr7.CheckedChanged, CheckBox_radio_gr8.CheckedChanged
+        radio_cfg(sensor - 1).group(gr_index(sender)) = sender.Checked
+    End Sub
+
+    Private Sub CheckBox_radio_24h_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_radio_24h.CheckedChanged
+        radio_cfg(sensor - 1)._24h = CheckBox_radio_24h.Checked
+    End Sub
+
+    Private Sub CheckBox_radio_silent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_radio_silent.CheckedChanged
+        radio_cfg(sensor - 1).silent = CheckBox_radio_silent.Checked
+    End Sub
+
+    Private Sub CheckBox_radio_proxodnoi_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_radio_proxodnoi.CheckedChanged
+        radio_cfg(sensor - 1).proxodnoi = CheckBox_radio_proxodnoi.Checked
+    End Sub
+
+    Private Sub ComboBox_radio_delay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_radio_delay.SelectedIndexChanged
+        ' Same index coding as the wired input delay.
+        radio_cfg(sensor - 1).delay = ComboBox_radio_delay.SelectedIndex
     End Sub
 
     Private Sub CheckBox_sms_vxod_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_sms_vxod.CheckedChanged

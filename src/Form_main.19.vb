@@ -553,4 +553,164 @@ Partial Public Class Form_main
 
 #End Region
 
+#Region "Платы расширения RS485"
+    ' The ext0 twins above, writing ext_vxod_cfg(board - 1, sensor - 1) and
+    ' ext_vyxod_cfg(board - 1, sensor - 1).
+
+    Private Sub ComboBox_vxod_type_ext_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_vxod_type_ext.SelectedIndexChanged
+        ext_vxod_cfg(board - 1, sensor - 1).type = ComboBox_vxod_type_ext.SelectedIndex
+        ' Loops with resistors offer the 24-hour control: type 1 of the short circuit, types 2 and
+        ' 3 of the short circuit and the break.
+        CheckBox_kz_obriv_24h_ext.Visible = ComboBox_vxod_type_ext.SelectedIndex > 0
+        If ComboBox_vxod_type_ext.SelectedIndex = 1 Then CheckBox_kz_obriv_24h_ext.Text = "круглосуточный контроль КЗ шлейфа"
+        If ComboBox_vxod_type_ext.SelectedIndex > 1 Then CheckBox_kz_obriv_24h_ext.Text = "круглосуточный контроль КЗ, ОБРЫВ шлейфа"
+    End Sub
+
+    Private Sub CheckBox_kz_obriv_24h_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_kz_obriv_24h_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).kz_obriv_24h = CheckBox_kz_obriv_24h_ext.Checked
+    End Sub
+
+    Private Sub TextBox_vxod_ok_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_ok_ext.TextChanged
+        Try
+            cut_text(TextBox_vxod_ok_ext, Nothing, ext_len_text)
+            ext_vxod_cfg(board - 1, sensor - 1).vxod_ok = TextBox_vxod_ok_ext.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TextBox_vxod_no_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_no_ext.TextChanged
+        Try
+            cut_text(TextBox_vxod_no_ext, Nothing, ext_len_text)
+            ext_vxod_cfg(board - 1, sensor - 1).vxod_no = TextBox_vxod_no_ext.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TextBox_vxod_delay_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_delay_ext.TextChanged
+        Try
+            ext_vxod_cfg(board - 1, sensor - 1).delay = cut_number(TextBox_vxod_delay_ext, "0", "0", IN_7_8_GROUP_W)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TextBox_filtr_len_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_filtr_len_ext.TextChanged
+        Try
+            ext_vxod_cfg(board - 1, sensor - 1).filtr = cut_number(TextBox_filtr_len_ext, "1", "10", IN_7_8_GROUP_W)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TextBox_vxod_timeout_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_timeout_ext.TextChanged
+        Try
+            ext_vxod_cfg(board - 1, sensor - 1).timeout = cut_number(TextBox_vxod_timeout_ext, "30", "30", IN_7_8_GROUP_W)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub CheckBox_vxod_norma_event_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_norma_event_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).norma_event = CheckBox_vxod_norma_event_ext.Checked
+    End Sub
+
+    Private Sub CheckBox_sms_vxod_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_sms_vxod_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).sms = CheckBox_sms_vxod_ext.Checked
+    End Sub
+
+    Private Sub CheckBox_ring_vxod_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_ring_vxod_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).ring = CheckBox_ring_vxod_ext.Checked
+    End Sub
+
+    Private Sub ComboBox_invert_ext_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_invert_ext.SelectedIndexChanged
+        If ComboBox_invert_ext.SelectedIndex = 1 Then ext_vxod_cfg(board - 1, sensor - 1).invert = True
+        If ComboBox_invert_ext.SelectedIndex = 0 Then ext_vxod_cfg(board - 1, sensor - 1).invert = False
+    End Sub
+
+    Private Sub ComboBox_vxod_mode_ext_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_vxod_mode_ext.SelectedIndexChanged
+        ext_vxod_cfg(board - 1, sensor - 1).mode = ComboBox_vxod_mode_ext.SelectedIndex
+    End Sub
+
+    Private Sub CheckBox_vxod_gr_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_gr1_ext.CheckedChanged, _
+        CheckBox_vxod_gr2_ext.CheckedChanged, CheckBox_vxod_gr3_ext.CheckedChanged, CheckBox_vxod_gr4_ext.CheckedChanged, CheckBox_vxod_gr5_ext.CheckedChanged, _
+        CheckBox_vxod_gr6_ext.CheckedChanged, CheckBox_vxod_gr7_ext.CheckedChanged, CheckBox_vxod_gr8_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).group(gr_index(sender)) = sender.Checked
+    End Sub
+
+    Private Sub CheckBox_vxod_silent_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_silent_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).silent = CheckBox_vxod_silent_ext.Checked
+    End Sub
+
+    Private Sub CheckBox_vxod_proxodnoi_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_proxodnoi_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1).proxodnoi = CheckBox_vxod_proxodnoi_ext.Checked
+    End Sub
+
+    Private Sub CheckBox_vxod_24h_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_vxod_24h_ext.CheckedChanged
+        ext_vxod_cfg(board - 1, sensor - 1)._24h = CheckBox_vxod_24h_ext.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Stores the function, then shows the controls it uses, as the built-in output and the ext0
+    ''' twin do: 0, 5 and 9 take a schedule (the others reset it to its first item); 7 and 8 hide and
+    ''' clear the groups and the length; 0 and 5 show the alarm-group caption and the length, 1 the
+    ''' armed-group caption, 2 to 4 the check-group caption and the length, 9 the check-group
+    ''' caption, 6 the input caption with "Вход-n" tips on the boxes; no selection shows all.
+    ''' </summary>
+    Private Sub ComboBox_out_function_ext_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_out_function_ext.SelectedIndexChanged
+        Try
+            Dim f As Integer = ComboBox_out_function_ext.SelectedIndex
+            Dim timetable As Boolean = (f = 0 Or f = 5 Or f = 9)
+            Dim used As Boolean = Not (f = 7 Or f = 8)
+            Dim length As Boolean = used And Not (f = 1 Or f = 6 Or f = 9)
+            ext_vyxod_cfg(board - 1, sensor - 1).func = f
+            Label_output_timetable_ext.Visible = timetable
+            ComboBox_output_timetable_ext.Visible = timetable
+            If Not timetable Then ComboBox_output_timetable_ext.SelectedIndex = 0
+            Label_output_group_trevoga_ext.Visible = used And Not ((f >= 1 And f <= 4) Or f = 6 Or f = 9)
+            Label_output_group_armed_ext.Visible = used And Not (f = 0 Or (f >= 2 And f <= 6) Or f = 9)
+            Label_check_group_ext.Visible = used And Not (f = 0 Or f = 1 Or f = 5 Or f = 6)
+            Label_wired_vxod_ext.Visible = used And Not ((f >= 0 And f <= 5) Or f = 9)
+            Label_output_len_ext.Visible = length
+            TextBox_output_len_ext.Visible = length
+            For i As Integer = 1 To 8
+                Dim box As CheckBox = find_control("CheckBox_output_gr" & i & "_ext")
+                box.Visible = used
+                If used Then
+                    ToolTip1.SetToolTip(box, If(f = 6, "Вход-", "Группа-") & i)
+                Else
+                    box.Checked = False
+                End If
+            Next
+            If Not used Then TextBox_output_len_ext.Text = "0"
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub ComboBox_output_timetable_ext_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_output_timetable_ext.SelectedIndexChanged
+        ext_vyxod_cfg(board - 1, sensor - 1).timetable = ComboBox_output_timetable_ext.SelectedIndex
+    End Sub
+
+    Private Sub TextBox_output_len_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_output_len_ext.TextChanged
+        Try
+            ext_vyxod_cfg(board - 1, sensor - 1).pulse_len = cut_number(TextBox_output_len_ext, "0", "0", &HFFFF)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub CheckBox_invert_output_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_invert_output_ext.CheckedChanged
+        ext_vyxod_cfg(board - 1, sensor - 1).invert = CheckBox_invert_output_ext.Checked
+    End Sub
+
+    Private Sub CheckBox_output_gr_ext_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_output_gr1_ext.CheckedChanged, _
+        CheckBox_output_gr2_ext.CheckedChanged, CheckBox_output_gr3_ext.CheckedChanged, CheckBox_output_gr4_ext.CheckedChanged, CheckBox_output_gr5_ext.CheckedChanged, _
+        CheckBox_output_gr6_ext.CheckedChanged, CheckBox_output_gr7_ext.CheckedChanged, CheckBox_output_gr8_ext.CheckedChanged
+        ext_vyxod_cfg(board - 1, sensor - 1).group(gr_index(sender)) = sender.Checked
+    End Sub
+
+#End Region
+
 End Class

@@ -1,6 +1,35 @@
 Partial Public Class Form_main
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The Tmax check with T_MIN as the fallback: a sign only in first place, the text cut at the
+    ''' first other non-digit ("12a4" gives "12", "a12" gives T_MIN), -55 to 125 in at most 3
+    ''' characters. An empty box or a lone sign stays visible and stores T_MIN.
+    ''' </summary>
+    Private Sub TextBox_radio_Tmin_TextChanged(sender As Object, e As EventArgs) Handles TextBox_radio_Tmin.TextChanged
+        Try
+            Dim s As String = TextBox_radio_Tmin.Text
+            Dim i As Integer
+            For i = 1 To Len(s)
+                If InStr("0123456789", Mid(s, i, 1)) = 0 And Not (i = 1 And (Mid(s, 1, 1) = "-" Or Mid(s, 1, 1) = "+")) Then
+                    s = If(i = 1, CStr(T_MIN), Mid(s, 1, i - 1))
+                    Exit For
+                End If
+            Next
+            If s <> "" And s <> "-" And s <> "+" Then
+                If CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3 Then s = CStr(T_MIN)
+            End If
+            If s <> TextBox_radio_Tmin.Text Then TextBox_radio_Tmin.Text = s
+
+            If s = "" Or s = "-" Or s = "+" Then
+                radio_cfg(sensor - 1).Tmin = T_MIN
+            Else
+                radio_cfg(sensor - 1).Tmin = CInt(s)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 
     ''' <summary>
     ''' Setting Text inside its own TextChanged handler raises the event again. Each correction
@@ -111,6 +140,31 @@ Partial Public Class Form_main
 
     End Sub
 
+
+    ''' <summary>
+    ''' Same check as the DS1820 code: uppercase hex only, cut at the first other character, at most
+    ''' max_len_radio_code bytes (8 characters, the length refresh_config takes).
+    ''' </summary>
+    Private Sub TextBox_radio_code_TextChanged(sender As Object, e As EventArgs) Handles TextBox_radio_code.TextChanged
+        Try
+            cut_text(TextBox_radio_code, "0123456789ABCDEF", max_len_radio_code * 2)
+            radio_cfg(sensor - 1).code = TextBox_radio_code.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Same check as the DS1820 name: codes 32 to 126, at most 23 characters (24-byte slot).
+    ''' </summary>
+    Private Sub TextBox_radio_name_TextChanged(sender As Object, e As EventArgs) Handles TextBox_radio_name.TextChanged
+        Try
+            cut_text(TextBox_radio_name, Nothing, 23)
+            radio_cfg(sensor - 1).name = TextBox_radio_name.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 
     Private Sub TextBox_termo_code_TextChanged(sender As Object, e As EventArgs) Handles TextBox_termo_code.TextChanged
         Dim i As Integer

@@ -202,6 +202,27 @@ Partial Public Class Form_main
     Private Sub CheckBox_owner_sms_disarm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_owner_sms_disarm.CheckedChanged
         owner_cfg(sensor - 1).sms_disarm = CheckBox_owner_sms_disarm.Checked
     End Sub
+    Private Sub CheckBox_owner_sms_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_owner_sms.CheckedChanged
+        owner_cfg(sensor - 1).all_sms = CheckBox_owner_sms.Checked
+    End Sub
+    ''' <summary>
+    ''' Box grN writes group(N - 1) of the selected owner.
+    ''' </summary>
+    Private Sub CheckBox_owner_gr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_owner_gr1.CheckedChanged, _
+        CheckBox_owner_gr2.CheckedChanged, CheckBox_owner_gr3.CheckedChanged, CheckBox_owner_gr4.CheckedChanged, CheckBox_owner_gr5.CheckedChanged, _
+        CheckBox_owner_gr6.CheckedChanged, CheckBox_owner_gr7.CheckedChanged, CheckBox_owner_gr8.CheckedChanged
+        owner_cfg(sensor - 1).group(gr_index(sender)) = sender.Checked
+    End Sub
+    Private Sub TextBox_phone_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_phone.TextChanged
+        Try
+            ' Digits after an optional "+" (international format), at most max_len_phone
+            ' characters: "+38067x1" becomes "+38067".
+            cut_text(TextBox_phone, "0123456789", max_len_phone, "+")
+            owner_cfg(sensor - 1).phone = TextBox_phone.Text
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
     Private Sub ComboBox_out_function_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_out_function.SelectedIndexChanged
         Try
             ' The raw SelectedIndex is stored as the function code, so reordering the list items

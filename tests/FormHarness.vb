@@ -14,9 +14,24 @@ Public Module FormHarness
         Answerer.Start()
         Dim f As New dortara.Form_main()
         f.Show()
+        ' every control gets its window at once, as on Windows: Invoke from the port's thread
+        ' must find the right thread for controls on tabs not shown yet
+        For Each c In AllControls(f)
+            Dim h = c.Handle
+        Next
         Pump(300)
         Return f
     End Function
+
+    ' brings up the button's tab, as the user does, then presses it
+    Public Sub Press(ByVal b As Button)
+        Dim c As Control = b
+        While c IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        End While
+        b.PerformClick()
+    End Sub
 
     Public Sub Pump(ByVal ms As Integer)
         Dim until As Date = Now.AddMilliseconds(ms)

@@ -17,20 +17,20 @@ Public Class FtpTests
         Try
             f.TextBox_server_file_name.Text = "ftp_test.cfg"
             f.TextBox_Sirena_Len.Text = "33"
-            f.Button_server_upload_file.PerformClick()
+            FormHarness.Press(f.Button_server_upload_file)
             Assert.Equal({"Загрузка файла на сервер выполнена."}, FormHarness.Boxes)
             Dim uploaded = DirectCast(DirectCast(FormHarness.GetField(f, "Config"), Byte()).Clone(), Byte())
 
             f.TextBox_Sirena_Len.Text = "60"
             FormHarness.Boxes.Clear()
-            f.Button_server_download_file.PerformClick()
+            FormHarness.Press(f.Button_server_download_file)
             Assert.Equal({"Скачивание файла с сервера выполнено.", "Настройки считаны успешно"}, FormHarness.Boxes)
             Assert.Equal("33", f.TextBox_Sirena_Len.Text)
             FormHarness.CallPrivate(f, "refresh_config")
             Assert.Equal(uploaded, DirectCast(FormHarness.GetField(f, "Config"), Byte()))
 
             FormHarness.Boxes.Clear()
-            f.Button_server_delete_file.PerformClick()
+            FormHarness.Press(f.Button_server_delete_file)
             Assert.Equal({"Удаление файла с сервера выполнено."}, FormHarness.Boxes)
             Assert.False(OnServer("ftp_test.cfg"))
         Finally
@@ -43,9 +43,9 @@ Public Class FtpTests
         Dim f = FormHarness.NewForm()
         Try
             f.TextBox_server_file_name.Text = ""
-            f.Button_server_upload_file.PerformClick()
-            f.Button_server_download_file.PerformClick()
-            f.Button_server_delete_file.PerformClick()
+            FormHarness.Press(f.Button_server_upload_file)
+            FormHarness.Press(f.Button_server_download_file)
+            FormHarness.Press(f.Button_server_delete_file)
             Assert.Equal({"Введите имя файла!", "Введите имя файла!", "Введите имя файла!"}, FormHarness.Boxes)
 
             Using c As New Net.WebClient With {.Credentials = New Net.NetworkCredential("device", "YOUR_FTP_PASSWORD")}
@@ -53,7 +53,7 @@ Public Class FtpTests
             End Using
             f.TextBox_server_file_name.Text = "damaged.cfg"
             FormHarness.Boxes.Clear()
-            f.Button_server_download_file.PerformClick()
+            FormHarness.Press(f.Button_server_download_file)
             Assert.Equal({"Скачивание файла с сервера выполнено.", "НЕВЕРНЫЙ ФОРМАТ ФАЙЛА!!!"}, FormHarness.Boxes)
         Finally
             f.Close()
@@ -66,14 +66,14 @@ Public Class FtpTests
         Dim f = GprsTests.Connect()
         Try
             f.TextBox_Sirena_Len.Text = "51"
-            f.Button_download.PerformClick()
+            FormHarness.Press(f.Button_download)
             Assert.True(FormHarness.WaitFor(Function() f.Button_download.Enabled, 10000))
             Assert.Equal({"Настройки записаны успешно"}, FormHarness.Boxes)
             Dim written = DirectCast(DirectCast(FormHarness.GetField(f, "Config"), Byte()).Clone(), Byte())
 
             FormHarness.CallPrivate(f, "set_default")
             FormHarness.Boxes.Clear()
-            f.Button_upload.PerformClick()
+            FormHarness.Press(f.Button_upload)
             Assert.True(FormHarness.WaitFor(Function() f.Button_upload.Enabled, 10000))
             Assert.Equal({"Настройки считаны успешно"}, FormHarness.Boxes)
             Assert.Equal("51", f.TextBox_Sirena_Len.Text)

@@ -7,13 +7,13 @@ Public Class GprsTests
         f.TextBox_tcp_server.Text = "127.0.0.1"
         f.TextBox_imei.Text = PanelImei
         f.TextBox_code_.Text = "1234"
-        f.Button_server.PerformClick()
+        FormHarness.Press(f.Button_server)
         Assert.True(FormHarness.WaitFor(Function() f.Label_220_state.Text.Contains(":") AndAlso f.Label_220_state.Text.Length > 5, 5000), f.Label_220_state.Text)
         Return f
     End Function
 
     Public Shared Sub Disconnect(ByVal f As dortara.Form_main)
-        If CBool(FormHarness.GetField(f, "connected")) Then f.Button_server.PerformClick()
+        If CBool(FormHarness.GetField(f, "connected")) Then FormHarness.Press(f.Button_server)
         f.Close()
     End Sub
 
@@ -30,7 +30,7 @@ Public Class GprsTests
             Assert.Matches("^Термо-1: [+-]\d+ C$", f.Label_termo_1_state.Text)
             Assert.Matches("^ADC1: [\d.]+ В$", f.Label_adc1.Text)
 
-            f.Button_server.PerformClick()
+            FormHarness.Press(f.Button_server)
             Assert.True(FormHarness.WaitFor(Function() f.Label_connection.Text.StartsWith("0 соединений"), 3000))
             FormHarness.Pump(1000)
             Assert.StartsWith("0 соединений", f.Label_connection.Text)

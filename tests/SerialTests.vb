@@ -3,7 +3,7 @@ Public Class SerialTests
     Private Function OpenPort() As dortara.Form_main
         Dim f = FormHarness.NewForm()
         f.ComboBox_port.Text = "/dev/ttyUSB9"
-        f.Button_open_port.PerformClick()
+        FormHarness.Press(f.Button_open_port)
         Assert.True(FormHarness.WaitFor(Function() f.Label_version.Text.Contains("SW:"), 5000), f.Label_version.Text)
         Return f
     End Function
@@ -14,7 +14,7 @@ Public Class SerialTests
     End Sub
 
     Private Function ReadPanel(ByVal f As dortara.Form_main) As Byte()
-        f.Button_upload.PerformClick()
+        FormHarness.Press(f.Button_upload)
         Assert.True(FormHarness.WaitFor(Function() f.Button_upload.Enabled, 10000))
         Return IO.File.ReadAllBytes(CStr(FormHarness.GetField(f, "File_Name_load")))
     End Function
@@ -54,7 +54,7 @@ Public Class SerialTests
         Dim f = OpenPort()
         Try
             f.TextBox_Sirena_Len.Text = "77"
-            f.Button_download.PerformClick()
+            FormHarness.Press(f.Button_download)
             Assert.True(FormHarness.WaitFor(Function() f.Button_download.Enabled, 10000))
             Assert.Equal({"Настройки записаны успешно"}, FormHarness.Boxes)
             Dim written = DirectCast(DirectCast(FormHarness.GetField(f, "Config"), Byte()).Clone(), Byte())
@@ -63,7 +63,7 @@ Public Class SerialTests
 
             FormHarness.TellStandIn("#damage")
             FormHarness.Boxes.Clear()
-            f.Button_download.PerformClick()
+            FormHarness.Press(f.Button_download)
             Assert.True(FormHarness.WaitFor(Function() f.Button_download.Enabled, 10000))
             Assert.Equal({"ОШИБКА КОНТРОЛЬНОЙ СУММЫ!!!"}, FormHarness.Boxes)
         Finally
@@ -76,10 +76,10 @@ Public Class SerialTests
         Dim f = OpenPort()
         Try
             f.Label_220_state.Text = ""
-            f.Button_start.PerformClick()
+            FormHarness.Press(f.Button_start)
             Assert.True(FormHarness.WaitFor(Function() f.Label_220_state.Text <> "", 8000))
             Assert.Contains("{", f.RichTextBox1.Text)
-            f.Button_stop.PerformClick()
+            FormHarness.Press(f.Button_stop)
             Dim log = IO.File.ReadAllText(CStr(FormHarness.GetField(f, "File_Name_log")))
             Assert.Contains(f.RichTextBox1.Text.Substring(0, 20), log)
             Assert.Empty(FormHarness.Boxes)
@@ -97,7 +97,7 @@ Public Class SerialTests
         Try
             Assert.True(FormHarness.WaitFor(Function() IO.File.Exists(end1), 3000))
             f.ComboBox_port.Text = end1
-            f.Button_open_port.PerformClick()
+            FormHarness.Press(f.Button_open_port)
             FormHarness.Pump(2500)
             Assert.Equal({"Связь потеряна!"}, FormHarness.Boxes)
             Assert.Equal(FormHarness.GetField(f, "NEGATIV_COLOR"), f.ComboBox_port.BackColor)

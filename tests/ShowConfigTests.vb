@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports dortara
-
 Public Class ShowConfigTests
     Private Shared ReadOnly Structs() As String = {"vxod_cfg", "owner_cfg", "radio_cfg", "termo_cfg", "IButton_cfg", "vyxod_cfg",
         "expert_cfg", "ext_vyxod_cfg", "ext_vxod_cfg", "timetable_cfg", "adc_cfg", "ext0_vyxod_cfg", "ext0_vxod_cfg"}
@@ -17,6 +14,12 @@ Public Class ShowConfigTests
             s &= chars(rnd.Next(chars.Length))
         Next
         Return s
+    End Function
+
+    ' Tn of the thermometers and radio sensors: 99 and -128 give the same byte
+    Private Shared Function Tns(ByVal f As Form_main) As String
+        Return String.Join(" ", CType(FormHarness.GetField(f, "termo_cfg"), Form_main.termo_str()).Select(Function(t) t.Tn)) & " / " &
+            String.Join(" ", CType(FormHarness.GetField(f, "radio_cfg"), Form_main.radio_str()).Select(Function(t) t.Tn))
     End Function
 
     ' every settings structure and common control gets a random valid value
@@ -43,6 +46,7 @@ Public Class ShowConfigTests
                         Case fi.Name = "name" : v = Text(rnd, LETTERS, If(name = "termo_cfg" Or name = "radio_cfg", 23, 15))
                         Case fi.Name.StartsWith("vxod_") : v = Text(rnd, LETTERS, 14)
                         Case fi.Name.StartsWith("Vm") : v = CStr(rnd.Next(256))
+                        Case fi.Name = "Tn" : v = If(rnd.Next(4) = 0, 99, rnd.Next(-55, 126)) ' 99: не задан
                         Case fi.Name.StartsWith("T") : v = rnd.Next(-55, 126)
                         Case fi.Name = "delay" : v = rnd.Next(64)
                         Case fi.Name = "type" : v = rnd.Next(4)
@@ -125,16 +129,19 @@ Public Class ShowConfigTests
             Mutate(f, 2)
             Dim apn = f.TextBox_APN.Text
             Dim phone = CType(FormHarness.GetField(f, "owner_cfg"), Form_main.owner_str())(3).phone
+            Dim tn = Tns(f)
+            Assert.Contains("99", tn)
             FormHarness.DialogFileName = IO.Path.Combine(dir, "saved.p_c")
-            f.Button_save_file.PerformClick()
+            FormHarness.Press(f.Button_save_file)
             Dim x = IO.File.ReadAllBytes(FormHarness.DialogFileName)
             Assert.Equal(8193, x.Length)
 
             FormHarness.CallPrivate(f, "set_default")
-            f.Button_open_file.PerformClick()
+            FormHarness.Press(f.Button_open_file)
             Assert.Empty(FormHarness.Boxes)
             Assert.Equal(apn, f.TextBox_APN.Text)
             Assert.Equal(phone, CType(FormHarness.GetField(f, "owner_cfg"), Form_main.owner_str())(3).phone)
+            Assert.Equal(tn, Tns(f))
             Assert.Equal(x, Image(f))
 
             ' the APN changed, the check byte not: nothing of it is shown
@@ -142,14 +149,14 @@ Public Class ShowConfigTests
             FormHarness.DialogFileName = IO.Path.Combine(dir, "bad.p_c")
             IO.File.WriteAllBytes(FormHarness.DialogFileName, x)
             Dim shown = Image(f)
-            f.Button_open_file.PerformClick()
+            FormHarness.Press(f.Button_open_file)
             Assert.Equal(New String() {"ОШИБКА КОНТРОЛЬНОЙ СУММЫ!!!"}, FormHarness.Boxes.ToArray())
             Assert.Equal(apn, f.TextBox_APN.Text)
             Assert.Equal(shown, Image(f))
 
             FormHarness.Boxes.Clear()
             FormHarness.DialogFileName = Nothing
-            f.Button_open_file.PerformClick()
+            FormHarness.Press(f.Button_open_file)
             Assert.Equal(New String() {"Вы не выбрали файл!"}, FormHarness.Boxes.ToArray())
         Finally
             FormHarness.DialogFileName = Nothing

@@ -37,7 +37,7 @@ Public Class StartTests
             IO.File.Delete(name)
             f.TextBox_Sirena_Len.Text = "90"
             FormHarness.DialogFileName = name
-            f.Button_save_file.PerformClick()
+            FormHarness.Press(f.Button_save_file)
             Dim image = IO.File.ReadAllBytes(name)
             Assert.Equal(8193, image.Length)
             Dim x As Byte = 0

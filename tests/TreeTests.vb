@@ -201,32 +201,37 @@ Public Class TreeTests
         End Try
     End Sub
 
-    ' Model 3 has the ext0 board. Input N used as ext0 output N shows on both pages.
+    ' Model 3 has the ext0 board on the terminals: output N as ext0 input N, input N as ext0 output
+    ' N, shown on both pages.
     <Fact>
     Public Sub Ext0PagesKeepTheirValues()
         Dim f = FormHarness.NewForm()
         Try
             f.ComboBox_device_type.SelectedIndex = 3
+            Sel(f, "Node_output_4")
+            f.CheckBox_ext0_in_active.Checked = True
+            Sel(f, "Node_input_4")
+            f.CheckBox_ext0_out_active.Checked = True
             Sel(f, "Node_ext0_input_4")
             Assert.Same(f.TabPage_ext0_input, f.TabControl_config.SelectedTab)
+            Assert.False(f.CheckBox_out_active.Checked)
             f.TextBox_vxod_delay_ext0.Text = "7"
             f.CheckBox_vxod_gr2_ext0.Checked = True
             Sel(f, "Node_ext0_output_4")
             Assert.Same(f.TabPage_ext0_output, f.TabControl_config.SelectedTab)
+            Assert.False(f.CheckBox_in_active.Checked)
             f.ComboBox_out_function_ext0.SelectedIndex = 1
             f.CheckBox_invert_output_ext0.Checked = True
-            Assert.True(f.CheckBox_in_active.Checked)
-            Sel(f, "Node_input_4")
-            f.CheckBox_ext0_out_active.Checked = True
             Sel(f, "Node_ext0_input_3")
+            Assert.True(f.CheckBox_out_active.Checked)
             Assert.Equal("0", f.TextBox_vxod_delay_ext0.Text)
             Assert.False(f.CheckBox_vxod_gr2_ext0.Checked)
-            Sel(f, "Node_ext0_output_4")
-            Assert.Equal(1, f.ComboBox_out_function_ext0.SelectedIndex)
-            Assert.False(f.CheckBox_in_active.Checked)
             Sel(f, "Node_ext0_input_4")
             Assert.Equal("7", f.TextBox_vxod_delay_ext0.Text)
             Assert.True(f.CheckBox_vxod_gr2_ext0.Checked)
+            Sel(f, "Node_ext0_output_4")
+            Assert.Equal(1, f.ComboBox_out_function_ext0.SelectedIndex)
+            Assert.True(f.CheckBox_invert_output_ext0.Checked)
 
             Dim img = Image(f)
             Assert.Equal(7, img(K("EXT0_VXOD_DELAY_ADDRESS_START") + 3))
@@ -234,6 +239,7 @@ Public Class TreeTests
             Assert.Equal(1, img(K("EXT0_OUTPUT_MODE_ADDRESS_START") + 3))
             Assert.Equal(&H8, img(K("EXT0_OUTPUT_INVERT_ADDRESS_START")))
             Assert.Equal(&H8, img(K("EXT0_OUT_ACTIVE_ADDRESS_START")))
+            Assert.Equal(&H8, img(K("EXT0_IN_ACTIVE_ADDRESS_START")))
             Assert.Empty(FormHarness.Boxes)
         Finally
             f.ComboBox_device_type.SelectedIndex = 0
@@ -421,7 +427,7 @@ Public Class TreeTests
             f.CheckBox_radio_24h.Checked = True
             Sel(f, "Node_input_1")
             f.CheckBox_vxod_gr8.Checked = True
-            f.Button_default.PerformClick()
+            FormHarness.Press(f.Button_default)
             Assert.Same(f.TabPage_input, f.TabControl_config.SelectedTab)
             Assert.False(f.CheckBox_vxod_gr8.Checked)
             Assert.Equal(factory, DirectCast(FormHarness.GetField(f, "Config"), Byte()))
