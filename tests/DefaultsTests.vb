@@ -4,6 +4,8 @@ Public Class DefaultsTests
         Dim f = FormHarness.NewForm()
         Try
             Assert.Empty(FormHarness.Boxes)
+            ' the stand-ins (stubs/start.sh) are up: the cable's port is listed
+            Assert.Contains("/dev/ttyUSB9", f.ComboBox_port.Items.Cast(Of String)())
             FormHarness.CallPrivate(f, "refresh_config")
             Assert.Empty(FormHarness.Boxes)
             Assert.True(CBool(FormHarness.CallPrivate(f, "Check_config")))
@@ -24,7 +26,7 @@ Public Class DefaultsTests
     ' The model change resets everything again: edited controls, the protocol presets even when
     ' protocol 0 is already chosen, and every element gets arrays and strings of its own.
     <Fact>
-    Public Sub ModelChangeResetsEditsAndSharesNoArrays()
+    Public Sub ModelChangeResetsAndGreysTheModelsNodes()
         Dim f = FormHarness.NewForm()
         Try
             Dim vxod = DirectCast(FormHarness.GetField(f, "vxod_cfg"), dortara.Form_main.vxod_str())
@@ -33,8 +35,14 @@ Public Class DefaultsTests
             f.TextBox_Server1.Text = "x"
             f.CheckBox_gprs_on.Checked = True
             FormHarness.Boxes.Clear()
-            f.ComboBox_device_type.SelectedIndex = 3
+            f.ComboBox_device_type.SelectedIndex = 4
             Assert.Empty(FormHarness.Boxes)
+            ' the model's missing parts are greyed, and a grey node cannot be selected
+            For Each n In {3, 4, 5, 8, 10}
+                Assert.Equal(Color.Gray, f.TreeView_Config.Nodes(n).ForeColor)
+            Next
+            f.TreeView_Config.SelectedNode = f.TreeView_Config.Nodes(8)
+            Assert.NotSame(f.TreeView_Config.Nodes(8), f.TreeView_Config.SelectedNode)
             Assert.True(CBool(FormHarness.CallPrivate(f, "Check_config")))
             Assert.Equal("60", f.TextBox_Sirena_Len.Text)
             Assert.Equal("alarm-hub.example", f.TextBox_Server1.Text)
