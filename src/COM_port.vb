@@ -19,9 +19,10 @@ Public Class COM_port
             .Parity = Parity.None
             .DataBits = 8
             .StopBits = StopBits.One
+            ' RtsEnable is set before the handshake: with RequestToSend selected, setting it throws.
+            .RtsEnable = True
             .Handshake = Handshake.RequestToSend
             .DtrEnable = True
-            .RtsEnable = True
             .NewLine = vbCrLf
             ' This also sizes the array used by ReadPort.
             .ReadBufferSize = 1024 * 10
@@ -68,6 +69,10 @@ Public Class COM_port
             End While
         Catch ex As IO.IOException
             ' the port was closed between the check and the read: the thread ends
+        Catch ex As InvalidOperationException
+            ' the port was closed before BytesToRead or Read: the thread ends
+        Catch ex As TimeoutException
+            ' the port was closed while Read waited for data: the thread ends
         End Try
     End Sub
 
@@ -85,6 +90,8 @@ Public Class COM_port
     Public Sub Open()
         If (IsOpen = False) Then
             Port.Open()
+            ' a thread starts only once, so each Open gets a new one
+            ReadThread = New Thread(AddressOf ReadPort)
             ReadThread.Start()  ' init thread
         End If
     End Sub

@@ -514,10 +514,9 @@ Partial Public Class Form_main
                 TextBox_Port1.Text = "80"
             Else
                 ' Ports above 65535 are replaced by "80", so "70000" gives "80". "0" and leading
-                ' zeros such as "0080" stay as typed. A digit string too long for Integer makes
-                ' CInt throw; the catch below then shows the message and leaves the text
-                ' unchanged.
-                If CInt(str) > 65535 then
+                ' zeros such as "0080" stay as typed. CDbl also takes a digit string too long for
+                ' Integer, so that is replaced too.
+                If CDbl(str) > 65535 then
                     TextBox_Port1.Text = "80"
                 End If
             End If

@@ -36,7 +36,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_Sirena_Len.Text = "60"
-                ElseIf CInt(s) > 65535 Then
+                ElseIf CDbl(s) > 65535 Then
                     TextBox_Sirena_Len.Text = "60"
                 End If
             Else
@@ -84,7 +84,7 @@ Partial Public Class Form_main
                         TextBox_filtr_len.Text = "10"
                     End If
 
-                ElseIf CInt(s) > 65535 Then
+                ElseIf CDbl(s) > 65535 Then
                     If (sensor = devision) Then
                         TextBox_filtr_len.Text = "1000"
                     Else
@@ -134,7 +134,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_filtr_AKB_len.Text = "6000"
-                ElseIf CInt(s) > 65535 Then
+                ElseIf CDbl(s) > 65535 Then
                     TextBox_filtr_AKB_len.Text = "6000"
                 End If
             Else
@@ -172,7 +172,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_vxod_timeout.Text = "30"
-                ElseIf CInt(s) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(s) > IN_7_8_GROUP_W Then
                     TextBox_vxod_timeout.Text = "30"
                 End If
             Else
@@ -210,7 +210,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_radio_timeout.Text = "30"
-                ElseIf CInt(s) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(s) > IN_7_8_GROUP_W Then
                     TextBox_radio_timeout.Text = "30"
                 End If
             Else
@@ -260,7 +260,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_output_len.Text = "0"
-                ElseIf CInt(s) > 65535 Then
+                ElseIf CDbl(s) > 65535 Then
                     TextBox_output_len.Text = "0"
                 End If
             Else
@@ -420,7 +420,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_balance_level.Text = "0"
-                ElseIf CInt(s) > 65535 Then
+                ElseIf CDbl(s) > 65535 Then
                     TextBox_balance_level.Text = "0"
                 End If
             Else

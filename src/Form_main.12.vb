@@ -44,10 +44,9 @@ Partial Public Class Form_main
                 If data_str = "" Then
                     TextBox_jumming_beep.Text = "0"
                 Else
-                    ' A value over the limit is reset to "0", not clamped to the limit. A digit
-                    ' string too long for Integer makes CInt throw, which lands in the Catch and
-                    ' leaves the typed text in the box.
-                    If CInt(data_str) > IN_7_8_GROUP_W Then
+                    ' A value over the limit is reset to "0", not clamped to the limit. CDbl also
+                    ' takes a digit string too long for Integer, so that is reset too.
+                    If CDbl(data_str) > IN_7_8_GROUP_W Then
                         TextBox_jumming_beep.Text = "0"
                     End If
                 End If
@@ -94,7 +93,7 @@ Partial Public Class Form_main
                 If data_str = "" Then
                     TextBox_external_bbp.Text = "0"
                 Else
-                    If CInt(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > IN_7_8_GROUP_W Then
                         TextBox_external_bbp.Text = "0"
                     End If
                 End If
@@ -228,7 +227,7 @@ Partial Public Class Form_main
                 If data_str = "" Or data_str = "0" Then
                     TextBox_radio_hyst.Text = "2"
                 Else
-                    If CInt(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > IN_7_8_GROUP_W Then
                         TextBox_radio_hyst.Text = "2"
                     End If
                 End If
@@ -240,8 +239,7 @@ Partial Public Class Form_main
 
             ' Reads the box rather than data_str, so the stored value is whatever remains after
             ' the re-entered handler's corrections. For example, typing "7x" stores 7 and typing
-            ' "x" stores 2. If CInt above threw on an overlong number, this line is skipped and
-            ' hyst keeps its earlier value.
+            ' "x" stores 2.
             radio_cfg(sensor - 1).hyst = CInt(TextBox_radio_hyst.Text)
 
         Catch ex As Exception
@@ -281,7 +279,7 @@ Partial Public Class Form_main
                 If data_str = "" Or data_str = "0" Then
                     TextBox_termo_hyst.Text = "2"
                 Else
-                    If CInt(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > IN_7_8_GROUP_W Then
                         TextBox_termo_hyst.Text = "2"
                     End If
                 End If

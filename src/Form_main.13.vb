@@ -28,9 +28,9 @@ Partial Public Class Form_main
                 If text_need = "" Then
                     TextBox_Port2.Text = ""
                 Else
-                    ' Only digits reach CInt. A value such as "99999999999" is beyond Integer and
-                    ' throws, and the Catch shows the message with the text left as is.
-                    If CInt(text_need) > 65535 Then
+                    ' Only digits reach CDbl, which also takes a value beyond Integer such as
+                    ' "99999999999", so that is cleared too.
+                    If CDbl(text_need) > 65535 Then
                         TextBox_Port2.Text = ""
                     End If
                 End If
@@ -480,6 +480,7 @@ Partial Public Class Form_main
 
             wr.Credentials = New System.Net.NetworkCredential(ftpusername, ftppassword)
             Dim wresp As System.Net.FtpWebResponse = wr.GetResponse
+            wresp.Close()
         Catch ex As Exception
             Exit Sub
         End Try

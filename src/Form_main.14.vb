@@ -61,13 +61,14 @@ Partial Public Class Form_main
         Dim ReadData() As Byte
         request.Credentials = New NetworkCredential(ftpusername, ftppassword)
         ' DownloadData sits outside the Try, so a server or network error reaches the caller's
-        ' Catch. Only errors while writing the local file are swallowed below.
+        ' Catch. Errors while writing the local file are shown below.
         ReadData = request.DownloadData(ftpuri)
         Try
-            Dim fsHhh As FileStream = File.Create(downloadpath)
-            fsHhh.Write(ReadData, 0, ReadData.Length)
-            fsHhh.Close()
+            Using fsHhh As FileStream = File.Create(downloadpath)
+                fsHhh.Write(ReadData, 0, ReadData.Length)
+            End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
             Exit Sub
         End Try
         FTP_done = True
@@ -307,7 +308,7 @@ Partial Public Class Form_main
         Try
             Dim str_path As String = Label_path.Text + "\" + file_name
             ' FTPDownloadFile sets FTP_done only after the file is written locally. A local
-            ' write failure returns silently, and this check is the only sign of it.
+            ' write failure shows its message there and leaves FTP_done False.
             FTP_done = False
             Call FTPDownloadFile(str_path, FTP_URI + file_name, FTP_USERNAME, FTP_PASSWORD)
 
@@ -656,6 +657,9 @@ Partial Public Class Form_main
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Configurator_MIDALIO", "tcp_server", TextBox_tcp_server.Text)
 
             If Not connected Then
+                ' The connection is made first, so a server that can't be reached leaves the state
+                ' as it was and only the message of the Catch below shows.
+                Dim TCP_Client As New TcpClient(online_server, online_server_port)
 
                 Try
                     Dim dt As DateTime = DateTime.Now
@@ -687,7 +691,6 @@ Partial Public Class Form_main
                 Label_current_data.Visible = True
                 Label_current_data.Text = ""
 
-                Dim TCP_Client As New TcpClient(online_server, online_server_port)
                 connClient = New ConnectedClient(TCP_Client, Me, True)
                 AddHandler connClient.dataReceived, AddressOf messageReceived
                 clients.Add(connClient)

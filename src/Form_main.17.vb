@@ -73,6 +73,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -98,6 +99,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -120,6 +122,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -142,6 +145,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -163,6 +167,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -185,6 +190,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -207,6 +213,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -229,6 +236,7 @@ Partial Public Class Form_main
             End If
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Exit Sub
     End Sub
@@ -329,10 +337,7 @@ Partial Public Class Form_main
                 Else
                     search = "выкл"
                     find = InStr(cell.Value, search)
-                    ' Any cell text other than "ВКЛ" sends the same 9 command as "выкл".
                     If find > 0 Then
-                        connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (CInt(cell.ColumnIndex) + 5) & "#" & CInt(CInt(cell.RowIndex) + 1) & "9;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
-                    Else
                         connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (CInt(cell.ColumnIndex) + 5) & "#" & CInt(CInt(cell.RowIndex) + 1) & "9;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
                     End If
                 End If

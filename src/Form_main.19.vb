@@ -169,10 +169,8 @@ Partial Public Class Form_main
                     TextBox_output_len_ext0.Text = "0"
                 Else
                     ' The pulse length must fit in 16 bits, so anything above 65535 (&HFFFF)
-                    ' resets to "0" and "70000" stores 0. A digit run too long for Integer makes
-                    ' CInt throw; the Catch shows the message and pulse_len keeps its previous
-                    ' value.
-                    If CInt(data_in) > &HFFFF Then TextBox_output_len_ext0.Text = "0"
+                    ' resets to "0" and "70000" stores 0, as does a digit run too long for Integer.
+                    If CDbl(data_in) > &HFFFF Then TextBox_output_len_ext0.Text = "0"
                 End If
             Else
                 If data_in = "" Then TextBox_output_len_ext0.Text = "0"

@@ -154,7 +154,7 @@ Partial Public Class Form_main
                 Next i
                 If text = "" Then
                     TextBox_vxod_delay_ext0.Text = "0"
-                ElseIf CInt(text) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(text) > IN_7_8_GROUP_W Then
                     TextBox_vxod_delay_ext0.Text = "0"
                 End If
             ElseIf text = "" Then
@@ -192,7 +192,7 @@ Partial Public Class Form_main
                 Next i
                 If text = "" Then
                     TextBox_filtr_len_ext0.Text = "10"
-                ElseIf CInt(text) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(text) > IN_7_8_GROUP_W Then
                     TextBox_filtr_len_ext0.Text = "10"
                 End If
             ElseIf text = "" Then
@@ -228,7 +228,7 @@ Partial Public Class Form_main
                 Next i
                 If text = "" Then
                     TextBox_vxod_timeout_ext0.Text = "30"
-                ElseIf CInt(text) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(text) > IN_7_8_GROUP_W Then
                     TextBox_vxod_timeout_ext0.Text = "30"
                 End If
             ElseIf text = "" Then
@@ -269,7 +269,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -293,7 +293,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -316,7 +316,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -339,7 +339,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -362,7 +362,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -385,7 +385,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -408,7 +408,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -431,7 +431,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ComboBox_socket_timetable_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox_socket_timetable.SelectedIndexChanged
@@ -469,7 +469,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

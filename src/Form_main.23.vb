@@ -267,7 +267,7 @@ Partial Public Class Form_main
                 Exit For
             End If
         Next
-        If s = "" OrElse CInt(s) > max Then s = bad_value
+        If s = "" OrElse CDbl(s) > max Then s = bad_value
         If s <> box.Text Then box.Text = s
         Return CInt(s)
     End Function

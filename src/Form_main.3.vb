@@ -248,6 +248,7 @@ Partial Public Class Form_main
         e.Graphics.DrawEllipse(pen_for_draw, STATE_LEFT_POS, ypos, DIOD_POS_W, DIOD_POS_W) 'прорисовка кружка
         brush_for_write = New SolidBrush(Label_220_state.BackColor)
         e.Graphics.FillEllipse(brush_for_write, STATE_LEFT_POS + 2, ypos + 2, DIOD_POS_W - 4, DIOD_POS_W - 4) 'зачернение кружка
+        pen_for_draw.Dispose()
 
     End Sub
     '-----------------------ТЕСТ СВЯЗИ ПО RS232-----------------------
@@ -261,11 +262,12 @@ Partial Public Class Form_main
             ' Only RESULT_Disconnect_Lost ends the check. Any other result from CheckData leaves
             ' the timer running for the next tick.
             If com_ans = RESULT_Disconnect_Lost Then
-                x = MsgBox("Связь потеряна!", 0, "Ошибка чтения")
-                ' After the message the port box turns NEGATIV_COLOR and the timer is disabled. No
-                ' further checks run until the timer is enabled again.
-                ComboBox_port.BackColor = NEGATIV_COLOR
+                ' The timer is disabled before the message, so no tick runs while it is shown, and
+                ' the port box turns NEGATIV_COLOR. No further checks run until the timer is
+                ' enabled again.
                 Timer_check_data.Enabled = False 'отключаем таймер
+                x = MsgBox("Связь потеряна!", 0, "Ошибка чтения")
+                ComboBox_port.BackColor = NEGATIV_COLOR
             End If
         End If
 

@@ -288,7 +288,7 @@ Partial Public Class Form_main
                         RichTextBox1.Text = Mid(RichTextBox1.Text, 3800)
                         ' A timestamp line is added only after a trim, and only when the chunk
                         ' ends with CR LF (13, 10), so it lands on a line boundary.
-                        If RXBuffer(len - 2) = 13 And RXBuffer(len - 1) = 10 Then
+                        If len >= 2 AndAlso RXBuffer(len - 2) = 13 AndAlso RXBuffer(len - 1) = 10 Then
                             Dim rx_time As DateTime = DateTime.Now
                             Dim s As String = vbCrLf & "Configurator_date: " & rx_time & END_OF_LINE
                             Dim data(s.Length) As Byte

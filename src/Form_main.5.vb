@@ -78,7 +78,7 @@ Partial Public Class Form_main
             SaveFileDialog1.InitialDirectory = Label_path.Text
 
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                Using writer As System.IO.FileStream = New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.OpenOrCreate)
+                Using writer As System.IO.FileStream = New System.IO.FileStream(SaveFileDialog1.FileName, System.IO.FileMode.Create)
                     writer.Write(Config, 0, Config.Length)
                 End Using
             End If
@@ -136,6 +136,8 @@ Partial Public Class Form_main
             End If
 
         Catch ex As Exception
+            Button_upload.Enabled = True
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -162,6 +164,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
+            Button_download.Enabled = True
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -379,16 +379,13 @@ Partial Public Class Form_main
             ' shows as medium and 9 as low.
             ToolTip1.SetToolTip(Label_GSM_level, "Уровень GSM-сигнала в RSSI единицах: выше 17 - ВЫСОКИЙ уровень, от 10 до 17 - СРЕДНИЙ, ниже 10 - НИЗКИЙ")
             ' One text is shared by all eight remote-monitoring controls, including Button_server
-            ' and Label_code.
+            ' and Label_code_.
             str_loc = "Введите IMEI, секретный код управления прибора, тср-сервер (tcp.example - это тср-сервер ОКО) и нажмиту кнопку Соединиться для удаленного мониторинга текущего состояния прибора. Используется интернет, прибор предварительно должен быть настроен на этот ТСР-сервер (по умолчанию тср-сервер tcp.example)."
             ToolTip1.SetToolTip(TextBox_imei, str_loc)
             ToolTip1.SetToolTip(Label_imei, str_loc)
             ToolTip1.SetToolTip(TextBox_code_, str_loc)
             ToolTip1.SetToolTip(TextBox_tcp_server, str_loc)
-            ' Label_code already received the administrator-code text further up. SetToolTip
-            ' replaces a control's text, so this later call is the one that shows. Moving or
-            ' deleting either call changes what Label_code displays.
-            ToolTip1.SetToolTip(Label_code, str_loc)
+            ToolTip1.SetToolTip(Label_code_, str_loc)
             ToolTip1.SetToolTip(Label_tcp_server, str_loc)
             ToolTip1.SetToolTip(Button_server, str_loc)
             ToolTip1.SetToolTip(Label_connection, str_loc)

@@ -2018,11 +2018,11 @@ Partial Public Class Form_main
         Catch ex As Exception
             ' Any exception in the method lands here, for example CInt on an empty or non-numeric
             ' text box, or a sensor code with a character that is not a hex digit. Every statement
-            ' after the failing one is skipped. The image is left half built, and Config(8192)
-            ' still holds the fill value from the second loop, not the XOR. Defaults already
-            ' written back to text boxes and codes already cleared in the sensor data stay
-            ' changed.
-            MsgBox(ex.Message)
+            ' after the failing one is skipped and the image is left half built, so the error goes
+            ' on to the caller, whose Catch shows it and which then does not use the image.
+            ' Defaults already written back to text boxes and codes already cleared in the sensor
+            ' data stay changed.
+            Throw
         End Try
     End Sub
 

@@ -17,7 +17,7 @@ Partial Public Class Form_main
                 End If
             Next
             If s <> "" And s <> "-" And s <> "+" Then
-                If CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3 Then s = CStr(T_MIN)
+                If Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55 Then s = CStr(T_MIN)
             End If
             If s <> TextBox_radio_Tmin.Text Then TextBox_radio_Tmin.Text = s
 
@@ -66,11 +66,10 @@ Partial Public Class Form_main
                 ' Если получили пустую строку то оставляем её
                 If (s = "-" Or s = "+" Or s = "") Then
                 Else
-                    ' VB Or does not short-circuit, so CInt runs even when Len(s) > 3. A digit run
-                    ' beyond Integer range throws OverflowException and ends in the Catch without
-                    ' storing. The length cap rejects "0125" although its value is in range; "-55"
-                    ' and "125" are the 3-character extremes.
-                    If (CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3) Then
+                    ' OrElse skips CInt when Len(s) > 3, so a digit run beyond Integer range is
+                    ' reset like any other. The length cap rejects "0125" although its value is in
+                    ' range; "-55" and "125" are the 3-character extremes.
+                    If (Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55) Then
                         TextBox_radio_Tmax.Text = T_MAX
                     End If
                 End If
@@ -121,7 +120,7 @@ Partial Public Class Form_main
                 ' Если получили пустую строку то оставляем её
                 If (s = "-" Or s = "+" Or s = "") Then
                 Else
-                    If (CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3) Then
+                    If (Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55) Then
                         TextBox_radio_Tn.Text = "99"
                     End If
                 End If
@@ -301,7 +300,7 @@ Partial Public Class Form_main
                 ' Если получили пустую строку то оставляем её
                 If (s = "-" Or s = "+" Or s = "") Then
                 Else
-                    If (CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3) Then
+                    If (Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55) Then
                         TextBox_termo_Tmin.Text = 5
                     End If
                 End If
@@ -345,7 +344,7 @@ Partial Public Class Form_main
                 ' Если получили пустую строку то оставляем её
                 If (s = "-" Or s = "+" Or s = "") Then
                 Else
-                    If (CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3) Then
+                    If (Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55) Then
                         TextBox_termo_Tmax.Text = T_MAX
                     End If
                 End If
@@ -393,7 +392,7 @@ Partial Public Class Form_main
                 ' Если получили пустую строку то оставляем её
                 If (s = "-" Or s = "+" Or s = "") Then
                 Else
-                    If (CInt(s) > 125 Or CInt(s) < -55 Or Len(s) > 3) Then
+                    If (Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55) Then
                         TextBox_termo_Tn.Text = "99"
                     End If
                 End If

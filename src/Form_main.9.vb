@@ -169,9 +169,8 @@ Partial Public Class Form_main
                 If x = "" Then
                     TextBox_gprs_period.Text = "0"
                 Else
-                    ' CInt throws on digit strings above 2147483647. The catch then shows the
-                    ' message and the text stays as typed.
-                    If CInt(x) > 65535 Then
+                    ' CDbl also takes digit strings above 2147483647, so those are reset too.
+                    If CDbl(x) > 65535 Then
                         TextBox_gprs_period.Text = "0"
                     Else
                     End If

@@ -35,6 +35,14 @@ Public Class GprsTests
             FormHarness.Pump(1000)
             Assert.StartsWith("0 соединений", f.Label_connection.Text)
             Assert.Empty(FormHarness.Boxes)
+
+            ' a server that can't be reached leaves the form disconnected
+            f.TextBox_tcp_server.Text = "127.0.0.2"
+            FormHarness.Press(f.Button_server)
+            Assert.Single(FormHarness.Boxes)
+            Assert.False(CBool(FormHarness.GetField(f, "connected")))
+            Assert.Equal("Соединиться", f.Button_server.Text)
+            Assert.True(f.TextBox_imei.Enabled)
         Finally
             Disconnect(f)
         End Try
@@ -78,6 +86,17 @@ Public Class GprsTests
             Assert.True(FormHarness.WaitFor(Function() f.Label_connection.Text.StartsWith("1 соединений"), 3000))
             ' the new connection serves the clicks
             ClickAndFollow(Sub() FormHarness.ClickOn(f.Label_ohrana_state), Function() f.Label_ohrana_state.Text)
+
+            ' a read or write over a lost link is reported, and its button can be pressed again
+            For Each b In {f.Button_upload, f.Button_download}
+                Dim c = FormHarness.GetField(f, "connClient")
+                CType(c, dortara.ConnectedClient).CloseSocket()
+                FormHarness.Boxes.Clear()
+                FormHarness.Press(b)
+                Assert.Single(FormHarness.Boxes)
+                Assert.True(b.Enabled)
+                Assert.True(FormHarness.WaitFor(Function() FormHarness.GetField(f, "connClient") IsNot c, 5000))
+            Next
         Finally
             Disconnect(f)
         End Try

@@ -79,12 +79,50 @@ Public Class SerialTests
             FormHarness.Press(f.Button_start)
             Assert.True(FormHarness.WaitFor(Function() f.Label_220_state.Text <> "", 8000))
             Assert.Contains("{", f.RichTextBox1.Text)
+            Dim shown = f.RichTextBox1.Text.Substring(0, 20)
+            ' a one-byte chunk that fills the window is cut like any other
+            f.RichTextBox1.Text = New String("x"c, 4001)
+            FormHarness.CallPrivate(f, "ReadData", New Byte() {65}, 1)
+            Assert.Equal(f.RichTextBox1.Text.Length, f.RichTextBox1.SelectionStart)
             FormHarness.Press(f.Button_stop)
             Dim log = IO.File.ReadAllText(CStr(FormHarness.GetField(f, "File_Name_log")))
-            Assert.Contains(f.RichTextBox1.Text.Substring(0, 20), log)
+            Assert.Contains(shown, log)
             Assert.Empty(FormHarness.Boxes)
         Finally
             ClosePort(f)
+        End Try
+    End Sub
+
+    ' the port opens again after a close, and a close while data arrives ends its read thread quietly
+    <Fact>
+    Public Sub ThePortReopensAndClosesWhileDataArrives()
+        Dim end1 = IO.Path.Combine(IO.Path.GetTempPath(), "dortara_flood")
+        Dim socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & end1 & " pty,raw,echo=0,link=" & end1 & "_other") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim other As IO.FileStream = Nothing
+        Try
+            Assert.True(FormHarness.WaitFor(Function() IO.File.Exists(end1 & "_other"), 3000))
+            Dim got As Integer
+            Dim p As New dortara.COM_port(end1)
+            AddHandler p.DataReceived, Sub(data, len) Threading.Interlocked.Add(got, len)
+            other = New IO.FileStream(end1 & "_other", IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite, 1)
+            Dim writer As New Threading.Thread(Sub()
+                                                   Try
+                                                       Do
+                                                           other.Write(New Byte(63) {}, 0, 64)
+                                                       Loop
+                                                   Catch ex As Exception
+                                                   End Try
+                                               End Sub) With {.IsBackground = True}
+            writer.Start()
+            For i = 1 To 300
+                p.Open()
+                Threading.Thread.Sleep(2)
+                p.Close()
+            Next
+            Assert.True(got > 0)
+        Finally
+            socat.Kill()
+            If other IsNot Nothing Then other.Dispose()
         End Try
     End Sub
 

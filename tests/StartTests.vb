@@ -16,6 +16,13 @@ Public Class StartTests
             Next
             Assert.Equal(x, image(8192))
             Assert.Equal(DirectCast(FormHarness.GetField(f, "Config"), Byte()), image)
+
+            ' an image that can't be built is shown as an error and not saved
+            IO.File.Delete(name)
+            DirectCast(FormHarness.GetField(f, "termo_cfg"), dortara.Form_main.termo_str())(0).code = "28FF00000000000G"
+            FormHarness.Press(f.Button_save_file)
+            Assert.Single(FormHarness.Boxes)
+            Assert.False(IO.File.Exists(name))
         Finally
             FormHarness.DialogFileName = Nothing
             f.Close()
