@@ -1284,14 +1284,14 @@ Partial Public Class Form_main
         'ComboBox_port
         '
         Me.ComboBox_port.FormattingEnabled = True
-        Me.ComboBox_port.Location = New System.Drawing.Point(RADIO_1_2_GROUP_W, 6)
+        Me.ComboBox_port.Location = New System.Drawing.Point(182, 6)
         Me.ComboBox_port.Name = "ComboBox_port"
-        Me.ComboBox_port.Size = New System.Drawing.Size(OWNER8_PHONE_W4, 21)
+        Me.ComboBox_port.Size = New System.Drawing.Size(60, 21)
         Me.ComboBox_port.TabIndex = 0
         '
         'Button_open_port
         '
-        Me.Button_open_port.Location = New System.Drawing.Point(RADIO_9_10_PARAMETER_W, 3)
+        Me.Button_open_port.Location = New System.Drawing.Point(248, 3)
         Me.Button_open_port.Name = "Button_open_port"
         Me.Button_open_port.Size = New System.Drawing.Size(93, 25)
         Me.Button_open_port.TabIndex = 1
@@ -1304,7 +1304,7 @@ Partial Public Class Form_main
         Me.TabControl_main.Controls.Add(Me.TabPage2)
         Me.TabControl_main.Controls.Add(Me.TabPage3)
         Me.TabControl_main.Controls.Add(Me.TabPage4)
-        Me.TabControl_main.Location = New System.Drawing.Point(3, OWNER8_PHONE_W1)
+        Me.TabControl_main.Location = New System.Drawing.Point(3, 57)
         Me.TabControl_main.Name = "TabControl_main"
         Me.TabControl_main.SelectedIndex = 0
         Me.TabControl_main.Size = New System.Drawing.Size(881, 580)
@@ -1349,7 +1349,7 @@ Partial Public Class Form_main
         '
         Me.Button_open_file.Location = New System.Drawing.Point(494, 6)
         Me.Button_open_file.Name = "Button_open_file"
-        Me.Button_open_file.Size = New System.Drawing.Size(DS1820_1_W2, 26)
+        Me.Button_open_file.Size = New System.Drawing.Size(101, 26)
         Me.Button_open_file.TabIndex = 4
         Me.Button_open_file.Text = "Открыть файл"
         Me.Button_open_file.UseVisualStyleBackColor = True
@@ -1359,7 +1359,7 @@ Partial Public Class Form_main
         Me.Button_download.Enabled = False
         Me.Button_download.Location = New System.Drawing.Point(128, 6)
         Me.Button_download.Name = "Button_download"
-        Me.Button_download.Size = New System.Drawing.Size(IBUTTON_1_W2, 26)
+        Me.Button_download.Size = New System.Drawing.Size(133, 26)
         Me.Button_download.TabIndex = 3
         Me.Button_download.Text = "Записать настройки"
         Me.Button_download.UseVisualStyleBackColor = True
@@ -1376,7 +1376,7 @@ Partial Public Class Form_main
         '
         'TreeView_Config
         '
-        Me.TreeView_Config.Location = New System.Drawing.Point(0, EXT_POWER_ON_EVENT)
+        Me.TreeView_Config.Location = New System.Drawing.Point(0, 34)
         Me.TreeView_Config.Name = "TreeView_Config"
         TreeNode1.Name = "Node_owner_1"
         TreeNode1.Text = "1"

@@ -6,23 +6,23 @@ Partial Class Form_main
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart5()
-        Me.Label_midalio_kb_code.Location = New System.Drawing.Point(41, PIN_CODE_W1)
+        Me.Label_midalio_kb_code.Location = New System.Drawing.Point(41, 65)
         Me.Label_midalio_kb_code.Name = "Label_midalio_kb_code"
         Me.Label_midalio_kb_code.Size = New System.Drawing.Size(346, 13)
-        Me.Label_midalio_kb_code.TabIndex = DS1820_8_W2
+        Me.Label_midalio_kb_code.TabIndex = 129
         Me.Label_midalio_kb_code.Text = "Секретный код только для постановки/снятия охраны ( 4 цифры ):"
         '
         'TextBox_midalio_kb_code
         '
-        Me.TextBox_midalio_kb_code.Location = New System.Drawing.Point(436, PIN_CODE_W1)
+        Me.TextBox_midalio_kb_code.Location = New System.Drawing.Point(436, 65)
         Me.TextBox_midalio_kb_code.Name = "TextBox_midalio_kb_code"
-        Me.TextBox_midalio_kb_code.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_midalio_kb_code.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_midalio_kb_code.TabIndex = 128
         '
         'CheckBox_block_arm
         '
         Me.CheckBox_block_arm.AutoSize = True
-        Me.CheckBox_block_arm.Location = New System.Drawing.Point(TAMPER_ALARM_EVENT, 395)
+        Me.CheckBox_block_arm.Location = New System.Drawing.Point(37, 395)
         Me.CheckBox_block_arm.Name = "CheckBox_block_arm"
         Me.CheckBox_block_arm.Size = New System.Drawing.Size(328, 17)
         Me.CheckBox_block_arm.TabIndex = 127
@@ -32,7 +32,7 @@ Partial Class Form_main
         'CheckBox_arm_wireless_control
         '
         Me.CheckBox_arm_wireless_control.AutoSize = True
-        Me.CheckBox_arm_wireless_control.Location = New System.Drawing.Point(TAMPER_ALARM_EVENT, 372)
+        Me.CheckBox_arm_wireless_control.Location = New System.Drawing.Point(37, 372)
         Me.CheckBox_arm_wireless_control.Name = "CheckBox_arm_wireless_control"
         Me.CheckBox_arm_wireless_control.Size = New System.Drawing.Size(403, 17)
         Me.CheckBox_arm_wireless_control.TabIndex = 126
@@ -43,13 +43,13 @@ Partial Class Form_main
         '
         Me.TextBox_force_code.Location = New System.Drawing.Point(436, 39)
         Me.TextBox_force_code.Name = "TextBox_force_code"
-        Me.TextBox_force_code.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_force_code.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_force_code.TabIndex = 125
         '
         'Label_force_code
         '
         Me.Label_force_code.AutoSize = True
-        Me.Label_force_code.Location = New System.Drawing.Point(T_MAX, TERMO_DS1820_1_EVENT)
+        Me.Label_force_code.Location = New System.Drawing.Point(40, 42)
         Me.Label_force_code.Name = "Label_force_code"
         Me.Label_force_code.Size = New System.Drawing.Size(383, 13)
         Me.Label_force_code.TabIndex = 124
@@ -58,35 +58,35 @@ Partial Class Form_main
         'Label_balance_ussd
         '
         Me.Label_balance_ussd.AutoSize = True
-        Me.Label_balance_ussd.Location = New System.Drawing.Point(RADIO_1_2_T_NAGREV_W, 470)
+        Me.Label_balance_ussd.Location = New System.Drawing.Point(228, 470)
         Me.Label_balance_ussd.Name = "Label_balance_ussd"
-        Me.Label_balance_ussd.Size = New System.Drawing.Size(IBUTTON_1_W3, 13)
-        Me.Label_balance_ussd.TabIndex = DS1820_1_W4
+        Me.Label_balance_ussd.Size = New System.Drawing.Size(134, 13)
+        Me.Label_balance_ussd.TabIndex = 103
         Me.Label_balance_ussd.Text = "USSD-запрос на Баланс:"
         '
         'Label_balance_level
         '
         Me.Label_balance_level.AutoSize = True
-        Me.Label_balance_level.Location = New System.Drawing.Point(EXT_POWER_OFF_EVENT, 470)
+        Me.Label_balance_level.Location = New System.Drawing.Point(35, 470)
         Me.Label_balance_level.Name = "Label_balance_level"
-        Me.Label_balance_level.Size = New System.Drawing.Size(OWNER_3_4_GROUP_W, 13)
-        Me.Label_balance_level.TabIndex = DS1820_1_W3
+        Me.Label_balance_level.Size = New System.Drawing.Size(86, 13)
+        Me.Label_balance_level.TabIndex = 102
         Me.Label_balance_level.Text = "Порог баланса:"
         '
         'CheckBox_dtmf_not_owner_denied
         '
         Me.CheckBox_dtmf_not_owner_denied.AutoSize = True
-        Me.CheckBox_dtmf_not_owner_denied.Location = New System.Drawing.Point(TAMPER_ALARM_EVENT, 326)
+        Me.CheckBox_dtmf_not_owner_denied.Location = New System.Drawing.Point(37, 326)
         Me.CheckBox_dtmf_not_owner_denied.Name = "CheckBox_dtmf_not_owner_denied"
         Me.CheckBox_dtmf_not_owner_denied.Size = New System.Drawing.Size(269, 17)
-        Me.CheckBox_dtmf_not_owner_denied.TabIndex = DS1820_1_W2
+        Me.CheckBox_dtmf_not_owner_denied.TabIndex = 101
         Me.CheckBox_dtmf_not_owner_denied.Text = "запрет на DTMF-управление с ""чужого"" номера"
         Me.CheckBox_dtmf_not_owner_denied.UseVisualStyleBackColor = True
         '
         'CheckBox_sms_not_owner_denied
         '
         Me.CheckBox_sms_not_owner_denied.AutoSize = True
-        Me.CheckBox_sms_not_owner_denied.Location = New System.Drawing.Point(TAMPER_ALARM_EVENT, 303)
+        Me.CheckBox_sms_not_owner_denied.Location = New System.Drawing.Point(37, 303)
         Me.CheckBox_sms_not_owner_denied.Name = "CheckBox_sms_not_owner_denied"
         Me.CheckBox_sms_not_owner_denied.Size = New System.Drawing.Size(262, 17)
         Me.CheckBox_sms_not_owner_denied.TabIndex = 100
@@ -97,14 +97,14 @@ Partial Class Form_main
         '
         Me.TextBox_balance_ussd.Location = New System.Drawing.Point(368, 467)
         Me.TextBox_balance_ussd.Name = "TextBox_balance_ussd"
-        Me.TextBox_balance_ussd.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
-        Me.TextBox_balance_ussd.TabIndex = DS1820_8_MIN_MAX_W
+        Me.TextBox_balance_ussd.Size = New System.Drawing.Size(66, 20)
+        Me.TextBox_balance_ussd.TabIndex = 99
         '
         'TextBox_balance_level
         '
         Me.TextBox_balance_level.Location = New System.Drawing.Point(127, 467)
         Me.TextBox_balance_level.Name = "TextBox_balance_level"
-        Me.TextBox_balance_level.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_balance_level.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_balance_level.TabIndex = 98
         '
         'CheckBox_armed_gr8
@@ -113,7 +113,7 @@ Partial Class Form_main
         Me.CheckBox_armed_gr8.Location = New System.Drawing.Point(492, 444)
         Me.CheckBox_armed_gr8.Name = "CheckBox_armed_gr8"
         Me.CheckBox_armed_gr8.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_armed_gr8.TabIndex = DS1820_LOOP
+        Me.CheckBox_armed_gr8.TabIndex = 90
         Me.CheckBox_armed_gr8.Text = "8"
         Me.CheckBox_armed_gr8.UseVisualStyleBackColor = True
         '
@@ -123,7 +123,7 @@ Partial Class Form_main
         Me.CheckBox_armed_gr7.Location = New System.Drawing.Point(454, 444)
         Me.CheckBox_armed_gr7.Name = "CheckBox_armed_gr7"
         Me.CheckBox_armed_gr7.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_armed_gr7.TabIndex = OWNER_7_8_GROUP_W
+        Me.CheckBox_armed_gr7.TabIndex = 88
         Me.CheckBox_armed_gr7.Text = "7"
         Me.CheckBox_armed_gr7.UseVisualStyleBackColor = True
         '
@@ -133,7 +133,7 @@ Partial Class Form_main
         Me.CheckBox_armed_gr6.Location = New System.Drawing.Point(416, 444)
         Me.CheckBox_armed_gr6.Name = "CheckBox_armed_gr6"
         Me.CheckBox_armed_gr6.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_armed_gr6.TabIndex = OWNER_3_4_GROUP_W
+        Me.CheckBox_armed_gr6.TabIndex = 86
         Me.CheckBox_armed_gr6.Text = "6"
         Me.CheckBox_armed_gr6.UseVisualStyleBackColor = True
         '
@@ -143,7 +143,7 @@ Partial Class Form_main
         Me.CheckBox_armed_gr5.Location = New System.Drawing.Point(378, 444)
         Me.CheckBox_armed_gr5.Name = "CheckBox_armed_gr5"
         Me.CheckBox_armed_gr5.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_armed_gr5.TabIndex = RADIO_16_MIN_MAX_W
+        Me.CheckBox_armed_gr5.TabIndex = 84
         Me.CheckBox_armed_gr5.Text = "5"
         Me.CheckBox_armed_gr5.UseVisualStyleBackColor = True
         '
@@ -180,7 +180,7 @@ Partial Class Form_main
         'CheckBox_armed_gr1
         '
         Me.CheckBox_armed_gr1.AutoSize = True
-        Me.CheckBox_armed_gr1.Location = New System.Drawing.Point(DS1820_5_6_T_NAGREV_W, 444)
+        Me.CheckBox_armed_gr1.Location = New System.Drawing.Point(226, 444)
         Me.CheckBox_armed_gr1.Name = "CheckBox_armed_gr1"
         Me.CheckBox_armed_gr1.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_armed_gr1.TabIndex = 76
@@ -190,16 +190,16 @@ Partial Class Form_main
         'Label_armed_gr
         '
         Me.Label_armed_gr.AutoSize = True
-        Me.Label_armed_gr.Location = New System.Drawing.Point(MAIN_POWER_LOW_EVENT, 444)
+        Me.Label_armed_gr.Location = New System.Drawing.Point(36, 444)
         Me.Label_armed_gr.Name = "Label_armed_gr"
-        Me.Label_armed_gr.Size = New System.Drawing.Size(RADIO_3_4_GROUP_W, 13)
+        Me.Label_armed_gr.Size = New System.Drawing.Size(183, 13)
         Me.Label_armed_gr.TabIndex = 75
         Me.Label_armed_gr.Text = "Текущее состояние охраны Групп:"
         '
         'CheckBox_clear_buffer
         '
         Me.CheckBox_clear_buffer.AutoSize = True
-        Me.CheckBox_clear_buffer.Location = New System.Drawing.Point(TAMPER_ALARM_EVENT, 417)
+        Me.CheckBox_clear_buffer.Location = New System.Drawing.Point(37, 417)
         Me.CheckBox_clear_buffer.Name = "CheckBox_clear_buffer"
         Me.CheckBox_clear_buffer.Size = New System.Drawing.Size(288, 17)
         Me.CheckBox_clear_buffer.TabIndex = 74
@@ -209,7 +209,7 @@ Partial Class Form_main
         'CheckBox_arm_wire_control
         '
         Me.CheckBox_arm_wire_control.AutoSize = True
-        Me.CheckBox_arm_wire_control.Location = New System.Drawing.Point(TAMPER_ALARM_EVENT, 349)
+        Me.CheckBox_arm_wire_control.Location = New System.Drawing.Point(37, 349)
         Me.CheckBox_arm_wire_control.Name = "CheckBox_arm_wire_control"
         Me.CheckBox_arm_wire_control.Size = New System.Drawing.Size(361, 17)
         Me.CheckBox_arm_wire_control.TabIndex = 73
@@ -220,7 +220,7 @@ Partial Class Form_main
         '
         Me.TextBox_code.Location = New System.Drawing.Point(436, 13)
         Me.TextBox_code.Name = "TextBox_code"
-        Me.TextBox_code.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_code.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_code.TabIndex = 72
         '
         'Label_code
@@ -235,7 +235,7 @@ Partial Class Form_main
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(OWNER8_PHONE_W1, 0)
+        Me.Label2.Location = New System.Drawing.Point(57, 0)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(98, 13)
         Me.Label2.TabIndex = 0
@@ -246,9 +246,9 @@ Partial Class Form_main
         Me.TabPage_ext_type.Controls.Add(Me.ComboBox_ext_type)
         Me.TabPage_ext_type.Controls.Add(Me.Label_ext_type)
         Me.TabPage_ext_type.Controls.Add(Me.Label_ext)
-        Me.TabPage_ext_type.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_ext_type.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_ext_type.Name = "TabPage_ext_type"
-        Me.TabPage_ext_type.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_ext_type.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_ext_type.TabIndex = 9
         Me.TabPage_ext_type.Text = "e_t"
         Me.TabPage_ext_type.UseVisualStyleBackColor = True
@@ -257,7 +257,7 @@ Partial Class Form_main
         '
         Me.ComboBox_ext_type.FormattingEnabled = True
         Me.ComboBox_ext_type.Items.AddRange(New Object() {"4 входа / 4 выхода", "8 входов", "8 выходов"})
-        Me.ComboBox_ext_type.Location = New System.Drawing.Point(DS1820_7_8_GROUP_W, EXT_POWER_OFF_EVENT)
+        Me.ComboBox_ext_type.Location = New System.Drawing.Point(177, 35)
         Me.ComboBox_ext_type.Name = "ComboBox_ext_type"
         Me.ComboBox_ext_type.Size = New System.Drawing.Size(219, 21)
         Me.ComboBox_ext_type.TabIndex = 116
@@ -265,9 +265,9 @@ Partial Class Form_main
         'Label_ext_type
         '
         Me.Label_ext_type.AutoSize = True
-        Me.Label_ext_type.Location = New System.Drawing.Point(T_MAX, TAMPER_NORMA_EVENT)
+        Me.Label_ext_type.Location = New System.Drawing.Point(40, 38)
         Me.Label_ext_type.Name = "Label_ext_type"
-        Me.Label_ext_type.Size = New System.Drawing.Size(DS1820_8_W4, 13)
+        Me.Label_ext_type.Size = New System.Drawing.Size(131, 13)
         Me.Label_ext_type.TabIndex = 115
         Me.Label_ext_type.Text = "Тип платы расширения: "
         '
@@ -276,7 +276,7 @@ Partial Class Form_main
         Me.Label_ext.AutoSize = True
         Me.Label_ext.Location = New System.Drawing.Point(53, 16)
         Me.Label_ext.Name = "Label_ext"
-        Me.Label_ext.Size = New System.Drawing.Size(DS1820_1_W2, 13)
+        Me.Label_ext.Size = New System.Drawing.Size(101, 13)
         Me.Label_ext.TabIndex = 114
         Me.Label_ext.Text = "плата расширения"
         '
@@ -315,10 +315,10 @@ Partial Class Form_main
         Me.TabPage_ext_input.Controls.Add(Me.CheckBox_vxod_gr1_ext)
         Me.TabPage_ext_input.Controls.Add(Me.Label_vxod_gr_ext)
         Me.TabPage_ext_input.Controls.Add(Me.Label_input_ext)
-        Me.TabPage_ext_input.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_ext_input.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_ext_input.Name = "TabPage_ext_input"
-        Me.TabPage_ext_input.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
-        Me.TabPage_ext_input.TabIndex = devision
+        Me.TabPage_ext_input.Size = New System.Drawing.Size(640, 512)
+        Me.TabPage_ext_input.TabIndex = 10
         Me.TabPage_ext_input.Text = "e_i"
         Me.TabPage_ext_input.UseVisualStyleBackColor = True
         '
@@ -326,26 +326,26 @@ Partial Class Form_main
         '
         Me.TextBox_vxod_delay_ext.Location = New System.Drawing.Point(117, 279)
         Me.TextBox_vxod_delay_ext.Name = "TextBox_vxod_delay_ext"
-        Me.TextBox_vxod_delay_ext.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
-        Me.TextBox_vxod_delay_ext.TabIndex = DS1820_7_8_GROUP_W
+        Me.TextBox_vxod_delay_ext.Size = New System.Drawing.Size(66, 20)
+        Me.TextBox_vxod_delay_ext.TabIndex = 177
         '
         'CheckBox_vxod_proxodnoi_ext
         '
         Me.CheckBox_vxod_proxodnoi_ext.AutoSize = True
         Me.CheckBox_vxod_proxodnoi_ext.Location = New System.Drawing.Point(327, 237)
         Me.CheckBox_vxod_proxodnoi_ext.Name = "CheckBox_vxod_proxodnoi_ext"
-        Me.CheckBox_vxod_proxodnoi_ext.Size = New System.Drawing.Size(RADIO_11_12_GROUP_W, 17)
-        Me.CheckBox_vxod_proxodnoi_ext.TabIndex = DS1820_5_6_GROUP_W
+        Me.CheckBox_vxod_proxodnoi_ext.Size = New System.Drawing.Size(187, 17)
+        Me.CheckBox_vxod_proxodnoi_ext.TabIndex = 176
         Me.CheckBox_vxod_proxodnoi_ext.Text = "режим датчика ""ПРОХОДНОЙ"""
         Me.CheckBox_vxod_proxodnoi_ext.UseVisualStyleBackColor = True
         '
         'CheckBox_kz_obriv_24h_ext
         '
         Me.CheckBox_kz_obriv_24h_ext.AutoSize = True
-        Me.CheckBox_kz_obriv_24h_ext.Location = New System.Drawing.Point(107, OWNER8_PHONE_W2)
+        Me.CheckBox_kz_obriv_24h_ext.Location = New System.Drawing.Point(107, 58)
         Me.CheckBox_kz_obriv_24h_ext.Name = "CheckBox_kz_obriv_24h_ext"
         Me.CheckBox_kz_obriv_24h_ext.Size = New System.Drawing.Size(262, 17)
-        Me.CheckBox_kz_obriv_24h_ext.TabIndex = DS1820_3_4_GROUP_W
+        Me.CheckBox_kz_obriv_24h_ext.TabIndex = 175
         Me.CheckBox_kz_obriv_24h_ext.Text = "круглосуточный контроль КЗ, ОБРЫВ шлейфа"
         Me.CheckBox_kz_obriv_24h_ext.UseVisualStyleBackColor = True
         Me.CheckBox_kz_obriv_24h_ext.Visible = False
@@ -353,10 +353,10 @@ Partial Class Form_main
         'Label_vxod_mode_ext
         '
         Me.Label_vxod_mode_ext.AutoSize = True
-        Me.Label_vxod_mode_ext.Location = New System.Drawing.Point(26, DS1820_5_6_GROUP_W)
+        Me.Label_vxod_mode_ext.Location = New System.Drawing.Point(26, 176)
         Me.Label_vxod_mode_ext.Name = "Label_vxod_mode_ext"
         Me.Label_vxod_mode_ext.Size = New System.Drawing.Size(80, 13)
-        Me.Label_vxod_mode_ext.TabIndex = DS1820_1_2_GROUP_W
+        Me.Label_vxod_mode_ext.TabIndex = 174
         Me.Label_vxod_mode_ext.Text = "Режим входа: "
         Me.Label_vxod_mode_ext.Visible = False
         '
@@ -364,10 +364,10 @@ Partial Class Form_main
         '
         Me.ComboBox_vxod_mode_ext.FormattingEnabled = True
         Me.ComboBox_vxod_mode_ext.Items.AddRange(New Object() {"охранный", "резерв", "вкл/выкл охраны - постановка при переходе входа в НОРМА", "вкл/выкл охраны - постановка при переходе входа в НАРУШЕНО", "вкл/выкл охраны - импульсный режим"})
-        Me.ComboBox_vxod_mode_ext.Location = New System.Drawing.Point(112, IBUTTON_11_12_GROUP_W)
+        Me.ComboBox_vxod_mode_ext.Location = New System.Drawing.Point(112, 173)
         Me.ComboBox_vxod_mode_ext.Name = "ComboBox_vxod_mode_ext"
         Me.ComboBox_vxod_mode_ext.Size = New System.Drawing.Size(424, 21)
-        Me.ComboBox_vxod_mode_ext.TabIndex = IBUTTON_11_12_GROUP_W
+        Me.ComboBox_vxod_mode_ext.TabIndex = 173
         Me.ComboBox_vxod_mode_ext.Visible = False
         '
         'ComboBox_vxod_type_ext
@@ -377,15 +377,15 @@ Partial Class Form_main
         Me.ComboBox_vxod_type_ext.Location = New System.Drawing.Point(107, 31)
         Me.ComboBox_vxod_type_ext.Name = "ComboBox_vxod_type_ext"
         Me.ComboBox_vxod_type_ext.Size = New System.Drawing.Size(429, 21)
-        Me.ComboBox_vxod_type_ext.TabIndex = IBUTTON_9_10_GROUP_W
+        Me.ComboBox_vxod_type_ext.TabIndex = 172
         '
         'Label_vxod_type_ext
         '
         Me.Label_vxod_type_ext.AutoSize = True
-        Me.Label_vxod_type_ext.Location = New System.Drawing.Point(26, EXT_POWER_ON_EVENT)
+        Me.Label_vxod_type_ext.Location = New System.Drawing.Point(26, 34)
         Me.Label_vxod_type_ext.Name = "Label_vxod_type_ext"
         Me.Label_vxod_type_ext.Size = New System.Drawing.Size(75, 13)
-        Me.Label_vxod_type_ext.TabIndex = IBUTTON_7_8_GROUP_W
+        Me.Label_vxod_type_ext.TabIndex = 171
         Me.Label_vxod_type_ext.Text = "Тип шлейфа: "
         '
         'CheckBox_ring_vxod_ext
@@ -393,38 +393,38 @@ Partial Class Form_main
         Me.CheckBox_ring_vxod_ext.AutoSize = True
         Me.CheckBox_ring_vxod_ext.Location = New System.Drawing.Point(295, 124)
         Me.CheckBox_ring_vxod_ext.Name = "CheckBox_ring_vxod_ext"
-        Me.CheckBox_ring_vxod_ext.Size = New System.Drawing.Size(OWNER8_PHONE_W7, 17)
-        Me.CheckBox_ring_vxod_ext.TabIndex = IBUTTON_5_6_GROUP_W
+        Me.CheckBox_ring_vxod_ext.Size = New System.Drawing.Size(63, 17)
+        Me.CheckBox_ring_vxod_ext.TabIndex = 170
         Me.CheckBox_ring_vxod_ext.Text = "Звонок"
         Me.CheckBox_ring_vxod_ext.UseVisualStyleBackColor = True
         '
         'CheckBox_sms_vxod_ext
         '
         Me.CheckBox_sms_vxod_ext.AutoSize = True
-        Me.CheckBox_sms_vxod_ext.Location = New System.Drawing.Point(IN_1_2_PARAMETER_W, 124)
+        Me.CheckBox_sms_vxod_ext.Location = New System.Drawing.Point(240, 124)
         Me.CheckBox_sms_vxod_ext.Name = "CheckBox_sms_vxod_ext"
         Me.CheckBox_sms_vxod_ext.Size = New System.Drawing.Size(49, 17)
-        Me.CheckBox_sms_vxod_ext.TabIndex = IBUTTON_3_4_GROUP_W
+        Me.CheckBox_sms_vxod_ext.TabIndex = 169
         Me.CheckBox_sms_vxod_ext.Text = "SMS"
         Me.CheckBox_sms_vxod_ext.UseVisualStyleBackColor = True
         '
         'CheckBox_vxod_norma_event_ext
         '
         Me.CheckBox_vxod_norma_event_ext.AutoSize = True
-        Me.CheckBox_vxod_norma_event_ext.Location = New System.Drawing.Point(IN_1_2_PARAMETER_W, DS1820_1_W2)
+        Me.CheckBox_vxod_norma_event_ext.Location = New System.Drawing.Point(240, 101)
         Me.CheckBox_vxod_norma_event_ext.Name = "CheckBox_vxod_norma_event_ext"
         Me.CheckBox_vxod_norma_event_ext.Size = New System.Drawing.Size(196, 17)
-        Me.CheckBox_vxod_norma_event_ext.TabIndex = IBUTTON_1_2_GROUP_W
+        Me.CheckBox_vxod_norma_event_ext.TabIndex = 168
         Me.CheckBox_vxod_norma_event_ext.Text = "оповещение при восстановлении"
         Me.CheckBox_vxod_norma_event_ext.UseVisualStyleBackColor = True
         '
         'Label_invert_ext
         '
         Me.Label_invert_ext.AutoSize = True
-        Me.Label_invert_ext.Location = New System.Drawing.Point(RADIO_9_10_T_NAGREV_W, 150)
+        Me.Label_invert_ext.Location = New System.Drawing.Point(232, 150)
         Me.Label_invert_ext.Name = "Label_invert_ext"
         Me.Label_invert_ext.Size = New System.Drawing.Size(83, 13)
-        Me.Label_invert_ext.TabIndex = IBUTTON_12_W3
+        Me.Label_invert_ext.TabIndex = 167
         Me.Label_invert_ext.Text = "ТРЕВОГА при: "
         '
         'ComboBox_invert_ext
@@ -434,21 +434,21 @@ Partial Class Form_main
         Me.ComboBox_invert_ext.Location = New System.Drawing.Point(321, 147)
         Me.ComboBox_invert_ext.Name = "ComboBox_invert_ext"
         Me.ComboBox_invert_ext.Size = New System.Drawing.Size(215, 21)
-        Me.ComboBox_invert_ext.TabIndex = IBUTTON_12_W2
+        Me.ComboBox_invert_ext.TabIndex = 166
         '
         'TextBox_vxod_timeout_ext
         '
         Me.TextBox_vxod_timeout_ext.Location = New System.Drawing.Point(97, 329)
         Me.TextBox_vxod_timeout_ext.Name = "TextBox_vxod_timeout_ext"
-        Me.TextBox_vxod_timeout_ext.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
-        Me.TextBox_vxod_timeout_ext.TabIndex = IBUTTON_12_W1
+        Me.TextBox_vxod_timeout_ext.Size = New System.Drawing.Size(66, 20)
+        Me.TextBox_vxod_timeout_ext.TabIndex = 165
         '
         'Label_vxod_timeout_ext
         '
         Me.Label_vxod_timeout_ext.AutoSize = True
         Me.Label_vxod_timeout_ext.Location = New System.Drawing.Point(26, 332)
         Me.Label_vxod_timeout_ext.Name = "Label_vxod_timeout_ext"
-        Me.Label_vxod_timeout_ext.Size = New System.Drawing.Size(PIN_CODE_W1, 13)
+        Me.Label_vxod_timeout_ext.Size = New System.Drawing.Size(65, 13)
         Me.Label_vxod_timeout_ext.TabIndex = 164
         Me.Label_vxod_timeout_ext.Text = "Пауза ( с ): "
         '
@@ -456,7 +456,7 @@ Partial Class Form_main
         '
         Me.TextBox_filtr_len_ext.Location = New System.Drawing.Point(139, 303)
         Me.TextBox_filtr_len_ext.Name = "TextBox_filtr_len_ext"
-        Me.TextBox_filtr_len_ext.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_filtr_len_ext.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_filtr_len_ext.TabIndex = 163
         '
         'Label_filtr_len_ext
@@ -464,28 +464,28 @@ Partial Class Form_main
         Me.Label_filtr_len_ext.AutoSize = True
         Me.Label_filtr_len_ext.Location = New System.Drawing.Point(26, 306)
         Me.Label_filtr_len_ext.Name = "Label_filtr_len_ext"
-        Me.Label_filtr_len_ext.Size = New System.Drawing.Size(DS1820_1_W2, 13)
+        Me.Label_filtr_len_ext.Size = New System.Drawing.Size(101, 13)
         Me.Label_filtr_len_ext.TabIndex = 162
         Me.Label_filtr_len_ext.Text = "Фильтр ( *10 мс ): "
         '
         'TextBox_vxod_no_ext
         '
-        Me.TextBox_vxod_no_ext.Location = New System.Drawing.Point(TAMPER_KB1_NORMA_EVENT, 147)
+        Me.TextBox_vxod_no_ext.Location = New System.Drawing.Point(29, 147)
         Me.TextBox_vxod_no_ext.Name = "TextBox_vxod_no_ext"
-        Me.TextBox_vxod_no_ext.Size = New System.Drawing.Size(RADIO_1_W2, 20)
+        Me.TextBox_vxod_no_ext.Size = New System.Drawing.Size(193, 20)
         Me.TextBox_vxod_no_ext.TabIndex = 161
         '
         'TextBox_vxod_ok_ext
         '
-        Me.TextBox_vxod_ok_ext.Location = New System.Drawing.Point(TAMPER_KB1_NORMA_EVENT, DS1820_1_W2)
+        Me.TextBox_vxod_ok_ext.Location = New System.Drawing.Point(29, 101)
         Me.TextBox_vxod_ok_ext.Name = "TextBox_vxod_ok_ext"
-        Me.TextBox_vxod_ok_ext.Size = New System.Drawing.Size(RADIO_1_W2, 20)
+        Me.TextBox_vxod_ok_ext.Size = New System.Drawing.Size(193, 20)
         Me.TextBox_vxod_ok_ext.TabIndex = 160
         '
         'Label_vxod_no_ext
         '
         Me.Label_vxod_no_ext.AutoSize = True
-        Me.Label_vxod_no_ext.Location = New System.Drawing.Point(26, DS1820_8_W4)
+        Me.Label_vxod_no_ext.Location = New System.Drawing.Point(26, 131)
         Me.Label_vxod_no_ext.Name = "Label_vxod_no_ext"
         Me.Label_vxod_no_ext.Size = New System.Drawing.Size(196, 13)
         Me.Label_vxod_no_ext.TabIndex = 159
@@ -494,9 +494,9 @@ Partial Class Form_main
         'Label_vxod_ok_ext
         '
         Me.Label_vxod_ok_ext.AutoSize = True
-        Me.Label_vxod_ok_ext.Location = New System.Drawing.Point(26, OWNER_1_2_GROUP_W)
+        Me.Label_vxod_ok_ext.Location = New System.Drawing.Point(26, 85)
         Me.Label_vxod_ok_ext.Name = "Label_vxod_ok_ext"
-        Me.Label_vxod_ok_ext.Size = New System.Drawing.Size(RADIO_9_10_GROUP_W, 13)
+        Me.Label_vxod_ok_ext.Size = New System.Drawing.Size(186, 13)
         Me.Label_vxod_ok_ext.TabIndex = 158
         Me.Label_vxod_ok_ext.Text = "Текст в sms при состоянии НОРМА"
         '
@@ -505,14 +505,14 @@ Partial Class Form_main
         Me.Label_vxod_delay_ext.AutoSize = True
         Me.Label_vxod_delay_ext.Location = New System.Drawing.Point(26, 282)
         Me.Label_vxod_delay_ext.Name = "Label_vxod_delay_ext"
-        Me.Label_vxod_delay_ext.Size = New System.Drawing.Size(OWNER_1_2_GROUP_W, 13)
+        Me.Label_vxod_delay_ext.Size = New System.Drawing.Size(85, 13)
         Me.Label_vxod_delay_ext.TabIndex = 157
         Me.Label_vxod_delay_ext.Text = "Задержка ( с ): "
         '
         'CheckBox_vxod_24h_ext
         '
         Me.CheckBox_vxod_24h_ext.AutoSize = True
-        Me.CheckBox_vxod_24h_ext.Location = New System.Drawing.Point(TAMPER_KB1_NORMA_EVENT, 260)
+        Me.CheckBox_vxod_24h_ext.Location = New System.Drawing.Point(29, 260)
         Me.CheckBox_vxod_24h_ext.Name = "CheckBox_vxod_24h_ext"
         Me.CheckBox_vxod_24h_ext.Size = New System.Drawing.Size(213, 17)
         Me.CheckBox_vxod_24h_ext.TabIndex = 155
@@ -522,7 +522,7 @@ Partial Class Form_main
         'CheckBox_vxod_silent_ext
         '
         Me.CheckBox_vxod_silent_ext.AutoSize = True
-        Me.CheckBox_vxod_silent_ext.Location = New System.Drawing.Point(TAMPER_KB1_NORMA_EVENT, 237)
+        Me.CheckBox_vxod_silent_ext.Location = New System.Drawing.Point(29, 237)
         Me.CheckBox_vxod_silent_ext.Name = "CheckBox_vxod_silent_ext"
         Me.CheckBox_vxod_silent_ext.Size = New System.Drawing.Size(143, 17)
         Me.CheckBox_vxod_silent_ext.TabIndex = 154
@@ -562,7 +562,7 @@ Partial Class Form_main
         'CheckBox_vxod_gr5_ext
         '
         Me.CheckBox_vxod_gr5_ext.AutoSize = True
-        Me.CheckBox_vxod_gr5_ext.Location = New System.Drawing.Point(ANSWER_ARM_PARAMETER_W, 214)
+        Me.CheckBox_vxod_gr5_ext.Location = New System.Drawing.Point(181, 214)
         Me.CheckBox_vxod_gr5_ext.Name = "CheckBox_vxod_gr5_ext"
         Me.CheckBox_vxod_gr5_ext.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_vxod_gr5_ext.TabIndex = 150
@@ -592,7 +592,7 @@ Partial Class Form_main
         'CheckBox_vxod_gr2_ext
         '
         Me.CheckBox_vxod_gr2_ext.AutoSize = True
-        Me.CheckBox_vxod_gr2_ext.Location = New System.Drawing.Point(MODE_FLAGS_W, 214)
+        Me.CheckBox_vxod_gr2_ext.Location = New System.Drawing.Point(67, 214)
         Me.CheckBox_vxod_gr2_ext.Name = "CheckBox_vxod_gr2_ext"
         Me.CheckBox_vxod_gr2_ext.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_vxod_gr2_ext.TabIndex = 147
@@ -602,7 +602,7 @@ Partial Class Form_main
         'CheckBox_vxod_gr1_ext
         '
         Me.CheckBox_vxod_gr1_ext.AutoSize = True
-        Me.CheckBox_vxod_gr1_ext.Location = New System.Drawing.Point(TAMPER_KB1_NORMA_EVENT, 214)
+        Me.CheckBox_vxod_gr1_ext.Location = New System.Drawing.Point(29, 214)
         Me.CheckBox_vxod_gr1_ext.Name = "CheckBox_vxod_gr1_ext"
         Me.CheckBox_vxod_gr1_ext.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_vxod_gr1_ext.TabIndex = 146
@@ -621,9 +621,9 @@ Partial Class Form_main
         'Label_input_ext
         '
         Me.Label_input_ext.AutoSize = True
-        Me.Label_input_ext.Location = New System.Drawing.Point(39, IButton_max)
+        Me.Label_input_ext.Location = New System.Drawing.Point(39, 12)
         Me.Label_input_ext.Name = "Label_input_ext"
-        Me.Label_input_ext.Size = New System.Drawing.Size(TAMPER_KB2_ALARM_EVENT, 13)
+        Me.Label_input_ext.Size = New System.Drawing.Size(30, 13)
         Me.Label_input_ext.TabIndex = 144
         Me.Label_input_ext.Text = "вход"
         '
@@ -649,9 +649,9 @@ Partial Class Form_main
         Me.TabPage_ext_output.Controls.Add(Me.Label_output_function_ext)
         Me.TabPage_ext_output.Controls.Add(Me.ComboBox_out_function_ext)
         Me.TabPage_ext_output.Controls.Add(Me.Label_output_ext)
-        Me.TabPage_ext_output.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_ext_output.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_ext_output.Name = "TabPage_ext_output"
-        Me.TabPage_ext_output.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_ext_output.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_ext_output.TabIndex = 11
         Me.TabPage_ext_output.Text = "e_o"
         Me.TabPage_ext_output.UseVisualStyleBackColor = True
@@ -681,7 +681,7 @@ Partial Class Form_main
         Me.Label_check_group_ext.Location = New System.Drawing.Point(14, 97)
         Me.Label_check_group_ext.Name = "Label_check_group_ext"
         Me.Label_check_group_ext.Size = New System.Drawing.Size(94, 13)
-        Me.Label_check_group_ext.TabIndex = IBUTTON_1_W2
+        Me.Label_check_group_ext.TabIndex = 133
         Me.Label_check_group_ext.Text = "Укажите группы:"
         Me.Label_check_group_ext.Visible = False
         '
@@ -701,7 +701,7 @@ Partial Class Form_main
         Me.CheckBox_invert_output_ext.Location = New System.Drawing.Point(452, 45)
         Me.CheckBox_invert_output_ext.Name = "CheckBox_invert_output_ext"
         Me.CheckBox_invert_output_ext.Size = New System.Drawing.Size(74, 17)
-        Me.CheckBox_invert_output_ext.TabIndex = DS1820_8_W4
+        Me.CheckBox_invert_output_ext.TabIndex = 131
         Me.CheckBox_invert_output_ext.Text = "инверсия"
         Me.CheckBox_invert_output_ext.UseVisualStyleBackColor = True
         '
@@ -710,8 +710,8 @@ Partial Class Form_main
         Me.Label_output_group_armed_ext.AutoSize = True
         Me.Label_output_group_armed_ext.Location = New System.Drawing.Point(14, 97)
         Me.Label_output_group_armed_ext.Name = "Label_output_group_armed_ext"
-        Me.Label_output_group_armed_ext.Size = New System.Drawing.Size(RADIO_1_2_GROUP_W, 13)
-        Me.Label_output_group_armed_ext.TabIndex = DS1820_8_W3
+        Me.Label_output_group_armed_ext.Size = New System.Drawing.Size(182, 13)
+        Me.Label_output_group_armed_ext.TabIndex = 130
         Me.Label_output_group_armed_ext.Text = "Включение, если в охране группы:"
         Me.Label_output_group_armed_ext.Visible = False
         '
@@ -721,14 +721,14 @@ Partial Class Form_main
         Me.CheckBox_output_gr8_ext.Location = New System.Drawing.Point(283, 113)
         Me.CheckBox_output_gr8_ext.Name = "CheckBox_output_gr8_ext"
         Me.CheckBox_output_gr8_ext.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_output_gr8_ext.TabIndex = DS1820_8_W2
+        Me.CheckBox_output_gr8_ext.TabIndex = 129
         Me.CheckBox_output_gr8_ext.Text = "8"
         Me.CheckBox_output_gr8_ext.UseVisualStyleBackColor = True
         '
         'CheckBox_output_gr7_ext
         '
         Me.CheckBox_output_gr7_ext.AutoSize = True
-        Me.CheckBox_output_gr7_ext.Location = New System.Drawing.Point(RADIO_3_4_PARAMETER_W, 113)
+        Me.CheckBox_output_gr7_ext.Location = New System.Drawing.Point(245, 113)
         Me.CheckBox_output_gr7_ext.Name = "CheckBox_output_gr7_ext"
         Me.CheckBox_output_gr7_ext.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr7_ext.TabIndex = 128
@@ -748,7 +748,7 @@ Partial Class Form_main
         'CheckBox_output_gr5_ext
         '
         Me.CheckBox_output_gr5_ext.AutoSize = True
-        Me.CheckBox_output_gr5_ext.Location = New System.Drawing.Point(IBUTTON_3_4_GROUP_W, 113)
+        Me.CheckBox_output_gr5_ext.Location = New System.Drawing.Point(169, 113)
         Me.CheckBox_output_gr5_ext.Name = "CheckBox_output_gr5_ext"
         Me.CheckBox_output_gr5_ext.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr5_ext.TabIndex = 126
@@ -758,7 +758,7 @@ Partial Class Form_main
         'CheckBox_output_gr4_ext
         '
         Me.CheckBox_output_gr4_ext.AutoSize = True
-        Me.CheckBox_output_gr4_ext.Location = New System.Drawing.Point(DS1820_8_W4, 113)
+        Me.CheckBox_output_gr4_ext.Location = New System.Drawing.Point(131, 113)
         Me.CheckBox_output_gr4_ext.Name = "CheckBox_output_gr4_ext"
         Me.CheckBox_output_gr4_ext.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr4_ext.TabIndex = 125
@@ -800,15 +800,15 @@ Partial Class Form_main
         Me.Label_output_group_trevoga_ext.AutoSize = True
         Me.Label_output_group_trevoga_ext.Location = New System.Drawing.Point(13, 97)
         Me.Label_output_group_trevoga_ext.Name = "Label_output_group_trevoga_ext"
-        Me.Label_output_group_trevoga_ext.Size = New System.Drawing.Size(DS1820_7_8_T_NAGREV_W, 13)
+        Me.Label_output_group_trevoga_ext.Size = New System.Drawing.Size(227, 13)
         Me.Label_output_group_trevoga_ext.TabIndex = 121
         Me.Label_output_group_trevoga_ext.Text = "Включение при тревоге датчика из группы:"
         '
         'TextBox_output_len_ext
         '
-        Me.TextBox_output_len_ext.Location = New System.Drawing.Point(IBUTTON_7_8_GROUP_W, MODE_FLAGS_W)
+        Me.TextBox_output_len_ext.Location = New System.Drawing.Point(171, 67)
         Me.TextBox_output_len_ext.Name = "TextBox_output_len_ext"
-        Me.TextBox_output_len_ext.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_output_len_ext.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_output_len_ext.TabIndex = 120
         '
         'Label_output_len_ext
@@ -833,7 +833,7 @@ Partial Class Form_main
         '
         Me.ComboBox_out_function_ext.FormattingEnabled = True
         Me.ComboBox_out_function_ext.Items.AddRange(New Object() {"обычный режим", "индикатор состояния охраны ГРУПП", "импульс при постановке на охрану ГРУПП", "импульс при снятии с охраны ГРУПП", "импульс при постановке/снятии охраны ГРУПП", "обычный режим + управление звонком пользователя", "резерв", "СИРЕНА", "СВЕТОДИОД", "резерв"})
-        Me.ComboBox_out_function_ext.Location = New System.Drawing.Point(DS1820_8_W4, 43)
+        Me.ComboBox_out_function_ext.Location = New System.Drawing.Point(131, 43)
         Me.ComboBox_out_function_ext.Name = "ComboBox_out_function_ext"
         Me.ComboBox_out_function_ext.Size = New System.Drawing.Size(315, 21)
         Me.ComboBox_out_function_ext.TabIndex = 117
@@ -841,9 +841,9 @@ Partial Class Form_main
         'Label_output_ext
         '
         Me.Label_output_ext.AutoSize = True
-        Me.Label_output_ext.Location = New System.Drawing.Point(TAMPER_KB2_ALARM_EVENT, IButton_max)
+        Me.Label_output_ext.Location = New System.Drawing.Point(30, 12)
         Me.Label_output_ext.Name = "Label_output_ext"
-        Me.Label_output_ext.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 13)
+        Me.Label_output_ext.Size = New System.Drawing.Size(38, 13)
         Me.Label_output_ext.TabIndex = 116
         Me.Label_output_ext.Text = "выход"
         '
@@ -851,10 +851,10 @@ Partial Class Form_main
         '
         Me.TabPage_timetable.Controls.Add(Me.DataGridView_timetable)
         Me.TabPage_timetable.Controls.Add(Me.Label_timetable)
-        Me.TabPage_timetable.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_timetable.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_timetable.Name = "TabPage_timetable"
-        Me.TabPage_timetable.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
-        Me.TabPage_timetable.TabIndex = IButton_max
+        Me.TabPage_timetable.Size = New System.Drawing.Size(640, 512)
+        Me.TabPage_timetable.TabIndex = 12
         Me.TabPage_timetable.Text = "time"
         Me.TabPage_timetable.UseVisualStyleBackColor = True
         '
@@ -863,7 +863,7 @@ Partial Class Form_main
         Me.DataGridView_timetable.AllowUserToAddRows = False
         Me.DataGridView_timetable.AllowUserToDeleteRows = False
         Me.DataGridView_timetable.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView_timetable.Location = New System.Drawing.Point(8, TAMPER_ALARM_EVENT)
+        Me.DataGridView_timetable.Location = New System.Drawing.Point(8, 37)
         Me.DataGridView_timetable.Name = "DataGridView_timetable"
         Me.DataGridView_timetable.ReadOnly = True
         Me.DataGridView_timetable.Size = New System.Drawing.Size(625, 207)
@@ -872,9 +872,9 @@ Partial Class Form_main
         'Label_timetable
         '
         Me.Label_timetable.AutoSize = True
-        Me.Label_timetable.Location = New System.Drawing.Point(55, devision)
+        Me.Label_timetable.Location = New System.Drawing.Point(55, 10)
         Me.Label_timetable.Name = "Label_timetable"
-        Me.Label_timetable.Size = New System.Drawing.Size(OUTPUT_STATE_W, 13)
+        Me.Label_timetable.Size = New System.Drawing.Size(68, 13)
         Me.Label_timetable.TabIndex = 1
         Me.Label_timetable.Text = "Расписание"
         '
@@ -897,9 +897,9 @@ Partial Class Form_main
         Me.TabPage_adc.Controls.Add(Me.Label_adc_Vmin)
         Me.TabPage_adc.Controls.Add(Me.CheckBox_tamper)
         Me.TabPage_adc.Controls.Add(Me.Label_adc)
-        Me.TabPage_adc.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_adc.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_adc.Name = "TabPage_adc"
-        Me.TabPage_adc.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_adc.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_adc.TabIndex = 13
         Me.TabPage_adc.Text = "adc"
         Me.TabPage_adc.UseVisualStyleBackColor = True
@@ -908,9 +908,9 @@ Partial Class Form_main
         '
         Me.ComboBox_adc_output.FormattingEnabled = True
         Me.ComboBox_adc_output.Items.AddRange(New Object() {"выключено", "выход-1", "выход-2", "выход-3", "выход-4", "выход-5", "выход-6", "выход-7", "выход-8"})
-        Me.ComboBox_adc_output.Location = New System.Drawing.Point(IBUTTON_3_4_GROUP_W, 160)
+        Me.ComboBox_adc_output.Location = New System.Drawing.Point(169, 160)
         Me.ComboBox_adc_output.Name = "ComboBox_adc_output"
-        Me.ComboBox_adc_output.Size = New System.Drawing.Size(OWNER_7_8_GROUP_W, 21)
+        Me.ComboBox_adc_output.Size = New System.Drawing.Size(88, 21)
         Me.ComboBox_adc_output.TabIndex = 160
         '
         'Label_adc_output
@@ -926,7 +926,7 @@ Partial Class Form_main
         'CheckBox_adc_group8
         '
         Me.CheckBox_adc_group8.AutoSize = True
-        Me.CheckBox_adc_group8.Location = New System.Drawing.Point(312, IBUTTON_1_W3)
+        Me.CheckBox_adc_group8.Location = New System.Drawing.Point(312, 134)
         Me.CheckBox_adc_group8.Name = "CheckBox_adc_group8"
         Me.CheckBox_adc_group8.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group8.TabIndex = 158
@@ -936,7 +936,7 @@ Partial Class Form_main
         'CheckBox_adc_group7
         '
         Me.CheckBox_adc_group7.AutoSize = True
-        Me.CheckBox_adc_group7.Location = New System.Drawing.Point(274, IBUTTON_1_W3)
+        Me.CheckBox_adc_group7.Location = New System.Drawing.Point(274, 134)
         Me.CheckBox_adc_group7.Name = "CheckBox_adc_group7"
         Me.CheckBox_adc_group7.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group7.TabIndex = 157

@@ -7,7 +7,7 @@ Partial Class Form_main
         'CheckBox_adc_group6
         '
         Me.CheckBox_adc_group6.AutoSize = True
-        Me.CheckBox_adc_group6.Location = New System.Drawing.Point(236, IBUTTON_1_W3)
+        Me.CheckBox_adc_group6.Location = New System.Drawing.Point(236, 134)
         Me.CheckBox_adc_group6.Name = "CheckBox_adc_group6"
         Me.CheckBox_adc_group6.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group6.TabIndex = 156
@@ -17,7 +17,7 @@ Partial Class Form_main
         'CheckBox_adc_group5
         '
         Me.CheckBox_adc_group5.AutoSize = True
-        Me.CheckBox_adc_group5.Location = New System.Drawing.Point(198, IBUTTON_1_W3)
+        Me.CheckBox_adc_group5.Location = New System.Drawing.Point(198, 134)
         Me.CheckBox_adc_group5.Name = "CheckBox_adc_group5"
         Me.CheckBox_adc_group5.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group5.TabIndex = 155
@@ -27,7 +27,7 @@ Partial Class Form_main
         'CheckBox_adc_group4
         '
         Me.CheckBox_adc_group4.AutoSize = True
-        Me.CheckBox_adc_group4.Location = New System.Drawing.Point(160, IBUTTON_1_W3)
+        Me.CheckBox_adc_group4.Location = New System.Drawing.Point(160, 134)
         Me.CheckBox_adc_group4.Name = "CheckBox_adc_group4"
         Me.CheckBox_adc_group4.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group4.TabIndex = 154
@@ -37,7 +37,7 @@ Partial Class Form_main
         'CheckBox_adc_group3
         '
         Me.CheckBox_adc_group3.AutoSize = True
-        Me.CheckBox_adc_group3.Location = New System.Drawing.Point(122, IBUTTON_1_W3)
+        Me.CheckBox_adc_group3.Location = New System.Drawing.Point(122, 134)
         Me.CheckBox_adc_group3.Name = "CheckBox_adc_group3"
         Me.CheckBox_adc_group3.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group3.TabIndex = 153
@@ -47,7 +47,7 @@ Partial Class Form_main
         'CheckBox_adc_group2
         '
         Me.CheckBox_adc_group2.AutoSize = True
-        Me.CheckBox_adc_group2.Location = New System.Drawing.Point(RADIO_16_MIN_MAX_W, IBUTTON_1_W3)
+        Me.CheckBox_adc_group2.Location = New System.Drawing.Point(84, 134)
         Me.CheckBox_adc_group2.Name = "CheckBox_adc_group2"
         Me.CheckBox_adc_group2.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group2.TabIndex = 152
@@ -57,7 +57,7 @@ Partial Class Form_main
         'CheckBox_adc_group1
         '
         Me.CheckBox_adc_group1.AutoSize = True
-        Me.CheckBox_adc_group1.Location = New System.Drawing.Point(46, IBUTTON_1_W3)
+        Me.CheckBox_adc_group1.Location = New System.Drawing.Point(46, 134)
         Me.CheckBox_adc_group1.Name = "CheckBox_adc_group1"
         Me.CheckBox_adc_group1.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_adc_group1.TabIndex = 151
@@ -75,15 +75,15 @@ Partial Class Form_main
         '
         'TextBox_adc_Vmax
         '
-        Me.TextBox_adc_Vmax.Location = New System.Drawing.Point(201, OWNER_1_2_GROUP_W)
+        Me.TextBox_adc_Vmax.Location = New System.Drawing.Point(201, 85)
         Me.TextBox_adc_Vmax.Name = "TextBox_adc_Vmax"
-        Me.TextBox_adc_Vmax.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 20)
+        Me.TextBox_adc_Vmax.Size = New System.Drawing.Size(38, 20)
         Me.TextBox_adc_Vmax.TabIndex = 149
         '
         'Label_adc_Vmax
         '
         Me.Label_adc_Vmax.AutoSize = True
-        Me.Label_adc_Vmax.Location = New System.Drawing.Point(43, OWNER_7_8_GROUP_W)
+        Me.Label_adc_Vmax.Location = New System.Drawing.Point(43, 88)
         Me.Label_adc_Vmax.Name = "Label_adc_Vmax"
         Me.Label_adc_Vmax.Size = New System.Drawing.Size(155, 13)
         Me.Label_adc_Vmax.TabIndex = 148
@@ -93,13 +93,13 @@ Partial Class Form_main
         '
         Me.TextBox_adc_Vmin.Location = New System.Drawing.Point(201, 55)
         Me.TextBox_adc_Vmin.Name = "TextBox_adc_Vmin"
-        Me.TextBox_adc_Vmin.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 20)
+        Me.TextBox_adc_Vmin.Size = New System.Drawing.Size(38, 20)
         Me.TextBox_adc_Vmin.TabIndex = 147
         '
         'Label_adc_Vmin
         '
         Me.Label_adc_Vmin.AutoSize = True
-        Me.Label_adc_Vmin.Location = New System.Drawing.Point(43, OWNER8_PHONE_W2)
+        Me.Label_adc_Vmin.Location = New System.Drawing.Point(43, 58)
         Me.Label_adc_Vmin.Name = "Label_adc_Vmin"
         Me.Label_adc_Vmin.Size = New System.Drawing.Size(152, 13)
         Me.Label_adc_Vmin.TabIndex = 146
@@ -118,7 +118,7 @@ Partial Class Form_main
         'Label_adc
         '
         Me.Label_adc.AutoSize = True
-        Me.Label_adc.Location = New System.Drawing.Point(OWNER8_PHONE_W3, 9)
+        Me.Label_adc.Location = New System.Drawing.Point(59, 9)
         Me.Label_adc.Name = "Label_adc"
         Me.Label_adc.Size = New System.Drawing.Size(95, 13)
         Me.Label_adc.TabIndex = 1
@@ -133,9 +133,9 @@ Partial Class Form_main
         Me.TabPage_expert.Controls.Add(Me.Label_expert_dip)
         Me.TabPage_expert.Controls.Add(Me.CheckBox_expert_sync_out)
         Me.TabPage_expert.Controls.Add(Me.Label_expert)
-        Me.TabPage_expert.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_expert.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_expert.Name = "TabPage_expert"
-        Me.TabPage_expert.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_expert.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_expert.TabIndex = 14
         Me.TabPage_expert.Text = "expert"
         Me.TabPage_expert.UseVisualStyleBackColor = True
@@ -144,7 +144,7 @@ Partial Class Form_main
         '
         Me.ComboBox_socket_timetable.FormattingEnabled = True
         Me.ComboBox_socket_timetable.Items.AddRange(New Object() {"выключено", "Расписание-1", "Расписание-2", "Расписание-3", "Расписание-4", "Расписание-5", "Расписание-6", "Расписание-7", "Расписание-8"})
-        Me.ComboBox_socket_timetable.Location = New System.Drawing.Point(SMS_RING_W, 155)
+        Me.ComboBox_socket_timetable.Location = New System.Drawing.Point(180, 155)
         Me.ComboBox_socket_timetable.Name = "ComboBox_socket_timetable"
         Me.ComboBox_socket_timetable.Size = New System.Drawing.Size(113, 21)
         Me.ComboBox_socket_timetable.TabIndex = 163
@@ -166,9 +166,9 @@ Partial Class Form_main
         Me.GroupBox_expert_number.Controls.Add(Me.CheckBox_expert_7)
         Me.GroupBox_expert_number.Controls.Add(Me.CheckBox_expert_8)
         Me.GroupBox_expert_number.Controls.Add(Me.CheckBox_expert_10)
-        Me.GroupBox_expert_number.Location = New System.Drawing.Point(162, DS1820_8_MIN_MAX_W)
+        Me.GroupBox_expert_number.Location = New System.Drawing.Point(162, 99)
         Me.GroupBox_expert_number.Name = "GroupBox_expert_number"
-        Me.GroupBox_expert_number.Size = New System.Drawing.Size(110, MAIN_POWER_LOW_EVENT)
+        Me.GroupBox_expert_number.Size = New System.Drawing.Size(110, 36)
         Me.GroupBox_expert_number.TabIndex = 161
         Me.GroupBox_expert_number.TabStop = False
         Me.GroupBox_expert_number.Text = "номер розетки"
@@ -177,7 +177,7 @@ Partial Class Form_main
         '
         Me.CheckBox_expert_9.AutoSize = True
         Me.CheckBox_expert_9.Enabled = False
-        Me.CheckBox_expert_9.Location = New System.Drawing.Point(MODE_FLAGS_W, 16)
+        Me.CheckBox_expert_9.Location = New System.Drawing.Point(67, 16)
         Me.CheckBox_expert_9.Name = "CheckBox_expert_9"
         Me.CheckBox_expert_9.Size = New System.Drawing.Size(15, 14)
         Me.CheckBox_expert_9.TabIndex = 156
@@ -217,7 +217,7 @@ Partial Class Form_main
         '
         Me.CheckBox_expert_10.AutoSize = True
         Me.CheckBox_expert_10.Enabled = False
-        Me.CheckBox_expert_10.Location = New System.Drawing.Point(OWNER_7_8_GROUP_W, 16)
+        Me.CheckBox_expert_10.Location = New System.Drawing.Point(88, 16)
         Me.CheckBox_expert_10.Name = "CheckBox_expert_10"
         Me.CheckBox_expert_10.Size = New System.Drawing.Size(15, 14)
         Me.CheckBox_expert_10.TabIndex = 157
@@ -230,9 +230,9 @@ Partial Class Form_main
         Me.GroupBox_expert_code.Controls.Add(Me.CheckBox_expert_2)
         Me.GroupBox_expert_code.Controls.Add(Me.CheckBox_expert_4)
         Me.GroupBox_expert_code.Controls.Add(Me.CheckBox_expert_5)
-        Me.GroupBox_expert_code.Location = New System.Drawing.Point(51, DS1820_8_MIN_MAX_W)
+        Me.GroupBox_expert_code.Location = New System.Drawing.Point(51, 99)
         Me.GroupBox_expert_code.Name = "GroupBox_expert_code"
-        Me.GroupBox_expert_code.Size = New System.Drawing.Size(110, MAIN_POWER_LOW_EVENT)
+        Me.GroupBox_expert_code.Size = New System.Drawing.Size(110, 36)
         Me.GroupBox_expert_code.TabIndex = 160
         Me.GroupBox_expert_code.TabStop = False
         Me.GroupBox_expert_code.Text = "код пульта"
@@ -267,7 +267,7 @@ Partial Class Form_main
         'CheckBox_expert_4
         '
         Me.CheckBox_expert_4.AutoSize = True
-        Me.CheckBox_expert_4.Location = New System.Drawing.Point(RADIO_1_MIN_MAX_W, 16)
+        Me.CheckBox_expert_4.Location = New System.Drawing.Point(69, 16)
         Me.CheckBox_expert_4.Name = "CheckBox_expert_4"
         Me.CheckBox_expert_4.Size = New System.Drawing.Size(15, 14)
         Me.CheckBox_expert_4.TabIndex = 151
@@ -276,7 +276,7 @@ Partial Class Form_main
         'CheckBox_expert_5
         '
         Me.CheckBox_expert_5.AutoSize = True
-        Me.CheckBox_expert_5.Location = New System.Drawing.Point(DS1820_LOOP, 16)
+        Me.CheckBox_expert_5.Location = New System.Drawing.Point(90, 16)
         Me.CheckBox_expert_5.Name = "CheckBox_expert_5"
         Me.CheckBox_expert_5.Size = New System.Drawing.Size(15, 14)
         Me.CheckBox_expert_5.TabIndex = 152
@@ -285,7 +285,7 @@ Partial Class Form_main
         'Label_expert_dip
         '
         Me.Label_expert_dip.AutoSize = True
-        Me.Label_expert_dip.Location = New System.Drawing.Point(OWNER8_PHONE_W6, 83)
+        Me.Label_expert_dip.Location = New System.Drawing.Point(62, 83)
         Me.Label_expert_dip.Name = "Label_expert_dip"
         Me.Label_expert_dip.Size = New System.Drawing.Size(196, 13)
         Me.Label_expert_dip.TabIndex = 158
@@ -294,7 +294,7 @@ Partial Class Form_main
         'CheckBox_expert_sync_out
         '
         Me.CheckBox_expert_sync_out.AutoSize = True
-        Me.CheckBox_expert_sync_out.Location = New System.Drawing.Point(51, MAIN_POWER_LOW_EVENT)
+        Me.CheckBox_expert_sync_out.Location = New System.Drawing.Point(51, 36)
         Me.CheckBox_expert_sync_out.Name = "CheckBox_expert_sync_out"
         Me.CheckBox_expert_sync_out.Size = New System.Drawing.Size(163, 17)
         Me.CheckBox_expert_sync_out.TabIndex = 147
@@ -304,9 +304,9 @@ Partial Class Form_main
         'Label_expert
         '
         Me.Label_expert.AutoSize = True
-        Me.Label_expert.Location = New System.Drawing.Point(OWNER8_PHONE_W6, 11)
+        Me.Label_expert.Location = New System.Drawing.Point(62, 11)
         Me.Label_expert.Name = "Label_expert"
-        Me.Label_expert.Size = New System.Drawing.Size(OWNER_7_8_GROUP_W, 13)
+        Me.Label_expert.Size = New System.Drawing.Size(88, 13)
         Me.Label_expert.TabIndex = 146
         Me.Label_expert.Text = "Блок- , розетка-"
         '
@@ -346,9 +346,9 @@ Partial Class Form_main
         Me.TabPage_ext0_input.Controls.Add(Me.CheckBox_vxod_gr1_ext0)
         Me.TabPage_ext0_input.Controls.Add(Me.Label_vxod_gr_ext0)
         Me.TabPage_ext0_input.Controls.Add(Me.Label_input_ext0)
-        Me.TabPage_ext0_input.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_ext0_input.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_ext0_input.Name = "TabPage_ext0_input"
-        Me.TabPage_ext0_input.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_ext0_input.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_ext0_input.TabIndex = 15
         Me.TabPage_ext0_input.Text = "e0_i"
         Me.TabPage_ext0_input.UseVisualStyleBackColor = True
@@ -358,7 +358,7 @@ Partial Class Form_main
         Me.CheckBox_out_active.AutoSize = True
         Me.CheckBox_out_active.Location = New System.Drawing.Point(261, 11)
         Me.CheckBox_out_active.Name = "CheckBox_out_active"
-        Me.CheckBox_out_active.Size = New System.Drawing.Size(DS1820_8_W2, 17)
+        Me.CheckBox_out_active.Size = New System.Drawing.Size(129, 17)
         Me.CheckBox_out_active.TabIndex = 211
         Me.CheckBox_out_active.Text = "выход вместо входа"
         Me.CheckBox_out_active.UseVisualStyleBackColor = True
@@ -367,15 +367,15 @@ Partial Class Form_main
         '
         Me.TextBox_vxod_delay_ext0.Location = New System.Drawing.Point(108, 282)
         Me.TextBox_vxod_delay_ext0.Name = "TextBox_vxod_delay_ext0"
-        Me.TextBox_vxod_delay_ext0.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_vxod_delay_ext0.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_vxod_delay_ext0.TabIndex = 210
         '
         'CheckBox_vxod_proxodnoi_ext0
         '
         Me.CheckBox_vxod_proxodnoi_ext0.AutoSize = True
-        Me.CheckBox_vxod_proxodnoi_ext0.Location = New System.Drawing.Point(318, IN_1_2_PARAMETER_W)
+        Me.CheckBox_vxod_proxodnoi_ext0.Location = New System.Drawing.Point(318, 240)
         Me.CheckBox_vxod_proxodnoi_ext0.Name = "CheckBox_vxod_proxodnoi_ext0"
-        Me.CheckBox_vxod_proxodnoi_ext0.Size = New System.Drawing.Size(RADIO_11_12_GROUP_W, 17)
+        Me.CheckBox_vxod_proxodnoi_ext0.Size = New System.Drawing.Size(187, 17)
         Me.CheckBox_vxod_proxodnoi_ext0.TabIndex = 209
         Me.CheckBox_vxod_proxodnoi_ext0.Text = "режим датчика ""ПРОХОДНОЙ"""
         Me.CheckBox_vxod_proxodnoi_ext0.UseVisualStyleBackColor = True
@@ -383,7 +383,7 @@ Partial Class Form_main
         'CheckBox_kz_obriv_24h_ext0
         '
         Me.CheckBox_kz_obriv_24h_ext0.AutoSize = True
-        Me.CheckBox_kz_obriv_24h_ext0.Location = New System.Drawing.Point(98, OWNER8_PHONE_W5)
+        Me.CheckBox_kz_obriv_24h_ext0.Location = New System.Drawing.Point(98, 61)
         Me.CheckBox_kz_obriv_24h_ext0.Name = "CheckBox_kz_obriv_24h_ext0"
         Me.CheckBox_kz_obriv_24h_ext0.Size = New System.Drawing.Size(262, 17)
         Me.CheckBox_kz_obriv_24h_ext0.TabIndex = 208
@@ -394,7 +394,7 @@ Partial Class Form_main
         'Label_vxod_mode_ext0
         '
         Me.Label_vxod_mode_ext0.AutoSize = True
-        Me.Label_vxod_mode_ext0.Location = New System.Drawing.Point(17, SMS_ARM_DISARM_W)
+        Me.Label_vxod_mode_ext0.Location = New System.Drawing.Point(17, 179)
         Me.Label_vxod_mode_ext0.Name = "Label_vxod_mode_ext0"
         Me.Label_vxod_mode_ext0.Size = New System.Drawing.Size(80, 13)
         Me.Label_vxod_mode_ext0.TabIndex = 207
@@ -405,7 +405,7 @@ Partial Class Form_main
         '
         Me.ComboBox_vxod_mode_ext0.FormattingEnabled = True
         Me.ComboBox_vxod_mode_ext0.Items.AddRange(New Object() {"охранный", "резерв", "вкл/выкл охраны - постановка при переходе входа в НОРМА", "вкл/выкл охраны - постановка при переходе входа в НАРУШЕНО", "вкл/выкл охраны - импульсный режим"})
-        Me.ComboBox_vxod_mode_ext0.Location = New System.Drawing.Point(DS1820_1_W4, DS1820_5_6_GROUP_W)
+        Me.ComboBox_vxod_mode_ext0.Location = New System.Drawing.Point(103, 176)
         Me.ComboBox_vxod_mode_ext0.Name = "ComboBox_vxod_mode_ext0"
         Me.ComboBox_vxod_mode_ext0.Size = New System.Drawing.Size(424, 21)
         Me.ComboBox_vxod_mode_ext0.TabIndex = 206
@@ -415,7 +415,7 @@ Partial Class Form_main
         '
         Me.ComboBox_vxod_type_ext0.FormattingEnabled = True
         Me.ComboBox_vxod_type_ext0.Items.AddRange(New Object() {"простой (без резистора)", "классический охранный (резистор 3кОм)", "параметрический охранный (резисторы 3кОм и 2кОм)", "резерв"})
-        Me.ComboBox_vxod_type_ext0.Location = New System.Drawing.Point(98, EXT_POWER_ON_EVENT)
+        Me.ComboBox_vxod_type_ext0.Location = New System.Drawing.Point(98, 34)
         Me.ComboBox_vxod_type_ext0.Name = "ComboBox_vxod_type_ext0"
         Me.ComboBox_vxod_type_ext0.Size = New System.Drawing.Size(429, 21)
         Me.ComboBox_vxod_type_ext0.TabIndex = 205
@@ -423,7 +423,7 @@ Partial Class Form_main
         'Label_vxod_type_ext0
         '
         Me.Label_vxod_type_ext0.AutoSize = True
-        Me.Label_vxod_type_ext0.Location = New System.Drawing.Point(17, TAMPER_ALARM_EVENT)
+        Me.Label_vxod_type_ext0.Location = New System.Drawing.Point(17, 37)
         Me.Label_vxod_type_ext0.Name = "Label_vxod_type_ext0"
         Me.Label_vxod_type_ext0.Size = New System.Drawing.Size(75, 13)
         Me.Label_vxod_type_ext0.TabIndex = 204
@@ -434,7 +434,7 @@ Partial Class Form_main
         Me.CheckBox_ring_vxod_ext0.AutoSize = True
         Me.CheckBox_ring_vxod_ext0.Location = New System.Drawing.Point(286, 127)
         Me.CheckBox_ring_vxod_ext0.Name = "CheckBox_ring_vxod_ext0"
-        Me.CheckBox_ring_vxod_ext0.Size = New System.Drawing.Size(OWNER8_PHONE_W7, 17)
+        Me.CheckBox_ring_vxod_ext0.Size = New System.Drawing.Size(63, 17)
         Me.CheckBox_ring_vxod_ext0.TabIndex = 203
         Me.CheckBox_ring_vxod_ext0.Text = "Звонок"
         Me.CheckBox_ring_vxod_ext0.UseVisualStyleBackColor = True
@@ -442,7 +442,7 @@ Partial Class Form_main
         'CheckBox_sms_vxod_ext0
         '
         Me.CheckBox_sms_vxod_ext0.AutoSize = True
-        Me.CheckBox_sms_vxod_ext0.Location = New System.Drawing.Point(RADIO_7_8_T_NAGREV_W, 127)
+        Me.CheckBox_sms_vxod_ext0.Location = New System.Drawing.Point(231, 127)
         Me.CheckBox_sms_vxod_ext0.Name = "CheckBox_sms_vxod_ext0"
         Me.CheckBox_sms_vxod_ext0.Size = New System.Drawing.Size(49, 17)
         Me.CheckBox_sms_vxod_ext0.TabIndex = 202
@@ -452,7 +452,7 @@ Partial Class Form_main
         'CheckBox_vxod_norma_event_ext0
         '
         Me.CheckBox_vxod_norma_event_ext0.AutoSize = True
-        Me.CheckBox_vxod_norma_event_ext0.Location = New System.Drawing.Point(RADIO_7_8_T_NAGREV_W, 104)
+        Me.CheckBox_vxod_norma_event_ext0.Location = New System.Drawing.Point(231, 104)
         Me.CheckBox_vxod_norma_event_ext0.Name = "CheckBox_vxod_norma_event_ext0"
         Me.CheckBox_vxod_norma_event_ext0.Size = New System.Drawing.Size(196, 17)
         Me.CheckBox_vxod_norma_event_ext0.TabIndex = 201
@@ -462,7 +462,7 @@ Partial Class Form_main
         'Label_invert_ext0
         '
         Me.Label_invert_ext0.AutoSize = True
-        Me.Label_invert_ext0.Location = New System.Drawing.Point(RADIO_16_W2, 153)
+        Me.Label_invert_ext0.Location = New System.Drawing.Point(223, 153)
         Me.Label_invert_ext0.Name = "Label_invert_ext0"
         Me.Label_invert_ext0.Size = New System.Drawing.Size(83, 13)
         Me.Label_invert_ext0.TabIndex = 200
@@ -479,9 +479,9 @@ Partial Class Form_main
         '
         'TextBox_vxod_timeout_ext0
         '
-        Me.TextBox_vxod_timeout_ext0.Location = New System.Drawing.Point(OWNER_7_8_GROUP_W, 332)
+        Me.TextBox_vxod_timeout_ext0.Location = New System.Drawing.Point(88, 332)
         Me.TextBox_vxod_timeout_ext0.Name = "TextBox_vxod_timeout_ext0"
-        Me.TextBox_vxod_timeout_ext0.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_vxod_timeout_ext0.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_vxod_timeout_ext0.TabIndex = 198
         '
         'Label_vxod_timeout_ext0
@@ -489,15 +489,15 @@ Partial Class Form_main
         Me.Label_vxod_timeout_ext0.AutoSize = True
         Me.Label_vxod_timeout_ext0.Location = New System.Drawing.Point(17, 335)
         Me.Label_vxod_timeout_ext0.Name = "Label_vxod_timeout_ext0"
-        Me.Label_vxod_timeout_ext0.Size = New System.Drawing.Size(PIN_CODE_W1, 13)
+        Me.Label_vxod_timeout_ext0.Size = New System.Drawing.Size(65, 13)
         Me.Label_vxod_timeout_ext0.TabIndex = 197
         Me.Label_vxod_timeout_ext0.Text = "Пауза ( с ): "
         '
         'TextBox_filtr_len_ext0
         '
-        Me.TextBox_filtr_len_ext0.Location = New System.Drawing.Point(DS1820_8_W3, 306)
+        Me.TextBox_filtr_len_ext0.Location = New System.Drawing.Point(130, 306)
         Me.TextBox_filtr_len_ext0.Name = "TextBox_filtr_len_ext0"
-        Me.TextBox_filtr_len_ext0.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_filtr_len_ext0.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_filtr_len_ext0.TabIndex = 196
         '
         'Label_filtr_len_ext0
@@ -505,7 +505,7 @@ Partial Class Form_main
         Me.Label_filtr_len_ext0.AutoSize = True
         Me.Label_filtr_len_ext0.Location = New System.Drawing.Point(17, 309)
         Me.Label_filtr_len_ext0.Name = "Label_filtr_len_ext0"
-        Me.Label_filtr_len_ext0.Size = New System.Drawing.Size(DS1820_1_W2, 13)
+        Me.Label_filtr_len_ext0.Size = New System.Drawing.Size(101, 13)
         Me.Label_filtr_len_ext0.TabIndex = 195
         Me.Label_filtr_len_ext0.Text = "Фильтр ( *10 мс ): "
         '
@@ -513,20 +513,20 @@ Partial Class Form_main
         '
         Me.TextBox_vxod_no_ext0.Location = New System.Drawing.Point(20, 150)
         Me.TextBox_vxod_no_ext0.Name = "TextBox_vxod_no_ext0"
-        Me.TextBox_vxod_no_ext0.Size = New System.Drawing.Size(RADIO_1_W2, 20)
+        Me.TextBox_vxod_no_ext0.Size = New System.Drawing.Size(193, 20)
         Me.TextBox_vxod_no_ext0.TabIndex = 194
         '
         'TextBox_vxod_ok_ext0
         '
         Me.TextBox_vxod_ok_ext0.Location = New System.Drawing.Point(20, 104)
         Me.TextBox_vxod_ok_ext0.Name = "TextBox_vxod_ok_ext0"
-        Me.TextBox_vxod_ok_ext0.Size = New System.Drawing.Size(RADIO_1_W2, 20)
-        Me.TextBox_vxod_ok_ext0.TabIndex = RADIO_1_W2
+        Me.TextBox_vxod_ok_ext0.Size = New System.Drawing.Size(193, 20)
+        Me.TextBox_vxod_ok_ext0.TabIndex = 193
         '
         'Label_vxod_no_ext0
         '
         Me.Label_vxod_no_ext0.AutoSize = True
-        Me.Label_vxod_no_ext0.Location = New System.Drawing.Point(17, IBUTTON_1_W3)
+        Me.Label_vxod_no_ext0.Location = New System.Drawing.Point(17, 134)
         Me.Label_vxod_no_ext0.Name = "Label_vxod_no_ext0"
         Me.Label_vxod_no_ext0.Size = New System.Drawing.Size(196, 13)
         Me.Label_vxod_no_ext0.TabIndex = 192
@@ -535,9 +535,9 @@ Partial Class Form_main
         'Label_vxod_ok_ext0
         '
         Me.Label_vxod_ok_ext0.AutoSize = True
-        Me.Label_vxod_ok_ext0.Location = New System.Drawing.Point(17, OWNER_7_8_GROUP_W)
+        Me.Label_vxod_ok_ext0.Location = New System.Drawing.Point(17, 88)
         Me.Label_vxod_ok_ext0.Name = "Label_vxod_ok_ext0"
-        Me.Label_vxod_ok_ext0.Size = New System.Drawing.Size(RADIO_9_10_GROUP_W, 13)
+        Me.Label_vxod_ok_ext0.Size = New System.Drawing.Size(186, 13)
         Me.Label_vxod_ok_ext0.TabIndex = 191
         Me.Label_vxod_ok_ext0.Text = "Текст в sms при состоянии НОРМА"
         '
@@ -546,8 +546,8 @@ Partial Class Form_main
         Me.Label_vxod_delay_ext0.AutoSize = True
         Me.Label_vxod_delay_ext0.Location = New System.Drawing.Point(17, 285)
         Me.Label_vxod_delay_ext0.Name = "Label_vxod_delay_ext0"
-        Me.Label_vxod_delay_ext0.Size = New System.Drawing.Size(OWNER_1_2_GROUP_W, 13)
-        Me.Label_vxod_delay_ext0.TabIndex = GPRS_PERIOD_W
+        Me.Label_vxod_delay_ext0.Size = New System.Drawing.Size(85, 13)
+        Me.Label_vxod_delay_ext0.TabIndex = 190
         Me.Label_vxod_delay_ext0.Text = "Задержка ( с ): "
         '
         'CheckBox_vxod_24h_ext0
@@ -556,17 +556,17 @@ Partial Class Form_main
         Me.CheckBox_vxod_24h_ext0.Location = New System.Drawing.Point(20, 263)
         Me.CheckBox_vxod_24h_ext0.Name = "CheckBox_vxod_24h_ext0"
         Me.CheckBox_vxod_24h_ext0.Size = New System.Drawing.Size(213, 17)
-        Me.CheckBox_vxod_24h_ext0.TabIndex = RADIO_15_16_GROUP_W
+        Me.CheckBox_vxod_24h_ext0.TabIndex = 189
         Me.CheckBox_vxod_24h_ext0.Text = "режим входа ""КРУГЛОСУТОЧНЫЙ"""
         Me.CheckBox_vxod_24h_ext0.UseVisualStyleBackColor = True
         '
         'CheckBox_vxod_silent_ext0
         '
         Me.CheckBox_vxod_silent_ext0.AutoSize = True
-        Me.CheckBox_vxod_silent_ext0.Location = New System.Drawing.Point(20, IN_1_2_PARAMETER_W)
+        Me.CheckBox_vxod_silent_ext0.Location = New System.Drawing.Point(20, 240)
         Me.CheckBox_vxod_silent_ext0.Name = "CheckBox_vxod_silent_ext0"
         Me.CheckBox_vxod_silent_ext0.Size = New System.Drawing.Size(143, 17)
-        Me.CheckBox_vxod_silent_ext0.TabIndex = RADIO_13_14_GROUP_W
+        Me.CheckBox_vxod_silent_ext0.TabIndex = 188
         Me.CheckBox_vxod_silent_ext0.Text = "режим входа ""ТИХИЙ"""
         Me.CheckBox_vxod_silent_ext0.UseVisualStyleBackColor = True
         '
@@ -576,17 +576,17 @@ Partial Class Form_main
         Me.CheckBox_vxod_gr8_ext0.Location = New System.Drawing.Point(286, 217)
         Me.CheckBox_vxod_gr8_ext0.Name = "CheckBox_vxod_gr8_ext0"
         Me.CheckBox_vxod_gr8_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr8_ext0.TabIndex = RADIO_11_12_GROUP_W
+        Me.CheckBox_vxod_gr8_ext0.TabIndex = 187
         Me.CheckBox_vxod_gr8_ext0.Text = "8"
         Me.CheckBox_vxod_gr8_ext0.UseVisualStyleBackColor = True
         '
         'CheckBox_vxod_gr7_ext0
         '
         Me.CheckBox_vxod_gr7_ext0.AutoSize = True
-        Me.CheckBox_vxod_gr7_ext0.Location = New System.Drawing.Point(RADIO_9_10_PARAMETER_W, 217)
+        Me.CheckBox_vxod_gr7_ext0.Location = New System.Drawing.Point(248, 217)
         Me.CheckBox_vxod_gr7_ext0.Name = "CheckBox_vxod_gr7_ext0"
         Me.CheckBox_vxod_gr7_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr7_ext0.TabIndex = RADIO_9_10_GROUP_W
+        Me.CheckBox_vxod_gr7_ext0.TabIndex = 186
         Me.CheckBox_vxod_gr7_ext0.Text = "7"
         Me.CheckBox_vxod_gr7_ext0.UseVisualStyleBackColor = True
         '
@@ -596,27 +596,27 @@ Partial Class Form_main
         Me.CheckBox_vxod_gr6_ext0.Location = New System.Drawing.Point(210, 217)
         Me.CheckBox_vxod_gr6_ext0.Name = "CheckBox_vxod_gr6_ext0"
         Me.CheckBox_vxod_gr6_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr6_ext0.TabIndex = RADIO_7_8_GROUP_W
+        Me.CheckBox_vxod_gr6_ext0.TabIndex = 185
         Me.CheckBox_vxod_gr6_ext0.Text = "6"
         Me.CheckBox_vxod_gr6_ext0.UseVisualStyleBackColor = True
         '
         'CheckBox_vxod_gr5_ext0
         '
         Me.CheckBox_vxod_gr5_ext0.AutoSize = True
-        Me.CheckBox_vxod_gr5_ext0.Location = New System.Drawing.Point(IBUTTON_9_10_GROUP_W, 217)
+        Me.CheckBox_vxod_gr5_ext0.Location = New System.Drawing.Point(172, 217)
         Me.CheckBox_vxod_gr5_ext0.Name = "CheckBox_vxod_gr5_ext0"
         Me.CheckBox_vxod_gr5_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr5_ext0.TabIndex = RADIO_5_6_GROUP_W
+        Me.CheckBox_vxod_gr5_ext0.TabIndex = 184
         Me.CheckBox_vxod_gr5_ext0.Text = "5"
         Me.CheckBox_vxod_gr5_ext0.UseVisualStyleBackColor = True
         '
         'CheckBox_vxod_gr4_ext0
         '
         Me.CheckBox_vxod_gr4_ext0.AutoSize = True
-        Me.CheckBox_vxod_gr4_ext0.Location = New System.Drawing.Point(IBUTTON_1_W3, 217)
+        Me.CheckBox_vxod_gr4_ext0.Location = New System.Drawing.Point(134, 217)
         Me.CheckBox_vxod_gr4_ext0.Name = "CheckBox_vxod_gr4_ext0"
         Me.CheckBox_vxod_gr4_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr4_ext0.TabIndex = RADIO_3_4_GROUP_W
+        Me.CheckBox_vxod_gr4_ext0.TabIndex = 183
         Me.CheckBox_vxod_gr4_ext0.Text = "4"
         Me.CheckBox_vxod_gr4_ext0.UseVisualStyleBackColor = True
         '
@@ -626,17 +626,17 @@ Partial Class Form_main
         Me.CheckBox_vxod_gr3_ext0.Location = New System.Drawing.Point(96, 217)
         Me.CheckBox_vxod_gr3_ext0.Name = "CheckBox_vxod_gr3_ext0"
         Me.CheckBox_vxod_gr3_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr3_ext0.TabIndex = RADIO_1_2_GROUP_W
+        Me.CheckBox_vxod_gr3_ext0.TabIndex = 182
         Me.CheckBox_vxod_gr3_ext0.Text = "3"
         Me.CheckBox_vxod_gr3_ext0.UseVisualStyleBackColor = True
         '
         'CheckBox_vxod_gr2_ext0
         '
         Me.CheckBox_vxod_gr2_ext0.AutoSize = True
-        Me.CheckBox_vxod_gr2_ext0.Location = New System.Drawing.Point(OWNER8_PHONE_W2, 217)
+        Me.CheckBox_vxod_gr2_ext0.Location = New System.Drawing.Point(58, 217)
         Me.CheckBox_vxod_gr2_ext0.Name = "CheckBox_vxod_gr2_ext0"
         Me.CheckBox_vxod_gr2_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr2_ext0.TabIndex = ANSWER_ARM_PARAMETER_W
+        Me.CheckBox_vxod_gr2_ext0.TabIndex = 181
         Me.CheckBox_vxod_gr2_ext0.Text = "2"
         Me.CheckBox_vxod_gr2_ext0.UseVisualStyleBackColor = True
         '
@@ -646,7 +646,7 @@ Partial Class Form_main
         Me.CheckBox_vxod_gr1_ext0.Location = New System.Drawing.Point(20, 217)
         Me.CheckBox_vxod_gr1_ext0.Name = "CheckBox_vxod_gr1_ext0"
         Me.CheckBox_vxod_gr1_ext0.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr1_ext0.TabIndex = SMS_RING_W
+        Me.CheckBox_vxod_gr1_ext0.TabIndex = 180
         Me.CheckBox_vxod_gr1_ext0.Text = "1"
         Me.CheckBox_vxod_gr1_ext0.UseVisualStyleBackColor = True
         '
@@ -656,16 +656,16 @@ Partial Class Form_main
         Me.Label_vxod_gr_ext0.Location = New System.Drawing.Point(17, 201)
         Me.Label_vxod_gr_ext0.Name = "Label_vxod_gr_ext0"
         Me.Label_vxod_gr_ext0.Size = New System.Drawing.Size(202, 13)
-        Me.Label_vxod_gr_ext0.TabIndex = SMS_ARM_DISARM_W
+        Me.Label_vxod_gr_ext0.TabIndex = 179
         Me.Label_vxod_gr_ext0.Text = "Принадлежность к охранным группам"
         '
         'Label_input_ext0
         '
         Me.Label_input_ext0.AutoSize = True
-        Me.Label_input_ext0.Location = New System.Drawing.Point(TAMPER_KB2_ALARM_EVENT, 15)
+        Me.Label_input_ext0.Location = New System.Drawing.Point(30, 15)
         Me.Label_input_ext0.Name = "Label_input_ext0"
-        Me.Label_input_ext0.Size = New System.Drawing.Size(TAMPER_KB2_ALARM_EVENT, 13)
-        Me.Label_input_ext0.TabIndex = TAMPER_220_GROUP_W
+        Me.Label_input_ext0.Size = New System.Drawing.Size(30, 13)
+        Me.Label_input_ext0.TabIndex = 178
         Me.Label_input_ext0.Text = "вход"
         '
         'TabPage_ext0_output
@@ -689,9 +689,9 @@ Partial Class Form_main
         Me.TabPage_ext0_output.Controls.Add(Me.Label_output_function_ext0)
         Me.TabPage_ext0_output.Controls.Add(Me.ComboBox_out_function_ext0)
         Me.TabPage_ext0_output.Controls.Add(Me.Label_output_ext0)
-        Me.TabPage_ext0_output.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_ext0_output.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_ext0_output.Name = "TabPage_ext0_output"
-        Me.TabPage_ext0_output.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_ext0_output.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_ext0_output.TabIndex = 16
         Me.TabPage_ext0_output.Text = "e0_o"
         Me.TabPage_ext0_output.UseVisualStyleBackColor = True
@@ -701,7 +701,7 @@ Partial Class Form_main
         Me.CheckBox_in_active.AutoSize = True
         Me.CheckBox_in_active.Location = New System.Drawing.Point(261, 3)
         Me.CheckBox_in_active.Name = "CheckBox_in_active"
-        Me.CheckBox_in_active.Size = New System.Drawing.Size(DS1820_8_W2, 17)
+        Me.CheckBox_in_active.Size = New System.Drawing.Size(129, 17)
         Me.CheckBox_in_active.TabIndex = 152
         Me.CheckBox_in_active.Text = "вход вместо выхода"
         Me.CheckBox_in_active.UseVisualStyleBackColor = True
@@ -709,7 +709,7 @@ Partial Class Form_main
         'Label_check_group_ext0
         '
         Me.Label_check_group_ext0.AutoSize = True
-        Me.Label_check_group_ext0.Location = New System.Drawing.Point(16, DS1820_1_W3)
+        Me.Label_check_group_ext0.Location = New System.Drawing.Point(16, 102)
         Me.Label_check_group_ext0.Name = "Label_check_group_ext0"
         Me.Label_check_group_ext0.Size = New System.Drawing.Size(94, 13)
         Me.Label_check_group_ext0.TabIndex = 151
@@ -719,7 +719,7 @@ Partial Class Form_main
         'Label_wired_vxod_ext0
         '
         Me.Label_wired_vxod_ext0.AutoSize = True
-        Me.Label_wired_vxod_ext0.Location = New System.Drawing.Point(16, DS1820_1_W3)
+        Me.Label_wired_vxod_ext0.Location = New System.Drawing.Point(16, 102)
         Me.Label_wired_vxod_ext0.Name = "Label_wired_vxod_ext0"
         Me.Label_wired_vxod_ext0.Size = New System.Drawing.Size(146, 13)
         Me.Label_wired_vxod_ext0.TabIndex = 150
@@ -739,9 +739,9 @@ Partial Class Form_main
         'Label_output_group_armed_ext0
         '
         Me.Label_output_group_armed_ext0.AutoSize = True
-        Me.Label_output_group_armed_ext0.Location = New System.Drawing.Point(16, DS1820_1_W3)
+        Me.Label_output_group_armed_ext0.Location = New System.Drawing.Point(16, 102)
         Me.Label_output_group_armed_ext0.Name = "Label_output_group_armed_ext0"
-        Me.Label_output_group_armed_ext0.Size = New System.Drawing.Size(RADIO_1_2_GROUP_W, 13)
+        Me.Label_output_group_armed_ext0.Size = New System.Drawing.Size(182, 13)
         Me.Label_output_group_armed_ext0.TabIndex = 148
         Me.Label_output_group_armed_ext0.Text = "Включение, если в охране группы:"
         Me.Label_output_group_armed_ext0.Visible = False
@@ -759,7 +759,7 @@ Partial Class Form_main
         'CheckBox_output_gr7_ext0
         '
         Me.CheckBox_output_gr7_ext0.AutoSize = True
-        Me.CheckBox_output_gr7_ext0.Location = New System.Drawing.Point(RADIO_7_8_PARAMETER_W, 118)
+        Me.CheckBox_output_gr7_ext0.Location = New System.Drawing.Point(247, 118)
         Me.CheckBox_output_gr7_ext0.Name = "CheckBox_output_gr7_ext0"
         Me.CheckBox_output_gr7_ext0.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr7_ext0.TabIndex = 146
@@ -779,7 +779,7 @@ Partial Class Form_main
         'CheckBox_output_gr5_ext0
         '
         Me.CheckBox_output_gr5_ext0.AutoSize = True
-        Me.CheckBox_output_gr5_ext0.Location = New System.Drawing.Point(IBUTTON_7_8_GROUP_W, 118)
+        Me.CheckBox_output_gr5_ext0.Location = New System.Drawing.Point(171, 118)
         Me.CheckBox_output_gr5_ext0.Name = "CheckBox_output_gr5_ext0"
         Me.CheckBox_output_gr5_ext0.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr5_ext0.TabIndex = 144
@@ -789,7 +789,7 @@ Partial Class Form_main
         'CheckBox_output_gr4_ext0
         '
         Me.CheckBox_output_gr4_ext0.AutoSize = True
-        Me.CheckBox_output_gr4_ext0.Location = New System.Drawing.Point(IBUTTON_1_W2, 118)
+        Me.CheckBox_output_gr4_ext0.Location = New System.Drawing.Point(133, 118)
         Me.CheckBox_output_gr4_ext0.Name = "CheckBox_output_gr4_ext0"
         Me.CheckBox_output_gr4_ext0.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr4_ext0.TabIndex = 143
@@ -809,7 +809,7 @@ Partial Class Form_main
         'CheckBox_output_gr2_ext0
         '
         Me.CheckBox_output_gr2_ext0.AutoSize = True
-        Me.CheckBox_output_gr2_ext0.Location = New System.Drawing.Point(OWNER8_PHONE_W1, 118)
+        Me.CheckBox_output_gr2_ext0.Location = New System.Drawing.Point(57, 118)
         Me.CheckBox_output_gr2_ext0.Name = "CheckBox_output_gr2_ext0"
         Me.CheckBox_output_gr2_ext0.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr2_ext0.TabIndex = 141
@@ -819,7 +819,7 @@ Partial Class Form_main
         'CheckBox_output_gr1_ext0
         '
         Me.CheckBox_output_gr1_ext0.AutoSize = True
-        Me.CheckBox_output_gr1_ext0.Location = New System.Drawing.Point(Balance_len, 118)
+        Me.CheckBox_output_gr1_ext0.Location = New System.Drawing.Point(19, 118)
         Me.CheckBox_output_gr1_ext0.Name = "CheckBox_output_gr1_ext0"
         Me.CheckBox_output_gr1_ext0.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr1_ext0.TabIndex = 140
@@ -829,17 +829,17 @@ Partial Class Form_main
         'Label_output_group_trevoga_ext0
         '
         Me.Label_output_group_trevoga_ext0.AutoSize = True
-        Me.Label_output_group_trevoga_ext0.Location = New System.Drawing.Point(15, DS1820_1_W3)
+        Me.Label_output_group_trevoga_ext0.Location = New System.Drawing.Point(15, 102)
         Me.Label_output_group_trevoga_ext0.Name = "Label_output_group_trevoga_ext0"
-        Me.Label_output_group_trevoga_ext0.Size = New System.Drawing.Size(DS1820_7_8_T_NAGREV_W, 13)
+        Me.Label_output_group_trevoga_ext0.Size = New System.Drawing.Size(227, 13)
         Me.Label_output_group_trevoga_ext0.TabIndex = 139
         Me.Label_output_group_trevoga_ext0.Text = "Включение при тревоге датчика из группы:"
         '
         'TextBox_output_len_ext0
         '
-        Me.TextBox_output_len_ext0.Location = New System.Drawing.Point(IBUTTON_11_12_GROUP_W, 72)
+        Me.TextBox_output_len_ext0.Location = New System.Drawing.Point(173, 72)
         Me.TextBox_output_len_ext0.Name = "TextBox_output_len_ext0"
-        Me.TextBox_output_len_ext0.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_output_len_ext0.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_output_len_ext0.TabIndex = 138
         '
         'Label_output_len_ext0
@@ -864,7 +864,7 @@ Partial Class Form_main
         '
         Me.ComboBox_out_function_ext0.FormattingEnabled = True
         Me.ComboBox_out_function_ext0.Items.AddRange(New Object() {"обычный режим", "индикатор состояния охраны ГРУПП", "импульс при постановке на охрану ГРУПП", "импульс при снятии с охраны ГРУПП", "импульс при постановке/снятии охраны ГРУПП", "обычный режим + управление звонком пользователя", "резерв", "СИРЕНА", "СВЕТОДИОД", "резерв"})
-        Me.ComboBox_out_function_ext0.Location = New System.Drawing.Point(IBUTTON_1_W2, 48)
+        Me.ComboBox_out_function_ext0.Location = New System.Drawing.Point(133, 48)
         Me.ComboBox_out_function_ext0.Name = "ComboBox_out_function_ext0"
         Me.ComboBox_out_function_ext0.Size = New System.Drawing.Size(315, 21)
         Me.ComboBox_out_function_ext0.TabIndex = 135
@@ -874,8 +874,8 @@ Partial Class Form_main
         Me.Label_output_ext0.AutoSize = True
         Me.Label_output_ext0.Location = New System.Drawing.Point(32, 17)
         Me.Label_output_ext0.Name = "Label_output_ext0"
-        Me.Label_output_ext0.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 13)
-        Me.Label_output_ext0.TabIndex = IBUTTON_1_W3
+        Me.Label_output_ext0.Size = New System.Drawing.Size(38, 13)
+        Me.Label_output_ext0.TabIndex = 134
         Me.Label_output_ext0.Text = "выход"
         '
         'TabPage2
@@ -939,7 +939,7 @@ Partial Class Form_main
         'Label_tcp_server
         '
         Me.Label_tcp_server.AutoSize = True
-        Me.Label_tcp_server.Location = New System.Drawing.Point(734, IButton_max)
+        Me.Label_tcp_server.Location = New System.Drawing.Point(734, 12)
         Me.Label_tcp_server.Name = "Label_tcp_server"
     End Sub
 

@@ -25,7 +25,7 @@ Partial Class Form_main
         Me.Label_sockets.AutoSize = True
         Me.Label_sockets.Location = New System.Drawing.Point(568, 55)
         Me.Label_sockets.Name = "Label_sockets"
-        Me.Label_sockets.Size = New System.Drawing.Size(IBUTTON_1_2_GROUP_W, 13)
+        Me.Label_sockets.Size = New System.Drawing.Size(168, 13)
         Me.Label_sockets.TabIndex = 46
         Me.Label_sockets.Text = "СОСТОЯНИЕ РАДИОРОЗЕТОК"
         '
@@ -69,27 +69,27 @@ Partial Class Form_main
         'Label_adc3
         '
         Me.Label_adc3.AutoSize = True
-        Me.Label_adc3.Location = New System.Drawing.Point(IButton_max, 310)
+        Me.Label_adc3.Location = New System.Drawing.Point(12, 310)
         Me.Label_adc3.Name = "Label_adc3"
-        Me.Label_adc3.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 13)
+        Me.Label_adc3.Size = New System.Drawing.Size(38, 13)
         Me.Label_adc3.TabIndex = 44
         Me.Label_adc3.Text = "ADC3:"
         '
         'Label_adc2
         '
         Me.Label_adc2.AutoSize = True
-        Me.Label_adc2.Location = New System.Drawing.Point(IButton_max, 288)
+        Me.Label_adc2.Location = New System.Drawing.Point(12, 288)
         Me.Label_adc2.Name = "Label_adc2"
-        Me.Label_adc2.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 13)
+        Me.Label_adc2.Size = New System.Drawing.Size(38, 13)
         Me.Label_adc2.TabIndex = 43
         Me.Label_adc2.Text = "ADC2:"
         '
         'Label_adc1
         '
         Me.Label_adc1.AutoSize = True
-        Me.Label_adc1.Location = New System.Drawing.Point(IButton_max, 266)
+        Me.Label_adc1.Location = New System.Drawing.Point(12, 266)
         Me.Label_adc1.Name = "Label_adc1"
-        Me.Label_adc1.Size = New System.Drawing.Size(TAMPER_NORMA_EVENT, 13)
+        Me.Label_adc1.Size = New System.Drawing.Size(38, 13)
         Me.Label_adc1.TabIndex = 41
         Me.Label_adc1.Text = "ADC1:"
         '
@@ -98,8 +98,8 @@ Partial Class Form_main
         Me.Label_ext_board_state.AutoSize = True
         Me.Label_ext_board_state.Location = New System.Drawing.Point(265, 320)
         Me.Label_ext_board_state.Name = "Label_ext_board_state"
-        Me.Label_ext_board_state.Size = New System.Drawing.Size(IN_5_6_PARAMETER_W, 13)
-        Me.Label_ext_board_state.TabIndex = T_MAX
+        Me.Label_ext_board_state.Size = New System.Drawing.Size(242, 13)
+        Me.Label_ext_board_state.TabIndex = 40
         Me.Label_ext_board_state.Text = "СОСТОЯНИЕ ПЛАТ РАСШИРЕНИЯ ПО RS485"
         Me.Label_ext_board_state.Visible = False
         '
@@ -168,28 +168,28 @@ Partial Class Form_main
         'Label_code_
         '
         Me.Label_code_.AutoSize = True
-        Me.Label_code_.Location = New System.Drawing.Point(657, IButton_max)
+        Me.Label_code_.Location = New System.Drawing.Point(657, 12)
         Me.Label_code_.Name = "Label_code_"
-        Me.Label_code_.Size = New System.Drawing.Size(TAMPER_KB1_ALARM_EVENT, 13)
-        Me.Label_code_.TabIndex = TAMPER_NORMA_EVENT
+        Me.Label_code_.Size = New System.Drawing.Size(28, 13)
+        Me.Label_code_.TabIndex = 38
         Me.Label_code_.Text = "код:"
         '
         'TextBox_code_
         '
         Me.TextBox_code_.Location = New System.Drawing.Point(691, 9)
         Me.TextBox_code_.Name = "TextBox_code_"
-        Me.TextBox_code_.Size = New System.Drawing.Size(TAMPER_ALARM_EVENT, 20)
-        Me.TextBox_code_.TabIndex = TAMPER_ALARM_EVENT
+        Me.TextBox_code_.Size = New System.Drawing.Size(37, 20)
+        Me.TextBox_code_.TabIndex = 37
         Me.TextBox_code_.Text = "1234"
         Me.TextBox_code_.UseSystemPasswordChar = True
         '
         'Label_connection
         '
         Me.Label_connection.AutoSize = True
-        Me.Label_connection.Location = New System.Drawing.Point(464, EXT_POWER_ON_EVENT)
+        Me.Label_connection.Location = New System.Drawing.Point(464, 34)
         Me.Label_connection.Name = "Label_connection"
         Me.Label_connection.Size = New System.Drawing.Size(13, 13)
-        Me.Label_connection.TabIndex = MAIN_POWER_LOW_EVENT
+        Me.Label_connection.TabIndex = 36
         Me.Label_connection.Text = "_"
         '
         'Button_server
@@ -197,17 +197,17 @@ Partial Class Form_main
         Me.Button_server.Location = New System.Drawing.Point(401, 6)
         Me.Button_server.Name = "Button_server"
         Me.Button_server.Size = New System.Drawing.Size(93, 25)
-        Me.Button_server.TabIndex = EXT_POWER_OFF_EVENT
+        Me.Button_server.TabIndex = 35
         Me.Button_server.Text = "Соединиться"
         Me.Button_server.UseVisualStyleBackColor = True
         '
         'Label_imei
         '
         Me.Label_imei.AutoSize = True
-        Me.Label_imei.Location = New System.Drawing.Point(500, IButton_max)
+        Me.Label_imei.Location = New System.Drawing.Point(500, 12)
         Me.Label_imei.Name = "Label_imei"
         Me.Label_imei.Size = New System.Drawing.Size(32, 13)
-        Me.Label_imei.TabIndex = EXT_POWER_ON_EVENT
+        Me.Label_imei.TabIndex = 34
         Me.Label_imei.Text = "IMEI:"
         '
         'TextBox_imei
@@ -215,21 +215,21 @@ Partial Class Form_main
         Me.TextBox_imei.Location = New System.Drawing.Point(538, 9)
         Me.TextBox_imei.Name = "TextBox_imei"
         Me.TextBox_imei.Size = New System.Drawing.Size(113, 20)
-        Me.TextBox_imei.TabIndex = DISARMED_EVENT
+        Me.TextBox_imei.TabIndex = 33
         '
         'Label_rf_data
         '
         Me.Label_rf_data.AutoSize = True
         Me.Label_rf_data.Location = New System.Drawing.Point(154, 288)
         Me.Label_rf_data.Name = "Label_rf_data"
-        Me.Label_rf_data.Size = New System.Drawing.Size(IBUTTON_LOOP, 13)
+        Me.Label_rf_data.Size = New System.Drawing.Size(91, 13)
         Me.Label_rf_data.TabIndex = 32
         Me.Label_rf_data.Text = "Радиоприемник:"
         '
         'Label_power
         '
         Me.Label_power.AutoSize = True
-        Me.Label_power.Location = New System.Drawing.Point(RADIO_1_2_PARAMETER_W, EXT_POWER_ON_EVENT)
+        Me.Label_power.Location = New System.Drawing.Point(244, 34)
         Me.Label_power.Name = "Label_power"
         Me.Label_power.Size = New System.Drawing.Size(111, 13)
         Me.Label_power.TabIndex = 31
@@ -238,19 +238,19 @@ Partial Class Form_main
         'Label_tamper_state
         '
         Me.Label_tamper_state.AutoSize = True
-        Me.Label_tamper_state.Location = New System.Drawing.Point(IButton_max, RADIO_1_2_PARAMETER_W)
+        Me.Label_tamper_state.Location = New System.Drawing.Point(12, 244)
         Me.Label_tamper_state.Name = "Label_tamper_state"
         Me.Label_tamper_state.Size = New System.Drawing.Size(49, 13)
-        Me.Label_tamper_state.TabIndex = TAMPER_KB2_ALARM_EVENT
+        Me.Label_tamper_state.TabIndex = 30
         Me.Label_tamper_state.Text = "Тампер:"
         '
         'Label_220_state
         '
         Me.Label_220_state.AutoSize = True
-        Me.Label_220_state.Location = New System.Drawing.Point(RADIO_1_2_PARAMETER_W, IButton_max)
+        Me.Label_220_state.Location = New System.Drawing.Point(244, 12)
         Me.Label_220_state.Name = "Label_220_state"
-        Me.Label_220_state.Size = New System.Drawing.Size(EXT_POWER_OFF_EVENT, 13)
-        Me.Label_220_state.TabIndex = TAMPER_KB1_NORMA_EVENT
+        Me.Label_220_state.Size = New System.Drawing.Size(35, 13)
+        Me.Label_220_state.TabIndex = 29
         Me.Label_220_state.Text = "220В:"
         '
         'Label_termo_8_state
@@ -259,7 +259,7 @@ Partial Class Form_main
         Me.Label_termo_8_state.Location = New System.Drawing.Point(264, 220)
         Me.Label_termo_8_state.Name = "Label_termo_8_state"
         Me.Label_termo_8_state.Size = New System.Drawing.Size(52, 13)
-        Me.Label_termo_8_state.TabIndex = TAMPER_KB1_ALARM_EVENT
+        Me.Label_termo_8_state.TabIndex = 28
         Me.Label_termo_8_state.Text = "Термо-8:"
         '
         'Label_termo_7_state
@@ -274,7 +274,7 @@ Partial Class Form_main
         'Label_termo_6_state
         '
         Me.Label_termo_6_state.AutoSize = True
-        Me.Label_termo_6_state.Location = New System.Drawing.Point(264, DS1820_5_6_GROUP_W)
+        Me.Label_termo_6_state.Location = New System.Drawing.Point(264, 176)
         Me.Label_termo_6_state.Name = "Label_termo_6_state"
         Me.Label_termo_6_state.Size = New System.Drawing.Size(52, 13)
         Me.Label_termo_6_state.TabIndex = 26
@@ -292,7 +292,7 @@ Partial Class Form_main
         'Label_termo_4_state
         '
         Me.Label_termo_4_state.AutoSize = True
-        Me.Label_termo_4_state.Location = New System.Drawing.Point(264, DS1820_8_W4)
+        Me.Label_termo_4_state.Location = New System.Drawing.Point(264, 131)
         Me.Label_termo_4_state.Name = "Label_termo_4_state"
         Me.Label_termo_4_state.Size = New System.Drawing.Size(52, 13)
         Me.Label_termo_4_state.TabIndex = 24
@@ -310,7 +310,7 @@ Partial Class Form_main
         'Label_termo_2_state
         '
         Me.Label_termo_2_state.AutoSize = True
-        Me.Label_termo_2_state.Location = New System.Drawing.Point(264, OWNER_5_6_GROUP_W)
+        Me.Label_termo_2_state.Location = New System.Drawing.Point(264, 87)
         Me.Label_termo_2_state.Name = "Label_termo_2_state"
         Me.Label_termo_2_state.Size = New System.Drawing.Size(52, 13)
         Me.Label_termo_2_state.TabIndex = 22
@@ -319,7 +319,7 @@ Partial Class Form_main
         'Label_termo_1_state
         '
         Me.Label_termo_1_state.AutoSize = True
-        Me.Label_termo_1_state.Location = New System.Drawing.Point(264, PIN_CODE_W1)
+        Me.Label_termo_1_state.Location = New System.Drawing.Point(264, 65)
         Me.Label_termo_1_state.Name = "Label_termo_1_state"
         Me.Label_termo_1_state.Size = New System.Drawing.Size(52, 13)
         Me.Label_termo_1_state.TabIndex = 21
@@ -340,13 +340,13 @@ Partial Class Form_main
         Me.Label_output_7_state.Location = New System.Drawing.Point(154, 198)
         Me.Label_output_7_state.Name = "Label_output_7_state"
         Me.Label_output_7_state.Size = New System.Drawing.Size(51, 13)
-        Me.Label_output_7_state.TabIndex = Balance_len
+        Me.Label_output_7_state.TabIndex = 19
         Me.Label_output_7_state.Text = "Выход-7:"
         '
         'Label_output_6_state
         '
         Me.Label_output_6_state.AutoSize = True
-        Me.Label_output_6_state.Location = New System.Drawing.Point(154, DS1820_5_6_GROUP_W)
+        Me.Label_output_6_state.Location = New System.Drawing.Point(154, 176)
         Me.Label_output_6_state.Name = "Label_output_6_state"
         Me.Label_output_6_state.Size = New System.Drawing.Size(51, 13)
         Me.Label_output_6_state.TabIndex = 18
@@ -364,7 +364,7 @@ Partial Class Form_main
         'Label_output_4_state
         '
         Me.Label_output_4_state.AutoSize = True
-        Me.Label_output_4_state.Location = New System.Drawing.Point(154, DS1820_8_W4)
+        Me.Label_output_4_state.Location = New System.Drawing.Point(154, 131)
         Me.Label_output_4_state.Name = "Label_output_4_state"
         Me.Label_output_4_state.Size = New System.Drawing.Size(51, 13)
         Me.Label_output_4_state.TabIndex = 16
@@ -382,7 +382,7 @@ Partial Class Form_main
         'Label_output_2_state
         '
         Me.Label_output_2_state.AutoSize = True
-        Me.Label_output_2_state.Location = New System.Drawing.Point(154, OWNER_5_6_GROUP_W)
+        Me.Label_output_2_state.Location = New System.Drawing.Point(154, 87)
         Me.Label_output_2_state.Name = "Label_output_2_state"
         Me.Label_output_2_state.Size = New System.Drawing.Size(51, 13)
         Me.Label_output_2_state.TabIndex = 14
@@ -391,7 +391,7 @@ Partial Class Form_main
         'Label_output_1_state
         '
         Me.Label_output_1_state.AutoSize = True
-        Me.Label_output_1_state.Location = New System.Drawing.Point(154, PIN_CODE_W1)
+        Me.Label_output_1_state.Location = New System.Drawing.Point(154, 65)
         Me.Label_output_1_state.Name = "Label_output_1_state"
         Me.Label_output_1_state.Size = New System.Drawing.Size(51, 13)
         Me.Label_output_1_state.TabIndex = 13
@@ -403,13 +403,13 @@ Partial Class Form_main
         Me.Label_GSM_level.Location = New System.Drawing.Point(154, 266)
         Me.Label_GSM_level.Name = "Label_GSM_level"
         Me.Label_GSM_level.Size = New System.Drawing.Size(81, 13)
-        Me.Label_GSM_level.TabIndex = IButton_max
+        Me.Label_GSM_level.TabIndex = 12
         Me.Label_GSM_level.Text = "Уровень GSM:"
         '
         'Button_stop_state
         '
         Me.Button_stop_state.Enabled = False
-        Me.Button_stop_state.Location = New System.Drawing.Point(RADIO_LOOP, 6)
+        Me.Button_stop_state.Location = New System.Drawing.Point(89, 6)
         Me.Button_stop_state.Name = "Button_stop_state"
         Me.Button_stop_state.Size = New System.Drawing.Size(73, 25)
         Me.Button_stop_state.TabIndex = 11
@@ -422,7 +422,7 @@ Partial Class Form_main
         Me.Label_input_8_state.Location = New System.Drawing.Point(15, 220)
         Me.Label_input_8_state.Name = "Label_input_8_state"
         Me.Label_input_8_state.Size = New System.Drawing.Size(43, 13)
-        Me.Label_input_8_state.TabIndex = devision
+        Me.Label_input_8_state.TabIndex = 10
         Me.Label_input_8_state.Text = "Вход-8:"
         '
         'Label_input_7_state
@@ -437,7 +437,7 @@ Partial Class Form_main
         'Label_input_6_state
         '
         Me.Label_input_6_state.AutoSize = True
-        Me.Label_input_6_state.Location = New System.Drawing.Point(15, DS1820_5_6_GROUP_W)
+        Me.Label_input_6_state.Location = New System.Drawing.Point(15, 176)
         Me.Label_input_6_state.Name = "Label_input_6_state"
         Me.Label_input_6_state.Size = New System.Drawing.Size(43, 13)
         Me.Label_input_6_state.TabIndex = 8
@@ -455,7 +455,7 @@ Partial Class Form_main
         'Label_input_4_state
         '
         Me.Label_input_4_state.AutoSize = True
-        Me.Label_input_4_state.Location = New System.Drawing.Point(15, DS1820_8_W4)
+        Me.Label_input_4_state.Location = New System.Drawing.Point(15, 131)
         Me.Label_input_4_state.Name = "Label_input_4_state"
         Me.Label_input_4_state.Size = New System.Drawing.Size(43, 13)
         Me.Label_input_4_state.TabIndex = 6
@@ -473,7 +473,7 @@ Partial Class Form_main
         'Label_input_2_state
         '
         Me.Label_input_2_state.AutoSize = True
-        Me.Label_input_2_state.Location = New System.Drawing.Point(15, OWNER_5_6_GROUP_W)
+        Me.Label_input_2_state.Location = New System.Drawing.Point(15, 87)
         Me.Label_input_2_state.Name = "Label_input_2_state"
         Me.Label_input_2_state.Size = New System.Drawing.Size(43, 13)
         Me.Label_input_2_state.TabIndex = 4
@@ -482,7 +482,7 @@ Partial Class Form_main
         'Label_input_1_state
         '
         Me.Label_input_1_state.AutoSize = True
-        Me.Label_input_1_state.Location = New System.Drawing.Point(15, PIN_CODE_W1)
+        Me.Label_input_1_state.Location = New System.Drawing.Point(15, 65)
         Me.Label_input_1_state.Name = "Label_input_1_state"
         Me.Label_input_1_state.Size = New System.Drawing.Size(43, 13)
         Me.Label_input_1_state.TabIndex = 3
@@ -491,7 +491,7 @@ Partial Class Form_main
         'Label_current_data
         '
         Me.Label_current_data.AutoSize = True
-        Me.Label_current_data.Location = New System.Drawing.Point(154, RADIO_1_2_PARAMETER_W)
+        Me.Label_current_data.Location = New System.Drawing.Point(154, 244)
         Me.Label_current_data.Name = "Label_current_data"
         Me.Label_current_data.Size = New System.Drawing.Size(16, 13)
         Me.Label_current_data.TabIndex = 2
@@ -512,7 +512,7 @@ Partial Class Form_main
         Me.Button_start_state.Enabled = False
         Me.Button_start_state.Location = New System.Drawing.Point(15, 6)
         Me.Button_start_state.Name = "Button_start_state"
-        Me.Button_start_state.Size = New System.Drawing.Size(OUTPUT_STATE_W, 25)
+        Me.Button_start_state.Size = New System.Drawing.Size(68, 25)
         Me.Button_start_state.TabIndex = 0
         Me.Button_start_state.Text = "Старт"
         Me.Button_start_state.UseVisualStyleBackColor = True
@@ -533,9 +533,9 @@ Partial Class Form_main
         'Label_path
         '
         Me.Label_path.AutoSize = True
-        Me.Label_path.Location = New System.Drawing.Point(ANSWER_ARM_PARAMETER_W, 20)
+        Me.Label_path.Location = New System.Drawing.Point(181, 20)
         Me.Label_path.Name = "Label_path"
-        Me.Label_path.Size = New System.Drawing.Size(TAMPER_KB1_NORMA_EVENT, 13)
+        Me.Label_path.Size = New System.Drawing.Size(29, 13)
         Me.Label_path.TabIndex = 6
         Me.Label_path.Text = "Path"
         Me.Label_path.Visible = False
@@ -586,7 +586,7 @@ Partial Class Form_main
         'RichTextBox2
         '
         Me.RichTextBox2.Font = New System.Drawing.Font("Arial Narrow", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
-        Me.RichTextBox2.Location = New System.Drawing.Point(RADIO_1_2_PARAMETER_W, 14)
+        Me.RichTextBox2.Location = New System.Drawing.Point(244, 14)
         Me.RichTextBox2.Name = "RichTextBox2"
         Me.RichTextBox2.ReadOnly = True
         Me.RichTextBox2.Size = New System.Drawing.Size(622, 530)
@@ -596,7 +596,7 @@ Partial Class Form_main
         'Label_server_file_name
         '
         Me.Label_server_file_name.AutoSize = True
-        Me.Label_server_file_name.Location = New System.Drawing.Point(8, TAMPER_KB2_ALARM_EVENT)
+        Me.Label_server_file_name.Location = New System.Drawing.Point(8, 30)
         Me.Label_server_file_name.Name = "Label_server_file_name"
         Me.Label_server_file_name.Size = New System.Drawing.Size(98, 13)
         Me.Label_server_file_name.TabIndex = 113
@@ -613,16 +613,16 @@ Partial Class Form_main
         '
         Me.Button_server_delete_file.Location = New System.Drawing.Point(11, 117)
         Me.Button_server_delete_file.Name = "Button_server_delete_file"
-        Me.Button_server_delete_file.Size = New System.Drawing.Size(DS1820_1_2_T_NAGREV_W, 26)
+        Me.Button_server_delete_file.Size = New System.Drawing.Size(224, 26)
         Me.Button_server_delete_file.TabIndex = 5
         Me.Button_server_delete_file.Text = "Удалить файл с сервера"
         Me.Button_server_delete_file.UseVisualStyleBackColor = True
         '
         'Button_server_download_file
         '
-        Me.Button_server_download_file.Location = New System.Drawing.Point(11, OWNER_1_2_GROUP_W)
+        Me.Button_server_download_file.Location = New System.Drawing.Point(11, 85)
         Me.Button_server_download_file.Name = "Button_server_download_file"
-        Me.Button_server_download_file.Size = New System.Drawing.Size(DS1820_1_2_T_NAGREV_W, 26)
+        Me.Button_server_download_file.Size = New System.Drawing.Size(224, 26)
         Me.Button_server_download_file.TabIndex = 4
         Me.Button_server_download_file.Text = "Скачать файл с сервера"
         Me.Button_server_download_file.UseVisualStyleBackColor = True
@@ -631,7 +631,7 @@ Partial Class Form_main
         '
         Me.Button_server_upload_file.Location = New System.Drawing.Point(11, 53)
         Me.Button_server_upload_file.Name = "Button_server_upload_file"
-        Me.Button_server_upload_file.Size = New System.Drawing.Size(DS1820_1_2_T_NAGREV_W, 26)
+        Me.Button_server_upload_file.Size = New System.Drawing.Size(224, 26)
         Me.Button_server_upload_file.TabIndex = 3
         Me.Button_server_upload_file.Text = "Загрузить файл на сервер"
         Me.Button_server_upload_file.UseVisualStyleBackColor = True
@@ -667,7 +667,7 @@ Partial Class Form_main
         'Label_version
         '
         Me.Label_version.AutoSize = True
-        Me.Label_version.Location = New System.Drawing.Point(RADIO_9_10_PARAMETER_W, DISARMED_EVENT)
+        Me.Label_version.Location = New System.Drawing.Point(248, 33)
         Me.Label_version.Name = "Label_version"
         Me.Label_version.Size = New System.Drawing.Size(16, 13)
         Me.Label_version.TabIndex = 5
@@ -680,7 +680,7 @@ Partial Class Form_main
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(15, DISARMED_EVENT)
+        Me.Label11.Location = New System.Drawing.Point(15, 33)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(128, 13)
         Me.Label11.TabIndex = 6
@@ -690,7 +690,7 @@ Partial Class Form_main
         '
         Me.ComboBox_device_type.FormattingEnabled = True
         Me.ComboBox_device_type.Items.AddRange(New Object() {"MIDALIO-PRO", "MIDALIO-U2", "MIDALIO-7S", "MIDALIO-PRO-X", "MIDALIO-BL", "MIDALIO-EX"})
-        Me.ComboBox_device_type.Location = New System.Drawing.Point(149, TAMPER_KB2_ALARM_EVENT)
+        Me.ComboBox_device_type.Location = New System.Drawing.Point(149, 30)
         Me.ComboBox_device_type.Name = "ComboBox_device_type"
         Me.ComboBox_device_type.Size = New System.Drawing.Size(93, 21)
         Me.ComboBox_device_type.TabIndex = 7

@@ -6,7 +6,7 @@ Partial Class Form_main
         '
         'TreeView_Config
         '
-        Me.TreeView_Config.Size = New System.Drawing.Size(RADIO_15_16_T_NAGREV_W, 520)
+        Me.TreeView_Config.Size = New System.Drawing.Size(235, 520)
         Me.TreeView_Config.TabIndex = 0
         '
         'TabControl_config
@@ -29,7 +29,7 @@ Partial Class Form_main
         Me.TabControl_config.Controls.Add(Me.TabPage_expert)
         Me.TabControl_config.Controls.Add(Me.TabPage_ext0_input)
         Me.TabControl_config.Controls.Add(Me.TabPage_ext0_output)
-        Me.TabControl_config.Location = New System.Drawing.Point(191, EXT_POWER_ON_EVENT)
+        Me.TabControl_config.Location = New System.Drawing.Point(191, 34)
         Me.TabControl_config.Multiline = True
         Me.TabControl_config.Name = "TabControl_config"
         Me.TabControl_config.SelectedIndex = 0
@@ -76,10 +76,10 @@ Partial Class Form_main
         Me.TabPage_input.Controls.Add(Me.CheckBox_vxod_gr1)
         Me.TabPage_input.Controls.Add(Me.Label_vxod_gr)
         Me.TabPage_input.Controls.Add(Me.Label_input)
-        Me.TabPage_input.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_input.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_input.Name = "TabPage_input"
         Me.TabPage_input.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage_input.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_input.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_input.TabIndex = 0
         Me.TabPage_input.UseVisualStyleBackColor = True
         '
@@ -93,7 +93,7 @@ Partial Class Form_main
         Me.GroupBox_acc.Controls.Add(Me.TextBox_filtr_AKB_len)
         Me.GroupBox_acc.Controls.Add(Me.Label_external_bbp)
         Me.GroupBox_acc.Controls.Add(Me.TextBox_external_bbp)
-        Me.GroupBox_acc.Location = New System.Drawing.Point(MAIN_POWER_LOW_EVENT, 356)
+        Me.GroupBox_acc.Location = New System.Drawing.Point(36, 356)
         Me.GroupBox_acc.Name = "GroupBox_acc"
         Me.GroupBox_acc.Size = New System.Drawing.Size(507, 117)
         Me.GroupBox_acc.TabIndex = 154
@@ -102,10 +102,10 @@ Partial Class Form_main
         'Label_filtr_AKB_len
         '
         Me.Label_filtr_AKB_len.AutoSize = True
-        Me.Label_filtr_AKB_len.Location = New System.Drawing.Point(298, EXT_POWER_OFF_EVENT)
+        Me.Label_filtr_AKB_len.Location = New System.Drawing.Point(298, 35)
         Me.Label_filtr_AKB_len.Name = "Label_filtr_AKB_len"
         Me.Label_filtr_AKB_len.Size = New System.Drawing.Size(125, 13)
-        Me.Label_filtr_AKB_len.TabIndex = DS1820_1_W2
+        Me.Label_filtr_AKB_len.TabIndex = 101
         Me.Label_filtr_AKB_len.Text = "Фильтр АКБ ( *10 мс ): "
         '
         'Label_vxod_low
@@ -120,7 +120,7 @@ Partial Class Form_main
         'Label_acc_capacity
         '
         Me.Label_acc_capacity.AutoSize = True
-        Me.Label_acc_capacity.Location = New System.Drawing.Point(7, RADIO_LOOP)
+        Me.Label_acc_capacity.Location = New System.Drawing.Point(7, 89)
         Me.Label_acc_capacity.Name = "Label_acc_capacity"
         Me.Label_acc_capacity.Size = New System.Drawing.Size(160, 13)
         Me.Label_acc_capacity.TabIndex = 146
@@ -128,16 +128,16 @@ Partial Class Form_main
         '
         'TextBox_vxod_low
         '
-        Me.TextBox_vxod_low.Location = New System.Drawing.Point(devision, 32)
+        Me.TextBox_vxod_low.Location = New System.Drawing.Point(10, 32)
         Me.TextBox_vxod_low.Name = "TextBox_vxod_low"
         Me.TextBox_vxod_low.Size = New System.Drawing.Size(199, 20)
-        Me.TextBox_vxod_low.TabIndex = DISARMED_EVENT
+        Me.TextBox_vxod_low.TabIndex = 33
         '
         'ComboBox_acc_capacity
         '
         Me.ComboBox_acc_capacity.FormattingEnabled = True
         Me.ComboBox_acc_capacity.Items.AddRange(New Object() {"менее 4 Ач", "4-5 Ач", "более 5 Ач"})
-        Me.ComboBox_acc_capacity.Location = New System.Drawing.Point(IBUTTON_11_12_GROUP_W, OWNER_3_4_GROUP_W)
+        Me.ComboBox_acc_capacity.Location = New System.Drawing.Point(173, 86)
         Me.ComboBox_acc_capacity.Name = "ComboBox_acc_capacity"
         Me.ComboBox_acc_capacity.Size = New System.Drawing.Size(107, 21)
         Me.ComboBox_acc_capacity.TabIndex = 145
@@ -146,13 +146,13 @@ Partial Class Form_main
         '
         Me.TextBox_filtr_AKB_len.Location = New System.Drawing.Point(429, 32)
         Me.TextBox_filtr_AKB_len.Name = "TextBox_filtr_AKB_len"
-        Me.TextBox_filtr_AKB_len.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
-        Me.TextBox_filtr_AKB_len.TabIndex = DS1820_1_W3
+        Me.TextBox_filtr_AKB_len.Size = New System.Drawing.Size(66, 20)
+        Me.TextBox_filtr_AKB_len.TabIndex = 102
         '
         'Label_external_bbp
         '
         Me.Label_external_bbp.AutoSize = True
-        Me.Label_external_bbp.Location = New System.Drawing.Point(7, OWNER8_PHONE_W5)
+        Me.Label_external_bbp.Location = New System.Drawing.Point(7, 61)
         Me.Label_external_bbp.Name = "Label_external_bbp"
         Me.Label_external_bbp.Size = New System.Drawing.Size(416, 13)
         Me.Label_external_bbp.TabIndex = 108
@@ -160,9 +160,9 @@ Partial Class Form_main
         '
         'TextBox_external_bbp
         '
-        Me.TextBox_external_bbp.Location = New System.Drawing.Point(429, OWNER8_PHONE_W2)
+        Me.TextBox_external_bbp.Location = New System.Drawing.Point(429, 58)
         Me.TextBox_external_bbp.Name = "TextBox_external_bbp"
-        Me.TextBox_external_bbp.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_external_bbp.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_external_bbp.TabIndex = 109
         '
         'CheckBox_ext0_out_active
@@ -170,7 +170,7 @@ Partial Class Form_main
         Me.CheckBox_ext0_out_active.AutoSize = True
         Me.CheckBox_ext0_out_active.Location = New System.Drawing.Point(261, 0)
         Me.CheckBox_ext0_out_active.Name = "CheckBox_ext0_out_active"
-        Me.CheckBox_ext0_out_active.Size = New System.Drawing.Size(DS1820_8_W2, 17)
+        Me.CheckBox_ext0_out_active.Size = New System.Drawing.Size(129, 17)
         Me.CheckBox_ext0_out_active.TabIndex = 153
         Me.CheckBox_ext0_out_active.Text = "выход вместо входа"
         Me.CheckBox_ext0_out_active.UseVisualStyleBackColor = True
@@ -178,7 +178,7 @@ Partial Class Form_main
         'CheckBox_adc1
         '
         Me.CheckBox_adc1.AutoSize = True
-        Me.CheckBox_adc1.Location = New System.Drawing.Point(IN_7_8_GROUP_W, 6)
+        Me.CheckBox_adc1.Location = New System.Drawing.Point(255, 6)
         Me.CheckBox_adc1.Name = "CheckBox_adc1"
         Me.CheckBox_adc1.Size = New System.Drawing.Size(208, 17)
         Me.CheckBox_adc1.TabIndex = 144
@@ -188,9 +188,9 @@ Partial Class Form_main
         'CheckBox_vxod_proxodnoi
         '
         Me.CheckBox_vxod_proxodnoi.AutoSize = True
-        Me.CheckBox_vxod_proxodnoi.Location = New System.Drawing.Point(345, DS1820_3_4_T_NAGREV_W)
+        Me.CheckBox_vxod_proxodnoi.Location = New System.Drawing.Point(345, 225)
         Me.CheckBox_vxod_proxodnoi.Name = "CheckBox_vxod_proxodnoi"
-        Me.CheckBox_vxod_proxodnoi.Size = New System.Drawing.Size(RADIO_11_12_GROUP_W, 17)
+        Me.CheckBox_vxod_proxodnoi.Size = New System.Drawing.Size(187, 17)
         Me.CheckBox_vxod_proxodnoi.TabIndex = 143
         Me.CheckBox_vxod_proxodnoi.Text = "режим датчика ""ПРОХОДНОЙ"""
         Me.CheckBox_vxod_proxodnoi.UseVisualStyleBackColor = True
@@ -218,7 +218,7 @@ Partial Class Form_main
         '
         Me.ComboBox_vxod_mode.FormattingEnabled = True
         Me.ComboBox_vxod_mode.Items.AddRange(New Object() {"охранный", "счетчик импульсов", "вкл/выкл охраны - постановка при переходе входа в НОРМА", "вкл/выкл охраны - постановка при переходе входа в НАРУШЕНО", "вкл/выкл охраны - импульсный режим"})
-        Me.ComboBox_vxod_mode.Location = New System.Drawing.Point(DS1820_8_W3, 161)
+        Me.ComboBox_vxod_mode.Location = New System.Drawing.Point(130, 161)
         Me.ComboBox_vxod_mode.Name = "ComboBox_vxod_mode"
         Me.ComboBox_vxod_mode.Size = New System.Drawing.Size(413, 21)
         Me.ComboBox_vxod_mode.TabIndex = 114
@@ -227,7 +227,7 @@ Partial Class Form_main
         '
         Me.ComboBox_vxod_type.FormattingEnabled = True
         Me.ComboBox_vxod_type.Items.AddRange(New Object() {"простой (без резистора)", "классический охранный (резистор 3кОм)", "параметрический охранный (резисторы 3кОм и 2кОм)", "параметрический ОКО (резисторы 3кОм и 13кОм)"})
-        Me.ComboBox_vxod_type.Location = New System.Drawing.Point(125, Balance_len)
+        Me.ComboBox_vxod_type.Location = New System.Drawing.Point(125, 19)
         Me.ComboBox_vxod_type.Name = "ComboBox_vxod_type"
         Me.ComboBox_vxod_type.Size = New System.Drawing.Size(418, 21)
         Me.ComboBox_vxod_type.TabIndex = 113
@@ -255,9 +255,9 @@ Partial Class Form_main
         'CheckBox_vxod_KZ
         '
         Me.CheckBox_vxod_KZ.AutoSize = True
-        Me.CheckBox_vxod_KZ.Location = New System.Drawing.Point(393, RADIO_1_MIN_MAX_W)
+        Me.CheckBox_vxod_KZ.Location = New System.Drawing.Point(393, 69)
         Me.CheckBox_vxod_KZ.Name = "CheckBox_vxod_KZ"
-        Me.CheckBox_vxod_KZ.Size = New System.Drawing.Size(IBUTTON_1_W2, 17)
+        Me.CheckBox_vxod_KZ.Size = New System.Drawing.Size(133, 17)
         Me.CheckBox_vxod_KZ.TabIndex = 110
         Me.CheckBox_vxod_KZ.Text = "контроль КЗ шлейфа"
         Me.CheckBox_vxod_KZ.UseVisualStyleBackColor = True
@@ -268,7 +268,7 @@ Partial Class Form_main
         Me.CheckBox_ring_vxod.AutoSize = True
         Me.CheckBox_ring_vxod.Location = New System.Drawing.Point(308, 114)
         Me.CheckBox_ring_vxod.Name = "CheckBox_ring_vxod"
-        Me.CheckBox_ring_vxod.Size = New System.Drawing.Size(OWNER8_PHONE_W7, 17)
+        Me.CheckBox_ring_vxod.Size = New System.Drawing.Size(63, 17)
         Me.CheckBox_ring_vxod.TabIndex = 107
         Me.CheckBox_ring_vxod.Text = "Звонок"
         Me.CheckBox_ring_vxod.UseVisualStyleBackColor = True
@@ -276,7 +276,7 @@ Partial Class Form_main
         'CheckBox_sms_vxod
         '
         Me.CheckBox_sms_vxod.AutoSize = True
-        Me.CheckBox_sms_vxod.Location = New System.Drawing.Point(IN_3_4_GROUP_W, 114)
+        Me.CheckBox_sms_vxod.Location = New System.Drawing.Point(253, 114)
         Me.CheckBox_sms_vxod.Name = "CheckBox_sms_vxod"
         Me.CheckBox_sms_vxod.Size = New System.Drawing.Size(49, 17)
         Me.CheckBox_sms_vxod.TabIndex = 106
@@ -286,7 +286,7 @@ Partial Class Form_main
         'CheckBox_vxod_norma_event
         '
         Me.CheckBox_vxod_norma_event.AutoSize = True
-        Me.CheckBox_vxod_norma_event.Location = New System.Drawing.Point(IN_3_4_GROUP_W, IBUTTON_LOOP)
+        Me.CheckBox_vxod_norma_event.Location = New System.Drawing.Point(253, 91)
         Me.CheckBox_vxod_norma_event.Name = "CheckBox_vxod_norma_event"
         Me.CheckBox_vxod_norma_event.Size = New System.Drawing.Size(196, 17)
         Me.CheckBox_vxod_norma_event.TabIndex = 105
@@ -296,7 +296,7 @@ Partial Class Form_main
         'Label_invert
         '
         Me.Label_invert.AutoSize = True
-        Me.Label_invert.Location = New System.Drawing.Point(IN_7_8_GROUP_W, 138)
+        Me.Label_invert.Location = New System.Drawing.Point(255, 138)
         Me.Label_invert.Name = "Label_invert"
         Me.Label_invert.Size = New System.Drawing.Size(83, 13)
         Me.Label_invert.TabIndex = 104
@@ -309,13 +309,13 @@ Partial Class Form_main
         Me.ComboBox_invert.Location = New System.Drawing.Point(344, 135)
         Me.ComboBox_invert.Name = "ComboBox_invert"
         Me.ComboBox_invert.Size = New System.Drawing.Size(199, 21)
-        Me.ComboBox_invert.TabIndex = DS1820_1_W4
+        Me.ComboBox_invert.TabIndex = 103
         '
         'TextBox_vxod_timeout
         '
         Me.TextBox_vxod_timeout.Location = New System.Drawing.Point(115, 317)
         Me.TextBox_vxod_timeout.Name = "TextBox_vxod_timeout"
-        Me.TextBox_vxod_timeout.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_vxod_timeout.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_vxod_timeout.TabIndex = 100
         '
         'Label_vxod_timeout
@@ -323,15 +323,15 @@ Partial Class Form_main
         Me.Label_vxod_timeout.AutoSize = True
         Me.Label_vxod_timeout.Location = New System.Drawing.Point(44, 320)
         Me.Label_vxod_timeout.Name = "Label_vxod_timeout"
-        Me.Label_vxod_timeout.Size = New System.Drawing.Size(PIN_CODE_W1, 13)
-        Me.Label_vxod_timeout.TabIndex = DS1820_8_MIN_MAX_W
+        Me.Label_vxod_timeout.Size = New System.Drawing.Size(65, 13)
+        Me.Label_vxod_timeout.TabIndex = 99
         Me.Label_vxod_timeout.Text = "Пауза ( с ): "
         '
         'TextBox_filtr_len
         '
         Me.TextBox_filtr_len.Location = New System.Drawing.Point(157, 291)
         Me.TextBox_filtr_len.Name = "TextBox_filtr_len"
-        Me.TextBox_filtr_len.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_filtr_len.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_filtr_len.TabIndex = 98
         '
         'Label_filtr_len
@@ -339,23 +339,23 @@ Partial Class Form_main
         Me.Label_filtr_len.AutoSize = True
         Me.Label_filtr_len.Location = New System.Drawing.Point(44, 294)
         Me.Label_filtr_len.Name = "Label_filtr_len"
-        Me.Label_filtr_len.Size = New System.Drawing.Size(DS1820_1_W2, 13)
-        Me.Label_filtr_len.TabIndex = EXT_POWER_ON_EVENT
+        Me.Label_filtr_len.Size = New System.Drawing.Size(101, 13)
+        Me.Label_filtr_len.TabIndex = 34
         Me.Label_filtr_len.Text = "Фильтр ( *10 мс ): "
         '
         'TextBox_vxod_no
         '
         Me.TextBox_vxod_no.Location = New System.Drawing.Point(47, 135)
         Me.TextBox_vxod_no.Name = "TextBox_vxod_no"
-        Me.TextBox_vxod_no.Size = New System.Drawing.Size(RADIO_1_W2, 20)
+        Me.TextBox_vxod_no.Size = New System.Drawing.Size(193, 20)
         Me.TextBox_vxod_no.TabIndex = 31
         '
         'TextBox_vxod_ok
         '
-        Me.TextBox_vxod_ok.Location = New System.Drawing.Point(47, RADIO_LOOP)
+        Me.TextBox_vxod_ok.Location = New System.Drawing.Point(47, 89)
         Me.TextBox_vxod_ok.Name = "TextBox_vxod_ok"
-        Me.TextBox_vxod_ok.Size = New System.Drawing.Size(RADIO_1_W2, 20)
-        Me.TextBox_vxod_ok.TabIndex = TAMPER_KB2_ALARM_EVENT
+        Me.TextBox_vxod_ok.Size = New System.Drawing.Size(193, 20)
+        Me.TextBox_vxod_ok.TabIndex = 30
         '
         'Label_vxod_no
         '
@@ -363,7 +363,7 @@ Partial Class Form_main
         Me.Label_vxod_no.Location = New System.Drawing.Point(44, 119)
         Me.Label_vxod_no.Name = "Label_vxod_no"
         Me.Label_vxod_no.Size = New System.Drawing.Size(196, 13)
-        Me.Label_vxod_no.TabIndex = TAMPER_KB1_NORMA_EVENT
+        Me.Label_vxod_no.TabIndex = 29
         Me.Label_vxod_no.Text = "Текст в sms при состоянии ТРЕВОГА"
         '
         'Label_vxod_ok
@@ -371,8 +371,8 @@ Partial Class Form_main
         Me.Label_vxod_ok.AutoSize = True
         Me.Label_vxod_ok.Location = New System.Drawing.Point(44, 73)
         Me.Label_vxod_ok.Name = "Label_vxod_ok"
-        Me.Label_vxod_ok.Size = New System.Drawing.Size(RADIO_9_10_GROUP_W, 13)
-        Me.Label_vxod_ok.TabIndex = TAMPER_KB1_ALARM_EVENT
+        Me.Label_vxod_ok.Size = New System.Drawing.Size(186, 13)
+        Me.Label_vxod_ok.TabIndex = 28
         Me.Label_vxod_ok.Text = "Текст в sms при состоянии НОРМА"
         '
         'Label_vxod_delay
@@ -380,7 +380,7 @@ Partial Class Form_main
         Me.Label_vxod_delay.AutoSize = True
         Me.Label_vxod_delay.Location = New System.Drawing.Point(44, 270)
         Me.Label_vxod_delay.Name = "Label_vxod_delay"
-        Me.Label_vxod_delay.Size = New System.Drawing.Size(OWNER8_PHONE_W8, 13)
+        Me.Label_vxod_delay.Size = New System.Drawing.Size(64, 13)
         Me.Label_vxod_delay.TabIndex = 27
         Me.Label_vxod_delay.Text = "Задержка: "
         '
@@ -396,7 +396,7 @@ Partial Class Form_main
         'CheckBox_vxod_24h
         '
         Me.CheckBox_vxod_24h.AutoSize = True
-        Me.CheckBox_vxod_24h.Location = New System.Drawing.Point(47, RADIO_9_10_PARAMETER_W)
+        Me.CheckBox_vxod_24h.Location = New System.Drawing.Point(47, 248)
         Me.CheckBox_vxod_24h.Name = "CheckBox_vxod_24h"
         Me.CheckBox_vxod_24h.Size = New System.Drawing.Size(213, 17)
         Me.CheckBox_vxod_24h.TabIndex = 25
@@ -406,7 +406,7 @@ Partial Class Form_main
         'CheckBox_vxod_silent
         '
         Me.CheckBox_vxod_silent.AutoSize = True
-        Me.CheckBox_vxod_silent.Location = New System.Drawing.Point(47, DS1820_3_4_T_NAGREV_W)
+        Me.CheckBox_vxod_silent.Location = New System.Drawing.Point(47, 225)
         Me.CheckBox_vxod_silent.Name = "CheckBox_vxod_silent"
         Me.CheckBox_vxod_silent.Size = New System.Drawing.Size(143, 17)
         Me.CheckBox_vxod_silent.TabIndex = 24
@@ -459,7 +459,7 @@ Partial Class Form_main
         Me.CheckBox_vxod_gr4.Location = New System.Drawing.Point(161, 202)
         Me.CheckBox_vxod_gr4.Name = "CheckBox_vxod_gr4"
         Me.CheckBox_vxod_gr4.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_vxod_gr4.TabIndex = Balance_len
+        Me.CheckBox_vxod_gr4.TabIndex = 19
         Me.CheckBox_vxod_gr4.Text = "4"
         Me.CheckBox_vxod_gr4.UseVisualStyleBackColor = True
         '
@@ -476,7 +476,7 @@ Partial Class Form_main
         'CheckBox_vxod_gr2
         '
         Me.CheckBox_vxod_gr2.AutoSize = True
-        Me.CheckBox_vxod_gr2.Location = New System.Drawing.Point(OWNER_1_2_GROUP_W, 202)
+        Me.CheckBox_vxod_gr2.Location = New System.Drawing.Point(85, 202)
         Me.CheckBox_vxod_gr2.Name = "CheckBox_vxod_gr2"
         Me.CheckBox_vxod_gr2.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_vxod_gr2.TabIndex = 17
@@ -496,7 +496,7 @@ Partial Class Form_main
         'Label_vxod_gr
         '
         Me.Label_vxod_gr.AutoSize = True
-        Me.Label_vxod_gr.Location = New System.Drawing.Point(44, RADIO_9_10_GROUP_W)
+        Me.Label_vxod_gr.Location = New System.Drawing.Point(44, 186)
         Me.Label_vxod_gr.Name = "Label_vxod_gr"
         Me.Label_vxod_gr.Size = New System.Drawing.Size(202, 13)
         Me.Label_vxod_gr.TabIndex = 15
@@ -505,9 +505,9 @@ Partial Class Form_main
         'Label_input
         '
         Me.Label_input.AutoSize = True
-        Me.Label_input.Location = New System.Drawing.Point(OWNER8_PHONE_W1, 0)
+        Me.Label_input.Location = New System.Drawing.Point(57, 0)
         Me.Label_input.Name = "Label_input"
-        Me.Label_input.Size = New System.Drawing.Size(TAMPER_KB2_ALARM_EVENT, 13)
+        Me.Label_input.Size = New System.Drawing.Size(30, 13)
         Me.Label_input.TabIndex = 0
         Me.Label_input.Text = "вход"
         '
@@ -541,20 +541,20 @@ Partial Class Form_main
         Me.TabPage_owner.Controls.Add(Me.TextBox_phone)
         Me.TabPage_owner.Controls.Add(Me.Label4)
         Me.TabPage_owner.Controls.Add(Me.Label_owner)
-        Me.TabPage_owner.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_owner.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_owner.Name = "TabPage_owner"
         Me.TabPage_owner.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage_owner.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_owner.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_owner.TabIndex = 1
         Me.TabPage_owner.UseVisualStyleBackColor = True
         '
         'CheckBox_owner_sms_first
         '
         Me.CheckBox_owner_sms_first.AutoSize = True
-        Me.CheckBox_owner_sms_first.Location = New System.Drawing.Point(RADIO_9_10_PARAMETER_W, IBUTTON_1_W3)
+        Me.CheckBox_owner_sms_first.Location = New System.Drawing.Point(248, 134)
         Me.CheckBox_owner_sms_first.Name = "CheckBox_owner_sms_first"
-        Me.CheckBox_owner_sms_first.Size = New System.Drawing.Size(GPRS_PERIOD_W, 17)
-        Me.CheckBox_owner_sms_first.TabIndex = IBUTTON_1_W2
+        Me.CheckBox_owner_sms_first.Size = New System.Drawing.Size(190, 17)
+        Me.CheckBox_owner_sms_first.TabIndex = 133
         Me.CheckBox_owner_sms_first.Text = "sms-оповещение перед звонком"
         Me.CheckBox_owner_sms_first.UseVisualStyleBackColor = True
         '
@@ -562,25 +562,25 @@ Partial Class Form_main
         '
         Me.TextBox_owner_name.Location = New System.Drawing.Point(43, 389)
         Me.TextBox_owner_name.Name = "TextBox_owner_name"
-        Me.TextBox_owner_name.Size = New System.Drawing.Size(DS1820_7_8_T_NAGREV_W, 20)
+        Me.TextBox_owner_name.Size = New System.Drawing.Size(227, 20)
         Me.TextBox_owner_name.TabIndex = 132
         '
         'Label_owner_name
         '
         Me.Label_owner_name.AutoSize = True
-        Me.Label_owner_name.Location = New System.Drawing.Point(T_MAX, 373)
+        Me.Label_owner_name.Location = New System.Drawing.Point(40, 373)
         Me.Label_owner_name.Name = "Label_owner_name"
         Me.Label_owner_name.Size = New System.Drawing.Size(310, 13)
-        Me.Label_owner_name.TabIndex = DS1820_8_W4
+        Me.Label_owner_name.TabIndex = 131
         Me.Label_owner_name.Text = "Имя пользователя в sms-оповещении о ВКЛ/ВЫКЛ охраны"
         '
         'Label_owner_code
         '
         Me.Label_owner_code.AutoSize = True
-        Me.Label_owner_code.Location = New System.Drawing.Point(T_MAX, 349)
+        Me.Label_owner_code.Location = New System.Drawing.Point(40, 349)
         Me.Label_owner_code.Name = "Label_owner_code"
         Me.Label_owner_code.Size = New System.Drawing.Size(308, 13)
-        Me.Label_owner_code.TabIndex = DS1820_8_W3
+        Me.Label_owner_code.TabIndex = 130
         Me.Label_owner_code.Text = "Секретный код для постановки/снятия охраны ( 4 цифры ):"
         '
         'TextBox_owner_code
@@ -603,9 +603,9 @@ Partial Class Form_main
         'CheckBox_owner_timeout
         '
         Me.CheckBox_owner_timeout.AutoSize = True
-        Me.CheckBox_owner_timeout.Location = New System.Drawing.Point(295, TAMPER_220_GROUP_W)
+        Me.CheckBox_owner_timeout.Location = New System.Drawing.Point(295, 178)
         Me.CheckBox_owner_timeout.Name = "CheckBox_owner_timeout"
-        Me.CheckBox_owner_timeout.Size = New System.Drawing.Size(RADIO_5_6_PARAMETER_W, 17)
+        Me.CheckBox_owner_timeout.Size = New System.Drawing.Size(246, 17)
         Me.CheckBox_owner_timeout.TabIndex = 22
         Me.CheckBox_owner_timeout.Text = "не ограничивать длительность соединения"
         Me.CheckBox_owner_timeout.UseVisualStyleBackColor = True
@@ -615,15 +615,15 @@ Partial Class Form_main
         '
         Me.ComboBox_owner_ring_mode.FormattingEnabled = True
         Me.ComboBox_owner_ring_mode.Items.AddRange(New Object() {"автоподнятие при звонке пользователя", "вкл/выкл охраны при звонке пользователя", "вкл/выкл выхода при звонке пользователя", "отбой при звонке пользователя"})
-        Me.ComboBox_owner_ring_mode.Location = New System.Drawing.Point(43, DS1820_5_6_GROUP_W)
+        Me.ComboBox_owner_ring_mode.Location = New System.Drawing.Point(43, 176)
         Me.ComboBox_owner_ring_mode.Name = "ComboBox_owner_ring_mode"
-        Me.ComboBox_owner_ring_mode.Size = New System.Drawing.Size(RADIO_7_8_PARAMETER_W, 21)
+        Me.ComboBox_owner_ring_mode.Size = New System.Drawing.Size(247, 21)
         Me.ComboBox_owner_ring_mode.TabIndex = 21
         '
         'CheckBox_owner_arm_callback
         '
         Me.CheckBox_owner_arm_callback.AutoSize = True
-        Me.CheckBox_owner_arm_callback.Location = New System.Drawing.Point(295, TAMPER_220_GROUP_W)
+        Me.CheckBox_owner_arm_callback.Location = New System.Drawing.Point(295, 178)
         Me.CheckBox_owner_arm_callback.Name = "CheckBox_owner_arm_callback"
         Me.CheckBox_owner_arm_callback.Size = New System.Drawing.Size(200, 17)
         Me.CheckBox_owner_arm_callback.TabIndex = 20
@@ -634,10 +634,10 @@ Partial Class Form_main
         'CheckBox_owner_sms_jumming
         '
         Me.CheckBox_owner_sms_jumming.AutoSize = True
-        Me.CheckBox_owner_sms_jumming.Location = New System.Drawing.Point(43, RADIO_9_10_PARAMETER_W)
+        Me.CheckBox_owner_sms_jumming.Location = New System.Drawing.Point(43, 248)
         Me.CheckBox_owner_sms_jumming.Name = "CheckBox_owner_sms_jumming"
         Me.CheckBox_owner_sms_jumming.Size = New System.Drawing.Size(342, 17)
-        Me.CheckBox_owner_sms_jumming.TabIndex = Balance_len
+        Me.CheckBox_owner_sms_jumming.TabIndex = 19
         Me.CheckBox_owner_sms_jumming.Text = "sms-оповещение на пользователя при глушении GSM-сигнала"
         Me.CheckBox_owner_sms_jumming.UseVisualStyleBackColor = True
         '
@@ -646,7 +646,7 @@ Partial Class Form_main
         Me.CheckBox_dtmf_owner_denied.AutoSize = True
         Me.CheckBox_dtmf_owner_denied.Location = New System.Drawing.Point(43, 317)
         Me.CheckBox_dtmf_owner_denied.Name = "CheckBox_dtmf_owner_denied"
-        Me.CheckBox_dtmf_owner_denied.Size = New System.Drawing.Size(RADIO_7_8_PARAMETER_W, 17)
+        Me.CheckBox_dtmf_owner_denied.Size = New System.Drawing.Size(247, 17)
         Me.CheckBox_dtmf_owner_denied.TabIndex = 18
         Me.CheckBox_dtmf_owner_denied.Text = "запрет пользователю на DTMF-управление"
         Me.CheckBox_dtmf_owner_denied.UseVisualStyleBackColor = True
@@ -656,7 +656,7 @@ Partial Class Form_main
         Me.CheckBox_sms_owner_denied.AutoSize = True
         Me.CheckBox_sms_owner_denied.Location = New System.Drawing.Point(43, 294)
         Me.CheckBox_sms_owner_denied.Name = "CheckBox_sms_owner_denied"
-        Me.CheckBox_sms_owner_denied.Size = New System.Drawing.Size(RADIO_15_16_T_NAGREV_W, 17)
+        Me.CheckBox_sms_owner_denied.Size = New System.Drawing.Size(235, 17)
         Me.CheckBox_sms_owner_denied.TabIndex = 17
         Me.CheckBox_sms_owner_denied.Text = "запрет пользователю на sms-управление"
         Me.CheckBox_sms_owner_denied.UseVisualStyleBackColor = True
@@ -664,7 +664,7 @@ Partial Class Form_main
         'CheckBox_owner_sms_disarm
         '
         Me.CheckBox_owner_sms_disarm.AutoSize = True
-        Me.CheckBox_owner_sms_disarm.Location = New System.Drawing.Point(43, DS1820_5_6_T_NAGREV_W)
+        Me.CheckBox_owner_sms_disarm.Location = New System.Drawing.Point(43, 226)
         Me.CheckBox_owner_sms_disarm.Name = "CheckBox_owner_sms_disarm"
         Me.CheckBox_owner_sms_disarm.Size = New System.Drawing.Size(298, 17)
         Me.CheckBox_owner_sms_disarm.TabIndex = 16
@@ -694,17 +694,17 @@ Partial Class Form_main
         'CheckBox_owner_sms
         '
         Me.CheckBox_owner_sms.AutoSize = True
-        Me.CheckBox_owner_sms.Location = New System.Drawing.Point(43, IBUTTON_1_W3)
+        Me.CheckBox_owner_sms.Location = New System.Drawing.Point(43, 134)
         Me.CheckBox_owner_sms.Name = "CheckBox_owner_sms"
         Me.CheckBox_owner_sms.Size = New System.Drawing.Size(199, 17)
-        Me.CheckBox_owner_sms.TabIndex = IButton_max
+        Me.CheckBox_owner_sms.TabIndex = 12
         Me.CheckBox_owner_sms.Text = "sms-оповещение на пользователя"
         Me.CheckBox_owner_sms.UseVisualStyleBackColor = True
         '
         'CheckBox_owner_gr8
         '
         Me.CheckBox_owner_gr8.AutoSize = True
-        Me.CheckBox_owner_gr8.Location = New System.Drawing.Point(309, DS1820_1_W3)
+        Me.CheckBox_owner_gr8.Location = New System.Drawing.Point(309, 102)
         Me.CheckBox_owner_gr8.Name = "CheckBox_owner_gr8"
         Me.CheckBox_owner_gr8.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr8.TabIndex = 11
@@ -714,17 +714,17 @@ Partial Class Form_main
         'CheckBox_owner_gr7
         '
         Me.CheckBox_owner_gr7.AutoSize = True
-        Me.CheckBox_owner_gr7.Location = New System.Drawing.Point(271, DS1820_1_W3)
+        Me.CheckBox_owner_gr7.Location = New System.Drawing.Point(271, 102)
         Me.CheckBox_owner_gr7.Name = "CheckBox_owner_gr7"
         Me.CheckBox_owner_gr7.Size = New System.Drawing.Size(32, 17)
-        Me.CheckBox_owner_gr7.TabIndex = devision
+        Me.CheckBox_owner_gr7.TabIndex = 10
         Me.CheckBox_owner_gr7.Text = "7"
         Me.CheckBox_owner_gr7.UseVisualStyleBackColor = True
         '
         'CheckBox_owner_gr6
         '
         Me.CheckBox_owner_gr6.AutoSize = True
-        Me.CheckBox_owner_gr6.Location = New System.Drawing.Point(RADIO_11_12_T_NAGREV_W, DS1820_1_W3)
+        Me.CheckBox_owner_gr6.Location = New System.Drawing.Point(233, 102)
         Me.CheckBox_owner_gr6.Name = "CheckBox_owner_gr6"
         Me.CheckBox_owner_gr6.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr6.TabIndex = 9
@@ -734,7 +734,7 @@ Partial Class Form_main
         'CheckBox_owner_gr5
         '
         Me.CheckBox_owner_gr5.AutoSize = True
-        Me.CheckBox_owner_gr5.Location = New System.Drawing.Point(195, DS1820_1_W3)
+        Me.CheckBox_owner_gr5.Location = New System.Drawing.Point(195, 102)
         Me.CheckBox_owner_gr5.Name = "CheckBox_owner_gr5"
         Me.CheckBox_owner_gr5.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr5.TabIndex = 8
@@ -744,7 +744,7 @@ Partial Class Form_main
         'CheckBox_owner_gr4
         '
         Me.CheckBox_owner_gr4.AutoSize = True
-        Me.CheckBox_owner_gr4.Location = New System.Drawing.Point(157, DS1820_1_W3)
+        Me.CheckBox_owner_gr4.Location = New System.Drawing.Point(157, 102)
         Me.CheckBox_owner_gr4.Name = "CheckBox_owner_gr4"
         Me.CheckBox_owner_gr4.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr4.TabIndex = 7
@@ -754,7 +754,7 @@ Partial Class Form_main
         'CheckBox_owner_gr3
         '
         Me.CheckBox_owner_gr3.AutoSize = True
-        Me.CheckBox_owner_gr3.Location = New System.Drawing.Point(119, DS1820_1_W3)
+        Me.CheckBox_owner_gr3.Location = New System.Drawing.Point(119, 102)
         Me.CheckBox_owner_gr3.Name = "CheckBox_owner_gr3"
         Me.CheckBox_owner_gr3.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr3.TabIndex = 6
@@ -764,7 +764,7 @@ Partial Class Form_main
         'CheckBox_owner_gr2
         '
         Me.CheckBox_owner_gr2.AutoSize = True
-        Me.CheckBox_owner_gr2.Location = New System.Drawing.Point(81, DS1820_1_W3)
+        Me.CheckBox_owner_gr2.Location = New System.Drawing.Point(81, 102)
         Me.CheckBox_owner_gr2.Name = "CheckBox_owner_gr2"
         Me.CheckBox_owner_gr2.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr2.TabIndex = 5
@@ -774,7 +774,7 @@ Partial Class Form_main
         'CheckBox_owner_gr1
         '
         Me.CheckBox_owner_gr1.AutoSize = True
-        Me.CheckBox_owner_gr1.Location = New System.Drawing.Point(43, DS1820_1_W3)
+        Me.CheckBox_owner_gr1.Location = New System.Drawing.Point(43, 102)
         Me.CheckBox_owner_gr1.Name = "CheckBox_owner_gr1"
         Me.CheckBox_owner_gr1.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_owner_gr1.TabIndex = 4
@@ -784,7 +784,7 @@ Partial Class Form_main
         'Label_owner_gr
         '
         Me.Label_owner_gr.AutoSize = True
-        Me.Label_owner_gr.Location = New System.Drawing.Point(T_MAX, OWNER_3_4_GROUP_W)
+        Me.Label_owner_gr.Location = New System.Drawing.Point(40, 86)
         Me.Label_owner_gr.Name = "Label_owner_gr"
         Me.Label_owner_gr.Size = New System.Drawing.Size(375, 13)
         Me.Label_owner_gr.TabIndex = 3
@@ -800,16 +800,16 @@ Partial Class Form_main
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(T_MAX, TAMPER_KB2_ALARM_EVENT)
+        Me.Label4.Location = New System.Drawing.Point(40, 30)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(IN_5_6_PARAMETER_W, 13)
+        Me.Label4.Size = New System.Drawing.Size(242, 13)
         Me.Label4.TabIndex = 1
         Me.Label4.Text = "Номер телефона ( например, +380671234567 )"
         '
         'Label_owner
         '
         Me.Label_owner.AutoSize = True
-        Me.Label_owner.Location = New System.Drawing.Point(OWNER8_PHONE_W1, 0)
+        Me.Label_owner.Location = New System.Drawing.Point(57, 0)
         Me.Label_owner.Name = "Label_owner"
         Me.Label_owner.Size = New System.Drawing.Size(80, 13)
         Me.Label_owner.TabIndex = 0
@@ -842,9 +842,9 @@ Partial Class Form_main
         Me.TabPage_output.Controls.Add(Me.Label_output_function)
         Me.TabPage_output.Controls.Add(Me.ComboBox_out_function)
         Me.TabPage_output.Controls.Add(Me.Label_output)
-        Me.TabPage_output.Location = New System.Drawing.Point(TERMO_DS1820_1_EVENT, 4)
+        Me.TabPage_output.Location = New System.Drawing.Point(42, 4)
         Me.TabPage_output.Name = "TabPage_output"
-        Me.TabPage_output.Size = New System.Drawing.Size(IBUTTON_OUT_ADDRESS_START, OWNER_NAME_START)
+        Me.TabPage_output.Size = New System.Drawing.Size(640, 512)
         Me.TabPage_output.TabIndex = 2
         Me.TabPage_output.UseVisualStyleBackColor = True
         '
@@ -853,7 +853,7 @@ Partial Class Form_main
         Me.CheckBox_ext0_in_active.AutoSize = True
         Me.CheckBox_ext0_in_active.Location = New System.Drawing.Point(261, 8)
         Me.CheckBox_ext0_in_active.Name = "CheckBox_ext0_in_active"
-        Me.CheckBox_ext0_in_active.Size = New System.Drawing.Size(DS1820_8_W2, 17)
+        Me.CheckBox_ext0_in_active.Size = New System.Drawing.Size(129, 17)
         Me.CheckBox_ext0_in_active.TabIndex = 153
         Me.CheckBox_ext0_in_active.Text = "вход вместо выхода"
         Me.CheckBox_ext0_in_active.UseVisualStyleBackColor = True
@@ -862,7 +862,7 @@ Partial Class Form_main
         '
         Me.ComboBox_output_timetable.FormattingEnabled = True
         Me.ComboBox_output_timetable.Items.AddRange(New Object() {"выключено", "Расписание-1", "Расписание-2", "Расписание-3", "Расписание-4", "Расписание-5", "Расписание-6", "Расписание-7", "Расписание-8"})
-        Me.ComboBox_output_timetable.Location = New System.Drawing.Point(IBUTTON_9_10_GROUP_W, 124)
+        Me.ComboBox_output_timetable.Location = New System.Drawing.Point(172, 124)
         Me.ComboBox_output_timetable.Name = "ComboBox_output_timetable"
         Me.ComboBox_output_timetable.Size = New System.Drawing.Size(113, 21)
         Me.ComboBox_output_timetable.TabIndex = 145
@@ -870,7 +870,7 @@ Partial Class Form_main
         'Label_output_timetable
         '
         Me.Label_output_timetable.AutoSize = True
-        Me.Label_output_timetable.Location = New System.Drawing.Point(T_MAX, 127)
+        Me.Label_output_timetable.Location = New System.Drawing.Point(40, 127)
         Me.Label_output_timetable.Name = "Label_output_timetable"
         Me.Label_output_timetable.Size = New System.Drawing.Size(126, 13)
         Me.Label_output_timetable.TabIndex = 144
@@ -889,16 +889,16 @@ Partial Class Form_main
         '
         'TextBox_tx_code
         '
-        Me.TextBox_tx_code.Location = New System.Drawing.Point(RADIO_9_10_GROUP_W, 155)
+        Me.TextBox_tx_code.Location = New System.Drawing.Point(186, 155)
         Me.TextBox_tx_code.Name = "TextBox_tx_code"
-        Me.TextBox_tx_code.Size = New System.Drawing.Size(PIN_CODE_W2, 20)
+        Me.TextBox_tx_code.Size = New System.Drawing.Size(66, 20)
         Me.TextBox_tx_code.TabIndex = 116
         Me.TextBox_tx_code.Visible = False
         '
         'Label_wired_vxod
         '
         Me.Label_wired_vxod.AutoSize = True
-        Me.Label_wired_vxod.Location = New System.Drawing.Point(T_MAX, OWNER_1_2_GROUP_W)
+        Me.Label_wired_vxod.Location = New System.Drawing.Point(40, 85)
         Me.Label_wired_vxod.Name = "Label_wired_vxod"
         Me.Label_wired_vxod.Size = New System.Drawing.Size(146, 13)
         Me.Label_wired_vxod.TabIndex = 115
@@ -907,7 +907,7 @@ Partial Class Form_main
         'CheckBox_invert_output
         '
         Me.CheckBox_invert_output.AutoSize = True
-        Me.CheckBox_invert_output.Location = New System.Drawing.Point(511, DISARMED_EVENT)
+        Me.CheckBox_invert_output.Location = New System.Drawing.Point(511, 33)
         Me.CheckBox_invert_output.Name = "CheckBox_invert_output"
         Me.CheckBox_invert_output.Size = New System.Drawing.Size(74, 17)
         Me.CheckBox_invert_output.TabIndex = 114
@@ -917,7 +917,7 @@ Partial Class Form_main
         'Label_check_group
         '
         Me.Label_check_group.AutoSize = True
-        Me.Label_check_group.Location = New System.Drawing.Point(41, OWNER_1_2_GROUP_W)
+        Me.Label_check_group.Location = New System.Drawing.Point(41, 85)
         Me.Label_check_group.Name = "Label_check_group"
         Me.Label_check_group.Size = New System.Drawing.Size(94, 13)
         Me.Label_check_group.TabIndex = 113
@@ -926,16 +926,16 @@ Partial Class Form_main
         'Label_output_group_armed
         '
         Me.Label_output_group_armed.AutoSize = True
-        Me.Label_output_group_armed.Location = New System.Drawing.Point(41, OWNER_1_2_GROUP_W)
+        Me.Label_output_group_armed.Location = New System.Drawing.Point(41, 85)
         Me.Label_output_group_armed.Name = "Label_output_group_armed"
-        Me.Label_output_group_armed.Size = New System.Drawing.Size(RADIO_1_2_GROUP_W, 13)
+        Me.Label_output_group_armed.Size = New System.Drawing.Size(182, 13)
         Me.Label_output_group_armed.TabIndex = 112
         Me.Label_output_group_armed.Text = "Включение, если в охране группы:"
         '
         'CheckBox_output_gr8
         '
         Me.CheckBox_output_gr8.AutoSize = True
-        Me.CheckBox_output_gr8.Location = New System.Drawing.Point(310, DS1820_1_W2)
+        Me.CheckBox_output_gr8.Location = New System.Drawing.Point(310, 101)
         Me.CheckBox_output_gr8.Name = "CheckBox_output_gr8"
         Me.CheckBox_output_gr8.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr8.TabIndex = 111
@@ -945,7 +945,7 @@ Partial Class Form_main
         'CheckBox_output_gr7
         '
         Me.CheckBox_output_gr7.AutoSize = True
-        Me.CheckBox_output_gr7.Location = New System.Drawing.Point(272, DS1820_1_W2)
+        Me.CheckBox_output_gr7.Location = New System.Drawing.Point(272, 101)
         Me.CheckBox_output_gr7.Name = "CheckBox_output_gr7"
         Me.CheckBox_output_gr7.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr7.TabIndex = 110
@@ -955,7 +955,7 @@ Partial Class Form_main
         'CheckBox_output_gr6
         '
         Me.CheckBox_output_gr6.AutoSize = True
-        Me.CheckBox_output_gr6.Location = New System.Drawing.Point(RADIO_13_14_T_NAGREV_W, DS1820_1_W2)
+        Me.CheckBox_output_gr6.Location = New System.Drawing.Point(234, 101)
         Me.CheckBox_output_gr6.Name = "CheckBox_output_gr6"
         Me.CheckBox_output_gr6.Size = New System.Drawing.Size(32, 17)
         Me.CheckBox_output_gr6.TabIndex = 109
