@@ -27,7 +27,7 @@ Partial Public Class Form_main
             TreeView_Config.Nodes(4).ForeColor = Drawing.Color.Black
             TreeView_Config.Nodes(5).ForeColor = Drawing.Color.Black
             TreeView_Config.Nodes(8).ForeColor = Drawing.Color.Black
-            TreeView_Config.Nodes(devision).ForeColor = Drawing.Color.Black
+            TreeView_Config.Nodes(10).ForeColor = Drawing.Color.Black
             GroupBox_wifi.Visible = False
             CheckBox_expert_sync_out.Visible = True
             GroupBox_1w1.Visible = True
@@ -347,14 +347,14 @@ Partial Public Class Form_main
                 Label_output_7_state.Visible = False
                 Label_output_8_state.Visible = False
             End If
-            ' Only model 3 gets the devision rows in black and shows the acc capacity controls.
+            ' Only model 3 gets these rows in black and shows the acc capacity controls.
             If (ComboBox_device_type.SelectedIndex = 3) Then
-                TreeView_Config.Nodes(1).Nodes(devision).ForeColor = Drawing.Color.Black
+                TreeView_Config.Nodes(1).Nodes(10).ForeColor = Drawing.Color.Black
                 TreeView_Config.Nodes(5).Nodes(8).ForeColor = Drawing.Color.Black
                 Label_acc_capacity.Visible = True
                 ComboBox_acc_capacity.Visible = True
             Else
-                TreeView_Config.Nodes(1).Nodes(devision).ForeColor = Drawing.Color.Gray
+                TreeView_Config.Nodes(1).Nodes(10).ForeColor = Drawing.Color.Gray
                 TreeView_Config.Nodes(5).Nodes(8).ForeColor = Drawing.Color.Gray
                 Label_acc_capacity.Visible = False
                 ComboBox_acc_capacity.Visible = False
@@ -368,7 +368,7 @@ Partial Public Class Form_main
                 TreeView_Config.Nodes(4).ForeColor = Drawing.Color.Gray
                 TreeView_Config.Nodes(5).ForeColor = Drawing.Color.Gray
                 TreeView_Config.Nodes(8).ForeColor = Drawing.Color.Gray
-                TreeView_Config.Nodes(devision).ForeColor = Drawing.Color.Gray
+                TreeView_Config.Nodes(10).ForeColor = Drawing.Color.Gray
                 CheckBox_expert_sync_out.Visible = False
                 GroupBox_1w1.Visible = False
                 GroupBox_kbm.Visible = False
@@ -464,10 +464,10 @@ Partial Public Class Form_main
             For i = 1 To Len(str) Step 1
                 If len(str) <> 0 Then
                     ch = Asc(Mid(str, i, 1))
-                    ' Allowed codes form three ranges: 32 up to OWNER8_PHONE_W8, PIN_CODE_W1 up to
+                    ' Allowed codes form three ranges: 32 up to 64, 65 up to
                     ' &H60, and &H61 to &H7E. Anything else, including control characters below
                     ' 32, ends the text at that point.
-                    If ((ch >= 32) And (ch <= OWNER8_PHONE_W8)) Or ((ch >= PIN_CODE_W1) And (ch <= &H60)) Or ((ch >= &H61) And (ch <= &H7E)) Then
+                    If ((ch >= 32) And (ch <= 64)) Or ((ch >= 65) And (ch <= &H60)) Or ((ch >= &H61) And (ch <= &H7E)) Then
                     Else
                         TextBox_Server1.Text = Mid(TextBox_Server1.Text, 1, i - 1)
                     End If

@@ -65,9 +65,9 @@ Partial Public Class Form_main
                     If (Mid(s, i, 1) <> "0") And (Mid(s, i, 1) <> "1") And (Mid(s, i, 1) <> "2") And (Mid(s, i, 1) <> "3") And (Mid(s, i, 1) <> "4") And (Mid(s, i, 1) <> "5") And (Mid(s, i, 1) <> "6") And (Mid(s, i, 1) <> "7") And (Mid(s, i, 1) <> "8") And (Mid(s, i, 1) <> "9") Then
                         s = Mid(s, 1, i - 1)
                         If i = 1 Then
-                            ' Input number devision defaults to 1000. All other inputs default to
+                            ' Input number 10 defaults to 1000. All other inputs default to
                             ' 10.
-                            If (sensor = devision) Then
+                            If (sensor = 10) Then
                                 s = "1000"
                             Else
                                 s = "10"
@@ -78,14 +78,14 @@ Partial Public Class Form_main
                     End If
                 Next
                 If s = "" Then
-                    If (sensor = devision) Then
+                    If (sensor = 10) Then
                         TextBox_filtr_len.Text = "1000"
                     Else
                         TextBox_filtr_len.Text = "10"
                     End If
 
                 ElseIf CDbl(s) > 65535 Then
-                    If (sensor = devision) Then
+                    If (sensor = 10) Then
                         TextBox_filtr_len.Text = "1000"
                     Else
                         TextBox_filtr_len.Text = "10"
@@ -93,7 +93,7 @@ Partial Public Class Form_main
                 End If
             Else
                 If s = "" Then
-                    If (sensor = devision) Then
+                    If (sensor = 10) Then
                         TextBox_filtr_len.Text = "1000"
                     Else
                         TextBox_filtr_len.Text = "10"
@@ -172,7 +172,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_vxod_timeout.Text = "30"
-                ElseIf CDbl(s) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(s) > 255 Then
                     TextBox_vxod_timeout.Text = "30"
                 End If
             Else
@@ -210,7 +210,7 @@ Partial Public Class Form_main
                 Next
                 If s = "" Then
                     TextBox_radio_timeout.Text = "30"
-                ElseIf CDbl(s) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(s) > 255 Then
                     TextBox_radio_timeout.Text = "30"
                 End If
             Else

@@ -6,7 +6,7 @@ Partial Public Class Form_main
 
     'Событие изменения текста в TextBox_jumming_beep
     Private Sub TextBox_jumming_beep_TextChanged(sender As Object, e As EventArgs) Handles TextBox_jumming_beep.TextChanged
-        ' Keeps the box holding only digits with a value no greater than IN_7_8_GROUP_W. A blank
+        ' Keeps the box holding only digits with a value no greater than 255. A blank
         ' entry or one that starts with a non-digit becomes "0". This handler writes nothing to a
         ' config array.
         Try
@@ -46,7 +46,7 @@ Partial Public Class Form_main
                 Else
                     ' A value over the limit is reset to "0", not clamped to the limit. CDbl also
                     ' takes a digit string too long for Integer, so that is reset too.
-                    If CDbl(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > 255 Then
                         TextBox_jumming_beep.Text = "0"
                     End If
                 End If
@@ -64,7 +64,7 @@ Partial Public Class Form_main
 
     'Событие изменения текста в TextBox_external_bbp
     Private Sub TextBox_external_bbp_TextChanged(sender As Object, e As EventArgs) Handles TextBox_external_bbp.TextChanged
-        ' Same rules as TextBox_jumming_beep: digits only, at most IN_7_8_GROUP_W, and blank or
+        ' Same rules as TextBox_jumming_beep: digits only, at most 255, and blank or
         ' leading non-digit input becomes "0".
         Try
 
@@ -93,7 +93,7 @@ Partial Public Class Form_main
                 If data_str = "" Then
                     TextBox_external_bbp.Text = "0"
                 Else
-                    If CDbl(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > 255 Then
                         TextBox_external_bbp.Text = "0"
                     End If
                 End If
@@ -196,7 +196,7 @@ Partial Public Class Form_main
     End Sub
 
     ''' <summary>
-    ''' Hysteresis must be a positive number no greater than IN_7_8_GROUP_W. A blank box, "0", a
+    ''' Hysteresis must be a positive number no greater than 255. A blank box, "0", a
     ''' leading non-digit or an over-limit value all become "2".
     ''' </summary>
     Private Sub TextBox_radio_hyst_TextChanged(sender As Object, e As EventArgs) Handles TextBox_radio_hyst.TextChanged
@@ -227,7 +227,7 @@ Partial Public Class Form_main
                 If data_str = "" Or data_str = "0" Then
                     TextBox_radio_hyst.Text = "2"
                 Else
-                    If CDbl(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > 255 Then
                         TextBox_radio_hyst.Text = "2"
                     End If
                 End If
@@ -279,7 +279,7 @@ Partial Public Class Form_main
                 If data_str = "" Or data_str = "0" Then
                     TextBox_termo_hyst.Text = "2"
                 Else
-                    If CDbl(data_str) > IN_7_8_GROUP_W Then
+                    If CDbl(data_str) > 255 Then
                         TextBox_termo_hyst.Text = "2"
                     End If
                 End If

@@ -56,8 +56,8 @@ Partial Public Class Form_main
                 For i = 1 To Len(text_need)
                     If Len(text_need) <> 0 Then
                         code = Asc(Mid(text_need, i, 1))
-                        If (code >= &H20 And code <= OWNER8_PHONE_W8) _
-                        Or (code >= PIN_CODE_W1 And code <= &H60) Or (code >= &H61 And code <= &H7E) Then
+                        If (code >= &H20 And code <= &H40) _
+                        Or (code >= &H41 And code <= &H60) Or (code >= &H61 And code <= &H7E) Then
                         Else
                             TextBox_Server2.Text = Mid(TextBox_Server2.Text, 1, i - 1)
                         End If
@@ -407,8 +407,8 @@ Partial Public Class Form_main
                 For i = 1 To Len(text_need)
                     If Len(text_need) <> 0 Then
                         code = Asc(Mid(text_need, i, 1))
-                        If (code >= &H20 And code <= OWNER8_PHONE_W8) _
-                        Or (code >= PIN_CODE_W1 And code <= &H60) Or (code >= &H61 And code <= &H7E) Then
+                        If (code >= &H20 And code <= &H40) _
+                        Or (code >= &H41 And code <= &H60) Or (code >= &H61 And code <= &H7E) Then
                         Else
                             TextBox_gprs_username.Text = Mid(TextBox_gprs_username.Text, 1, i - 1)
                         End If
@@ -436,8 +436,8 @@ Partial Public Class Form_main
                 For i = 1 To Len(text_need)
                     If Len(text_need) <> 0 Then
                         code = Asc(Mid(text_need, i, 1))
-                        If (code >= &H20 And code <= OWNER8_PHONE_W8) _
-                        Or (code >= PIN_CODE_W1 And code <= &H60) Or (code >= &H61 And code <= &H7E) Then
+                        If (code >= &H20 And code <= &H40) _
+                        Or (code >= &H41 And code <= &H60) Or (code >= &H61 And code <= &H7E) Then
                         Else
                             TextBox_gprs_password.Text = Mid(TextBox_gprs_password.Text, 1, i - 1)
                         End If

@@ -13,33 +13,33 @@ Partial Public Class Form_main
             ext_board_type(board - 1) = ComboBox_ext_type.SelectedIndex
             If ComboBox_ext_type.SelectedIndex = 0 Then 'Нет платы расширения контроллер М1000
                  For i = 0 To 4
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(1).Nodes(i).Text = i + 1
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(1).Nodes(i).Text = i + 1
                 Next
                 For i = 4 To 7
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(1).Nodes(i).Text = "" 'Входы
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(1).Nodes(i).Text = "" 'Входы
                 Next
                 For i = 0 To 4
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(2).Nodes(i).Text = i + 1 'Выходы
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(2).Nodes(i).Text = i + 1 'Выходы
                 Next
                 For i = 4 To 7
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(2).Nodes(i).Text = "" 'Выходы
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(2).Nodes(i).Text = "" 'Выходы
                 Next
             End If
             If ComboBox_ext_type.SelectedIndex = 1 Then ' плата расширения контроллер бариэр
                 For i = 0 To 7 'Входы
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(1).Nodes(i).Text = i + 1
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(1).Nodes(i).Text = i + 1
                 Next
                 For i = 0 To 7 'Выходы
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(2).Nodes(i).Text = ""
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(2).Nodes(i).Text = ""
                 Next
             End If
             If ComboBox_ext_type.SelectedIndex = 2 Then ' плата расширения контроллер иприс
                 For i = 0 To 7 'Входы
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(1).Nodes(i).Text = ""
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(1).Nodes(i).Text = ""
                 Next
 
                 For i = 0 To 7 'Выходы
-                    TreeView_Config.Nodes(devision - 2).Nodes(board - 1).Nodes(2).Nodes(i).Text = i + 1
+                    TreeView_Config.Nodes(8).Nodes(board - 1).Nodes(2).Nodes(i).Text = i + 1
                 Next
             End If
 
@@ -435,12 +435,12 @@ Partial Public Class Form_main
             ' These colours must match the ones the adc1 handler sets for the same state. The
             ' outer handler writes last.
             TreeView_Config.Nodes(1).Nodes(8).ForeColor = Color.Black
-            TreeView_Config.Nodes(devision).Nodes(0).ForeColor = Color.Gray
+            TreeView_Config.Nodes(10).Nodes(0).ForeColor = Color.Gray
 
         Else
             CheckBox_adc1.Checked = True
             TreeView_Config.Nodes(1).Nodes(8).ForeColor = Color.Gray
-            TreeView_Config.Nodes(devision).Nodes(0).ForeColor = Color.Black
+            TreeView_Config.Nodes(10).Nodes(0).ForeColor = Color.Black
         End If
     End Sub
 
@@ -450,11 +450,11 @@ Partial Public Class Form_main
         If CheckBox_adc1.Checked = True Then
             CheckBox_tamper.Checked = False
             TreeView_Config.Nodes(1).Nodes(8).ForeColor = Color.Gray
-            TreeView_Config.Nodes(devision).Nodes(0).ForeColor = Color.Black
+            TreeView_Config.Nodes(10).Nodes(0).ForeColor = Color.Black
         Else
             CheckBox_tamper.Checked = True
             TreeView_Config.Nodes(1).Nodes(8).ForeColor = Color.Black
-            TreeView_Config.Nodes(devision).Nodes(0).ForeColor = Color.Gray
+            TreeView_Config.Nodes(10).Nodes(0).ForeColor = Color.Gray
         End If
     End Sub
 

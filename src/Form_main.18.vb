@@ -43,7 +43,7 @@ Partial Public Class Form_main
                     i = text
                     ' Out of range resets to 0 rather than clamping. "255" is kept, but "300"
                     ' becomes "0".
-                    If i > IN_7_8_GROUP_W Then
+                    If i > 255 Then
                         TextBox_adc_Vmin.Text = "0"
                     End If
                 End If
@@ -88,7 +88,7 @@ Partial Public Class Form_main
                     TextBox_adc_Vmax.Text = "0"
                 Else
                     i = text
-                    If i > IN_7_8_GROUP_W Then
+                    If i > 255 Then
                         TextBox_adc_Vmax.Text = "0"
                     End If
                 End If

@@ -278,13 +278,12 @@ Partial Public Class Form_main
         If CheckBox_ext0_in_active.Checked Then
 
             TreeView_Config.Nodes(5).Nodes(sensor - 1).ForeColor = Color.Gray
-            ' devision picks the sub-branch of Nodes(1) that holds this input's node.
-            TreeView_Config.Nodes(1).Nodes(devision).Nodes(sensor - 1).ForeColor = Drawing.Color.Black
+            TreeView_Config.Nodes(1).Nodes(10).Nodes(sensor - 1).ForeColor = Drawing.Color.Black
 
         Else
 
             TreeView_Config.Nodes(5).Nodes(sensor - 1).ForeColor = Color.Black
-            TreeView_Config.Nodes(1).Nodes(devision).Nodes(sensor - 1).ForeColor = Drawing.Color.Gray
+            TreeView_Config.Nodes(1).Nodes(10).Nodes(sensor - 1).ForeColor = Drawing.Color.Gray
 
         End If
 
@@ -297,12 +296,12 @@ Partial Public Class Form_main
         If Not CheckBox_out_active.Checked Then
 
             TreeView_Config.Nodes(5).Nodes(sensor - 1).ForeColor = Color.Gray
-            TreeView_Config.Nodes(1).Nodes(devision).Nodes(sensor - 1).ForeColor = Drawing.Color.Black
+            TreeView_Config.Nodes(1).Nodes(10).Nodes(sensor - 1).ForeColor = Drawing.Color.Black
 
         Else
 
             TreeView_Config.Nodes(5).Nodes(sensor - 1).ForeColor = Color.Black
-            TreeView_Config.Nodes(1).Nodes(devision).Nodes(sensor - 1).ForeColor = Drawing.Color.Gray
+            TreeView_Config.Nodes(1).Nodes(10).Nodes(sensor - 1).ForeColor = Drawing.Color.Gray
 
         End If
 
@@ -371,7 +370,7 @@ Partial Public Class Form_main
                         ' that point, and the reassignment re-runs this handler on the shortened
                         ' text.
                         code = Asc(Mid(data_in, count_i, 1))
-                        If (code >= 32) And (code <= OWNER8_PHONE_W8) Or (code >= PIN_CODE_W1) And (code <= 96) Or (code >= 97) And (code <= 126) Then
+                        If (code >= 32) And (code <= 64) Or (code >= 65) And (code <= 96) Or (code >= 97) And (code <= 126) Then
                         Else
                             TextBox_vxod_ok_ext0.Text = Mid(TextBox_vxod_ok_ext0.Text, 1, count_i - 1)
                         End If
@@ -432,7 +431,7 @@ Partial Public Class Form_main
 
                         code = Asc(Mid(data_in, count_i, 1))
 
-                        If (code >= 32) And (code <= OWNER8_PHONE_W8) Or (code >= PIN_CODE_W1) And (code <= 96) Or (code >= 97) And (code <= 126) Then
+                        If (code >= 32) And (code <= 64) Or (code >= 65) And (code <= 96) Or (code >= 97) And (code <= 126) Then
                         Else
                             TextBox_vxod_no_ext0.Text = Mid(TextBox_vxod_no_ext0.Text, 1, count_i - 1)
                         End If
@@ -588,7 +587,7 @@ Partial Public Class Form_main
 
     Private Sub TextBox_vxod_delay_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_delay_ext.TextChanged
         Try
-            ext_vxod_cfg(board - 1, sensor - 1).delay = cut_number(TextBox_vxod_delay_ext, "0", "0", IN_7_8_GROUP_W)
+            ext_vxod_cfg(board - 1, sensor - 1).delay = cut_number(TextBox_vxod_delay_ext, "0", "0", 255)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -596,7 +595,7 @@ Partial Public Class Form_main
 
     Private Sub TextBox_filtr_len_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_filtr_len_ext.TextChanged
         Try
-            ext_vxod_cfg(board - 1, sensor - 1).filtr = cut_number(TextBox_filtr_len_ext, "1", "10", IN_7_8_GROUP_W)
+            ext_vxod_cfg(board - 1, sensor - 1).filtr = cut_number(TextBox_filtr_len_ext, "1", "10", 255)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -604,7 +603,7 @@ Partial Public Class Form_main
 
     Private Sub TextBox_vxod_timeout_ext_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_vxod_timeout_ext.TextChanged
         Try
-            ext_vxod_cfg(board - 1, sensor - 1).timeout = cut_number(TextBox_vxod_timeout_ext, "30", "30", IN_7_8_GROUP_W)
+            ext_vxod_cfg(board - 1, sensor - 1).timeout = cut_number(TextBox_vxod_timeout_ext, "30", "30", 255)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -154,7 +154,7 @@ Partial Public Class Form_main
                 Next i
                 If text = "" Then
                     TextBox_vxod_delay_ext0.Text = "0"
-                ElseIf CDbl(text) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(text) > 255 Then
                     TextBox_vxod_delay_ext0.Text = "0"
                 End If
             ElseIf text = "" Then
@@ -192,7 +192,7 @@ Partial Public Class Form_main
                 Next i
                 If text = "" Then
                     TextBox_filtr_len_ext0.Text = "10"
-                ElseIf CDbl(text) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(text) > 255 Then
                     TextBox_filtr_len_ext0.Text = "10"
                 End If
             ElseIf text = "" Then
@@ -228,7 +228,7 @@ Partial Public Class Form_main
                 Next i
                 If text = "" Then
                     TextBox_vxod_timeout_ext0.Text = "30"
-                ElseIf CDbl(text) > IN_7_8_GROUP_W Then
+                ElseIf CDbl(text) > 255 Then
                     TextBox_vxod_timeout_ext0.Text = "30"
                 End If
             ElseIf text = "" Then

@@ -21,7 +21,7 @@ Partial Public Class Form_main
             owner_cfg(i) = New owner_str With {.phone = "", .name = "", .pin = StrDup(4, (i + 1).ToString), _
                 .group = New Boolean(7) {}, .answer = True}
             termo_cfg(i) = New termo_str With {.code = "", .name = "", .group = New Boolean(7) {}, _
-                .Tmin = T_MIN, .Tmax = T_MAX, .Tn = DS1820_8_MIN_MAX_W, .hyst = 2}
+                .Tmin = T_MIN, .Tmax = T_MAX, .Tn = 99, .hyst = 2}
             vyxod_cfg(i) = vyxod_default()
             ext0_vyxod_cfg(i) = vyxod_default()
             ext0_vxod_cfg(i) = vxod_default()
@@ -31,11 +31,11 @@ Partial Public Class Form_main
         For i = 0 To UBound(vxod_cfg)
             vxod_cfg(i) = vxod_default()
         Next
-        vxod_cfg(devision - 1).filtr = 1000 ' вход 220В
+        vxod_cfg(9).filtr = 1000 ' вход 220В
         For i = 0 To UBound(radio_cfg)
             radio_cfg(i) = New radio_str With {.code = "", .name = "", .group = New Boolean(7) {}, _
                 .arm_group = New Boolean(7) {}, .disarm_group = New Boolean(7) {}, .home_group = New Boolean(7) {}, _
-                .Tmin = T_MIN, .Tmax = T_MAX, .Tn = DS1820_8_MIN_MAX_W, .timeout = 30, .hyst = 2}
+                .Tmin = T_MIN, .Tmax = T_MAX, .Tn = 99, .timeout = 30, .hyst = 2}
         Next
         For i = 0 To UBound(IButton_cfg)
             IButton_cfg(i) = New IButton_str With {.code = "", .name = "", .group = New Boolean(7) {}}

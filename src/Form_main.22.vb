@@ -12,27 +12,27 @@ Partial Public Class Form_main
             CheckBox_tamper.Checked = cfg_bit(Config(EXTRA_CONFIG_ADDRESS_START), 2)
             CheckBox_timezone_summer.Checked = cfg_bit(Config(EXTRA_CONFIG_ADDRESS_START), 1)
             CheckBox_time_sync.Checked = cfg_bit(Config(EXTRA_CONFIG_ADDRESS_START), 0)
-            'timezone: (IButton_max - index) * 4, отрицательное как 256 + x
-            ComboBox_timezone.SelectedIndex = IButton_max - cfg_sign(Config(TIMEZONE_ADDRESS_START)) \ 4
+            'timezone: (12 - index) * 4, отрицательное как 256 + x
+            ComboBox_timezone.SelectedIndex = 12 - cfg_sign(Config(TIMEZONE_ADDRESS_START)) \ 4
 
             For i = 0 To 3
                 For j = 0 To 7
-                    ext_vxod_cfg(i, j).vxod_ok = cfg_text(EXT_TEXT_ADDRESS_START + (2 * (j + i * 8) * 16), devision)
-                    ext_vxod_cfg(i, j).vxod_no = cfg_text(EXT_TEXT_ADDRESS_START + ((2 * (j + i * 8) + 1) * 16), devision)
+                    ext_vxod_cfg(i, j).vxod_ok = cfg_text(EXT_TEXT_ADDRESS_START + (2 * (j + i * 8) * 16), 10)
+                    ext_vxod_cfg(i, j).vxod_no = cfg_text(EXT_TEXT_ADDRESS_START + ((2 * (j + i * 8) + 1) * 16), 10)
                 Next
             Next
             For j = 0 To 7
-                vxod_cfg(j).vxod_ok = cfg_text(2 * j * 32, devision)
-                vxod_cfg(j).vxod_no = cfg_text((2 * j + 1) * 32, devision)
-                ext0_vxod_cfg(j).vxod_ok = cfg_text(2 * j * 32 + 16, devision)
-                ext0_vxod_cfg(j).vxod_no = cfg_text((2 * j + 1) * 32 + 16, devision)
+                vxod_cfg(j).vxod_ok = cfg_text(2 * j * 32, 10)
+                vxod_cfg(j).vxod_no = cfg_text((2 * j + 1) * 32, 10)
+                ext0_vxod_cfg(j).vxod_ok = cfg_text(2 * j * 32 + 16, 10)
+                ext0_vxod_cfg(j).vxod_no = cfg_text((2 * j + 1) * 32 + 16, 10)
             Next
             ' тексты с 896 по 1056 постоянные, не из настроек
-            vxod_cfg(9).vxod_ok = cfg_text(1088, devision)
-            vxod_cfg(9).vxod_no = cfg_text(1120, devision)
-            vxod_cfg(9).vxod_low = cfg_text(1152, devision)
-            vxod_cfg(8).vxod_no = cfg_text(1184, devision)
-            vxod_cfg(8).vxod_ok = cfg_text(1216, devision)
+            vxod_cfg(9).vxod_ok = cfg_text(1088, 10)
+            vxod_cfg(9).vxod_no = cfg_text(1120, 10)
+            vxod_cfg(9).vxod_low = cfg_text(1152, 10)
+            vxod_cfg(8).vxod_no = cfg_text(1184, 10)
+            vxod_cfg(8).vxod_ok = cfg_text(1216, 10)
             For i = 0 To 7
                 termo_cfg(i).name = cfg_text(TERMO_NAME_START + i * 24, 0)
             Next
@@ -152,7 +152,7 @@ Partial Public Class Form_main
             Next
             For i = 0 To 1
                 For j = 0 To 41
-                    timetable_cfg(6 + i).timetable(j) = Config(TIMETABLE_24_7_1_ADDRESS_START + j + i * TERMO_DS1820_1_EVENT)
+                    timetable_cfg(6 + i).timetable(j) = Config(TIMETABLE_24_7_1_ADDRESS_START + j + i * 42)
                 Next
             Next
 
@@ -435,7 +435,7 @@ Partial Public Class Form_main
         Next
     End Sub
 
-    ' символы от addr до байта end_byte (devision у текстов, 0 у имён и строк)
+    ' символы от addr до байта end_byte (10 у текстов, 0 у имён и строк)
     Private Function cfg_text(ByVal addr As Integer, ByVal end_byte As Byte, Optional ByVal max_len As Integer = 32) As String
         Dim s As String = ""
         Do While Len(s) < max_len AndAlso Config(addr + Len(s)) <> end_byte
@@ -450,9 +450,9 @@ Partial Public Class Form_main
         Return b
     End Function
 
-    ' нагрев: 128 записан вместо DS1820_8_MIN_MAX_W (не задан)
+    ' нагрев: 128 записан вместо 99 (не задан)
     Private Function cfg_tn(ByVal b As Integer) As Integer
-        If b = NO_TEMPERATURE Then Return DS1820_8_MIN_MAX_W
+        If b = NO_TEMPERATURE Then Return 99
         Return cfg_sign(b)
     End Function
 

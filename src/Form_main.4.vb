@@ -279,10 +279,9 @@ Partial Public Class Form_main
 
                     RichTextBox1.Text = RichTextBox1.Text &
                         System.Text.Encoding.ASCII.GetString(RXBuffer, 0, len)
-                    ' APN_ADDRESS_START doubles as the monitor window's size limit. Past 4000
-                    ' characters the text is cut to start at character 3800, e.g. 4100 characters
-                    ' leave 301.
-                    If RichTextBox1.Text.Length <= APN_ADDRESS_START Then
+                    ' Past 4000 characters the text is cut to start at character 3800, e.g. 4100
+                    ' characters leave 301.
+                    If RichTextBox1.Text.Length <= 4000 Then
 
                     Else
                         RichTextBox1.Text = Mid(RichTextBox1.Text, 3800)
@@ -337,8 +336,7 @@ Partial Public Class Form_main
         Try
             If Not data.Equals("FFFFFFFF") Then
                 Dim str As String = ""
-                ' This local shadows the class constant devision; 100 is used when no case below
-                ' matches.
+                ' 100 is used when no case below matches.
                 Dim devision As Integer = 100
                 Dim dat_val As Integer = CInt("&H" + Mid(data, 1, 2))
                 Dim metr As String = "кг"

@@ -1,9 +1,6 @@
 Partial Public Class Form_main
     Inherits System.Windows.Forms.Form
 
-    Private Const devision As Integer = 10
-
-
     ' подгружается и сохраняется файл конфигурации
     ' загрузка файла конфигурации
     Private Sub Button_open_file_Click(sender As System.Object, e As System.EventArgs) Handles Button_open_file.Click

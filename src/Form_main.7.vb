@@ -27,15 +27,15 @@ Partial Public Class Form_main
             ' This range runs to 8192 and so also seeds the check byte. That byte gets its real
             ' value only if the method reaches its end.
             For j = 4096 To 8192
-                Config(j) = IN_7_8_GROUP_W
+                Config(j) = &HFF
             Next
 
             '********************общие настройки************************
-            Config(max_adc) = &H12
+            Config(4095) = &H12
             ' These fixed bytes are written after the zeroing loop; moved above it, they would be
             ' wiped.
             Config(4094) = &H34 'старт для проверки записи с настраиваемого модуля охраны
-            Config(4093) = OWNER_3_4_GROUP_W 'версия прошивки
+            Config(4093) = 86 'версия прошивки
 
             Config(FLASH_VALIDITY_ADDRESS_START) = &H78 'номер старта программы в запоминающем устройстве
             ' This must come after the fill loop, which also covers 4096. Bytes 4096 to 4099 are
@@ -44,9 +44,9 @@ Partial Public Class Form_main
             Config(4096) = &H0 'таймаут подтверждения постановки снятия с охраны с кнопки
             Config(4097) = &H0           'количество проходов за время таймаута для снятия с охраны
             'таймаут для подтверждения команд в ПЦН
-            Config(4098) = IN_7_8_GROUP_W
+            Config(4098) = &HFF
             'таймаут для подтверждения команд с pda
-            Config(4099) = IN_7_8_GROUP_W
+            Config(4099) = &HFF
 
             i = 0
             ' Flag byte: &H4 tamper, &H2 summer time, &H1 time sync. With all three checked it is
@@ -57,14 +57,14 @@ Partial Public Class Form_main
             Config(EXTRA_CONFIG_ADDRESS_START) = i
             'timezone
             i = ComboBox_timezone.SelectedIndex
-            ' An index at or below IButton_max maps to (IButton_max - index) * 4. Above it, the
-            ' index maps to 256 minus (index - IButton_max) * 4, which is the one-byte form of a
-            ' negative value. Example: index IButton_max + 2 gives 248, the byte for -8. With
-            ' nothing selected the index is -1, and the first branch gives (IButton_max + 1) * 4.
-            If i <= IButton_max Then
-                i = (IButton_max - i) * 4
+            ' An index at or below 12 maps to (12 - index) * 4. Above it, the index maps to 256
+            ' minus (index - 12) * 4, which is the one-byte form of a negative value. Example:
+            ' index 14 gives 248, the byte for -8. With nothing selected the index is -1, and the
+            ' first branch gives 52.
+            If i <= 12 Then
+                i = (12 - i) * 4
             Else
-                i = (256 - (i - IButton_max) * 4)
+                i = (256 - (i - 12) * 4)
             End If
             Config(TIMEZONE_ADDRESS_START) = i
 
@@ -74,21 +74,21 @@ Partial Public Class Form_main
                         ' Each external board input has two 16-byte text slots: the OK text at
                         ' (2*(j + 8i))*16 and the second text 16 bytes later. Example: board 1,
                         ' input 2 is index 10, with slots at offsets 320 and 336. The text, the
-                        ' devision byte and the 0 byte must fit in 16 bytes, so a text may hold at
+                        ' byte 10 and the 0 byte must fit in 16 bytes, so a text may hold at
                         ' most 14 characters. Asc gives the character's code in the Windows ANSI
                         ' code page, so non-Latin texts depend on that code page.
                         Config(EXT_TEXT_ADDRESS_START + (2 * (j + i * 8) * 16) + k) = Asc(Mid(ext_vxod_cfg(i, j).vxod_ok, k + 1, 1))
                     Next
-                    ' After the For loop k equals the text length, so the devision byte lands
+                    ' After the For loop k equals the text length, so the byte 10 lands
                     ' right after the last character. An empty text puts it at offset 0 of the
                     ' slot.
-                    Config(EXT_TEXT_ADDRESS_START + (2 * (j + i * 8) * 16) + k) = devision
+                    Config(EXT_TEXT_ADDRESS_START + (2 * (j + i * 8) * 16) + k) = 10
                     k = k + 1
                     Config(EXT_TEXT_ADDRESS_START + (2 * (j + i * 8) * 16) + k) = &H0
                     For k = 0 To ext_vxod_cfg(i, j).vxod_no.Length - 1
                         Config(EXT_TEXT_ADDRESS_START + ((2 * (j + i * 8) + 1) * 16) + k) = Asc(Mid(ext_vxod_cfg(i, j).vxod_no, k + 1, 1))
                     Next
-                    Config(EXT_TEXT_ADDRESS_START + ((2 * (j + i * 8) + 1) * 16) + k) = devision
+                    Config(EXT_TEXT_ADDRESS_START + ((2 * (j + i * 8) + 1) * 16) + k) = 10
                     k = k + 1
                     Config(EXT_TEXT_ADDRESS_START + ((2 * (j + i * 8) + 1) * 16) + k) = &H0
                 Next
@@ -101,13 +101,13 @@ Partial Public Class Form_main
                     ' plus its two ending bytes. The eight inputs cover offsets 0 to 511.
                     Config((2 * j * 32 + 0) + k) = Asc(Mid(vxod_cfg(j).vxod_ok, k + 1, 1))
                 Next
-                Config((2 * j * 32 + 0) + k) = devision
+                Config((2 * j * 32 + 0) + k) = 10
                 k = k + 1
                 Config((2 * j * 32 + 0) + k) = &H0
                 For k = 0 To vxod_cfg(j).vxod_no.Length - 1
                     Config(((2 * j + 1) * 32 + 0) + k) = Asc(Mid(vxod_cfg(j).vxod_no, k + 1, 1))
                 Next
-                Config(((2 * j + 1) * 32 + 0) + k) = devision
+                Config(((2 * j + 1) * 32 + 0) + k) = 10
                 k = k + 1
                 Config(((2 * j + 1) * 32 + 0) + k) = &H0
             Next
@@ -117,24 +117,23 @@ Partial Public Class Form_main
                     ' written afterwards, so where both reach the same byte these values remain.
                     Config((2 * j * 32 + 0) + k + 16) = Asc(Mid(ext0_vxod_cfg(j).vxod_ok, k + 1, 1))
                 Next
-                Config((2 * j * 32 + 0) + k + 16) = devision
+                Config((2 * j * 32 + 0) + k + 16) = 10
                 k = k + 1
                 Config((2 * j * 32 + 0) + k + 16) = &H0
                 For k = 0 To ext0_vxod_cfg(j).vxod_no.Length - 1
                     Config(((2 * j + 1) * 32 + 0) + k + 16) = Asc(Mid(ext0_vxod_cfg(j).vxod_no, k + 1, 1))
                 Next
-                Config(((2 * j + 1) * 32 + 0) + k + 16) = devision
+                Config(((2 * j + 1) * 32 + 0) + k + 16) = 10
                 k = k + 1
                 Config(((2 * j + 1) * 32 + 0) + k + 16) = &H0
             Next
-            ' Fixed texts, not taken from the form, in 32-byte slots from 896 upward. BLOCK_SIZE
-            ' serves as the slot address between 992 and 1056. Each text is followed by the
-            ' devision byte and a 0.
+            ' Fixed texts, not taken from the form, in 32-byte slots from 896 upward. Each text is
+            ' followed by the byte 10 and a 0.
             scod = "T-KB1 TREVOGA"
             For k = 0 To scod.Length - 1
                 Config(896 + k) = Asc(Mid(scod, k + 1, 1))
             Next
-            Config(896 + k) = devision
+            Config(896 + k) = 10
             k = k + 1
             Config(896 + k) = &H0
 
@@ -142,7 +141,7 @@ Partial Public Class Form_main
             For k = 0 To scod.Length - 1
                 Config(928 + k) = Asc(Mid(scod, k + 1, 1))
             Next
-            Config(928 + k) = devision
+            Config(928 + k) = 10
             k = k + 1
             Config(928 + k) = &H0
 
@@ -150,7 +149,7 @@ Partial Public Class Form_main
             For k = 0 To scod.Length - 1
                 Config(960 + k) = Asc(Mid(scod, k + 1, 1))
             Next
-            Config(960 + k) = devision
+            Config(960 + k) = 10
             k = k + 1
             Config(960 + k) = &H0
 
@@ -158,44 +157,44 @@ Partial Public Class Form_main
             For k = 0 To scod.Length - 1
                 Config(992 + k) = Asc(Mid(scod, k + 1, 1))
             Next
-            Config(992 + k) = devision
+            Config(992 + k) = 10
             k = k + 1
             Config(992 + k) = &H0
             'шаблон смс при поставновке с радиобрелка на охрану
             scod = "OHRANA ON"
             For k = 0 To scod.Length - 1
-                Config(BLOCK_SIZE + k) = Asc(Mid(scod, k + 1, 1))
+                Config(1024 + k) = Asc(Mid(scod, k + 1, 1))
             Next
-            Config(BLOCK_SIZE + k) = devision
+            Config(1024 + k) = 10
             k = k + 1
-            Config(BLOCK_SIZE + k) = &H0
+            Config(1024 + k) = &H0
             'шаблон смс при поставновке с радиобрелка с охраны
             scod = "OHRANA OFF"
             For k = 0 To scod.Length - 1
                 Config(1056 + k) = Asc(Mid(scod, k + 1, 1))
             Next
-            Config(1056 + k) = devision
+            Config(1056 + k) = 10
             k = k + 1
             Config(1056 + k) = &H0
             'сообщение при нарушении основного питания
             For k = 0 To vxod_cfg(9).vxod_ok.Length - 1
                 Config(1088 + k) = Asc(Mid(vxod_cfg(9).vxod_ok, k + 1, 1))
             Next
-            Config(1088 + k) = devision
+            Config(1088 + k) = 10
             k = k + 1
             Config(1088 + k) = &H0
             'сообщение при восстановлении основного питания
             For k = 0 To vxod_cfg(9).vxod_no.Length - 1
                 Config(1120 + k) = Asc(Mid(vxod_cfg(9).vxod_no, k + 1, 1))
             Next
-            Config(1120 + k) = devision
+            Config(1120 + k) = 10
             k = k + 1
             Config(1120 + k) = &H0
             'сообщение при разряде основного питания
             For k = 0 To vxod_cfg(9).vxod_low.Length - 1
                 Config(1152 + k) = Asc(Mid(vxod_cfg(9).vxod_low, k + 1, 1))
             Next
-            Config(1152 + k) = devision
+            Config(1152 + k) = 10
             k = k + 1
             Config(1152 + k) = &H0
             'далее 8-й вход для тампера
@@ -203,21 +202,21 @@ Partial Public Class Form_main
             For k = 0 To vxod_cfg(8).vxod_no.Length - 1
                 Config(1184 + k) = Asc(Mid(vxod_cfg(8).vxod_no, k + 1, 1))
             Next
-            Config(1184 + k) = devision
+            Config(1184 + k) = 10
             k = k + 1
             Config(1184 + k) = &H0
             'сообщение при нарушении тампера
             For k = 0 To vxod_cfg(8).vxod_ok.Length - 1
                 Config(1216 + k) = Asc(Mid(vxod_cfg(8).vxod_ok, k + 1, 1))
             Next
-            Config(1216 + k) = devision
+            Config(1216 + k) = 10
             k = k + 1
             Config(1216 + k) = &H0
 
 
             For i = 0 To 7
                 For k = 0 To termo_cfg(i).name.Length - 1
-                    ' Names end with a single 0 byte and no devision byte. Thermometer and radio
+                    ' Names end with a single 0 byte and no byte 10. Thermometer and radio
                     ' names have 24-byte slots (23 characters); key and owner names have 16-byte
                     ' slots (15 characters). Lengths must stay within these limits to keep
                     ' neighbouring slots apart.
@@ -397,9 +396,9 @@ Partial Public Class Form_main
             If radio_cfg(15).sms = True Then i = i + &H80
             If radio_cfg(14).sms = True Then i = i + &H40
             If radio_cfg(13).sms = True Then i = i + &H20
-            If radio_cfg(IButton_max).sms = True Then i = i + &H10
+            If radio_cfg(12).sms = True Then i = i + &H10
             If radio_cfg(11).sms = True Then i = i + &H8
-            If radio_cfg(devision).sms = True Then i = i + &H4
+            If radio_cfg(10).sms = True Then i = i + &H4
             If radio_cfg(9).sms = True Then i = i + &H2
             If radio_cfg(8).sms = True Then i = i + &H1
             Config(2115) = i
@@ -418,9 +417,9 @@ Partial Public Class Form_main
             If radio_cfg(15).ring = True Then i = i + &H80
             If radio_cfg(14).ring = True Then i = i + &H40
             If radio_cfg(13).ring = True Then i = i + &H20
-            If radio_cfg(IButton_max).ring = True Then i = i + &H10
+            If radio_cfg(12).ring = True Then i = i + &H10
             If radio_cfg(11).ring = True Then i = i + &H8
-            If radio_cfg(devision).ring = True Then i = i + &H4
+            If radio_cfg(10).ring = True Then i = i + &H4
             If radio_cfg(9).ring = True Then i = i + &H2
             If radio_cfg(8).ring = True Then i = i + &H1
             Config(2117) = i
@@ -748,9 +747,8 @@ Partial Public Class Form_main
             Next
             For i = 0 To 1
                 For j = 0 To 41
-                    ' Two 42-byte schedules. The second starts TERMO_DS1820_1_EVENT bytes after
-                    ' the first, so that constant must be at least 42 to keep the tables apart.
-                    Config(TIMETABLE_24_7_1_ADDRESS_START + j + i * TERMO_DS1820_1_EVENT) = timetable_cfg(6 + i).timetable(j)
+                    ' Two 42-byte schedules, the second right after the first.
+                    Config(TIMETABLE_24_7_1_ADDRESS_START + j + i * 42) = timetable_cfg(6 + i).timetable(j)
                 Next
             Next
 
@@ -1161,9 +1159,9 @@ Partial Public Class Form_main
             If radio_cfg(15).proxodnoi = True Then i = i + &H80
             If radio_cfg(14).proxodnoi = True Then i = i + &H40
             If radio_cfg(13).proxodnoi = True Then i = i + &H20
-            If radio_cfg(IButton_max).proxodnoi = True Then i = i + &H10
+            If radio_cfg(12).proxodnoi = True Then i = i + &H10
             If radio_cfg(11).proxodnoi = True Then i = i + &H8
-            If radio_cfg(devision).proxodnoi = True Then i = i + &H4
+            If radio_cfg(10).proxodnoi = True Then i = i + &H4
             If radio_cfg(9).proxodnoi = True Then i = i + &H2
             If radio_cfg(8).proxodnoi = True Then i = i + &H1
             Config(3605) = i
@@ -1183,7 +1181,7 @@ Partial Public Class Form_main
             ' the low nibble, and bits &H10 to &H40 stay 0.
             i = i + &H80
             If IButton_cfg(11).multimode = True Then i = i + &H8
-            If IButton_cfg(devision).multimode = True Then i = i + &H4
+            If IButton_cfg(10).multimode = True Then i = i + &H4
             If IButton_cfg(9).multimode = True Then i = i + &H2
             If IButton_cfg(8).multimode = True Then i = i + &H1
             Config(3255) = i
@@ -1202,9 +1200,9 @@ Partial Public Class Form_main
             If radio_cfg(15).ohlazhdenie = True Then i = i + &H80
             If radio_cfg(14).ohlazhdenie = True Then i = i + &H40
             If radio_cfg(13).ohlazhdenie = True Then i = i + &H20
-            If radio_cfg(IButton_max).ohlazhdenie = True Then i = i + &H10
+            If radio_cfg(12).ohlazhdenie = True Then i = i + &H10
             If radio_cfg(11).ohlazhdenie = True Then i = i + &H8
-            If radio_cfg(devision).ohlazhdenie = True Then i = i + &H4
+            If radio_cfg(10).ohlazhdenie = True Then i = i + &H4
             If radio_cfg(9).ohlazhdenie = True Then i = i + &H2
             If radio_cfg(8).ohlazhdenie = True Then i = i + &H1
             Config(2175) = i
@@ -1652,9 +1650,9 @@ Partial Public Class Form_main
                 End If
             Next
             For i = 0 To 11
-                ' The required length is IButton_max characters. Each key uses three records
+                ' The required length is 12 characters. Each key uses three records
                 ' numbered 132 + k + 3i; key 2 (i = 1) uses 135 to 137.
-                If Len(IButton_cfg(i).code) = IButton_max Then
+                If Len(IButton_cfg(i).code) = 12 Then
                     For k = 0 To 2
                         Config(j + 3) = (132 + k + (i * 6 \ 2)) \ 256
                         Config(j + 2) = (132 + k + (i * 6 \ 2)) Mod 256
@@ -1895,12 +1893,12 @@ Partial Public Class Form_main
                     maska = termo_cfg((i * 2) + 1).Tn
                 End If
                 ' This check runs after the negative offset, so it compares the byte form of Tn. A
-                ' match is written as 128 instead.
-                If s = DS1820_8_MIN_MAX_W Then
-                    s = 128
+                ' match is written as NO_TEMPERATURE instead.
+                If s = 99 Then
+                    s = NO_TEMPERATURE
                 End If
-                If maska = DS1820_8_MIN_MAX_W Then
-                    maska = 128
+                If maska = 99 Then
+                    maska = NO_TEMPERATURE
                 End If
                 Config(j + 3) = (DS1820_1_2_T_NAGREV_W + i) \ 256
                 Config(j + 2) = (DS1820_1_2_T_NAGREV_W + i) Mod 256
@@ -1920,11 +1918,11 @@ Partial Public Class Form_main
                 Else
                     maska = radio_cfg((i * 2) + 1).Tn
                 End If
-                If s = DS1820_8_MIN_MAX_W Then
-                    s = 128
+                If s = 99 Then
+                    s = NO_TEMPERATURE
                 End If
-                If maska = DS1820_8_MIN_MAX_W Then
-                    maska = 128
+                If maska = 99 Then
+                    maska = NO_TEMPERATURE
                 End If
                 Config(j + 3) = (RADIO_1_2_T_NAGREV_W + i) \ 256
                 Config(j + 2) = (RADIO_1_2_T_NAGREV_W + i) Mod 256

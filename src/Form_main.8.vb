@@ -107,8 +107,8 @@ Partial Public Class Form_main
                         Else
                             s = Mid(s, 1, i - 1)
                             If i = 1 Then
-                                ' Same rule as Tmax, but the fallback text is "99", kept equal to
-                                ' DS1820_8_MIN_MAX_W stored below.
+                                ' Same rule as Tmax, but the fallback text is "99", the value
+                                ' stored below.
                                 s = "99"
                             End If
                             TextBox_radio_Tn.Text = s
@@ -128,7 +128,7 @@ Partial Public Class Form_main
             End If
 
             If (TextBox_radio_Tn.Text = "" Or TextBox_radio_Tn.Text = "+" Or TextBox_radio_Tn.Text = "-") Then
-                radio_cfg(sensor - 1).Tn = DS1820_8_MIN_MAX_W
+                radio_cfg(sensor - 1).Tn = 99
             Else
                 radio_cfg(sensor - 1).Tn = CInt(TextBox_radio_Tn.Text)
             End If
@@ -211,7 +211,7 @@ Partial Public Class Form_main
                         ' The three ranges join into one span from 0x20 to 0x7E. A character whose
                         ' Asc code lies outside it, such as a Cyrillic letter, cuts the name at
                         ' that point.
-                        If ((k >= &H20) And (k <= OWNER8_PHONE_W8)) Or ((k >= PIN_CODE_W1) And (k <= &H60)) Or ((k >= &H61) And (k <= &H7E)) Then
+                        If ((k >= &H20) And (k <= &H40)) Or ((k >= &H41) And (k <= &H60)) Or ((k >= &H61) And (k <= &H7E)) Then
                         Else
                             TextBox_termo_name.Text = Mid(TextBox_termo_name.Text, 1, i - 1)
                         End If
@@ -400,7 +400,7 @@ Partial Public Class Form_main
             End If
 
             If (TextBox_termo_Tn.Text = "" Or TextBox_termo_Tn.Text = "+" Or TextBox_termo_Tn.Text = "-") Then
-                termo_cfg(sensor - 1).Tn = DS1820_8_MIN_MAX_W
+                termo_cfg(sensor - 1).Tn = 99
             Else
                 termo_cfg(sensor - 1).Tn = CInt(TextBox_termo_Tn.Text)
             End If

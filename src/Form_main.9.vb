@@ -21,8 +21,8 @@ Partial Public Class Form_main
                 Next
                 ' Twelve hex characters hold six bytes. Longer pasted codes keep their first
                 ' twelve characters rather than being rejected.
-                If Len(TextBox_IButton_code.Text) > IButton_max Then
-                    TextBox_IButton_code.Text = Mid(TextBox_IButton_code.Text, 1, IButton_max)
+                If Len(TextBox_IButton_code.Text) > 12 Then
+                    TextBox_IButton_code.Text = Mid(TextBox_IButton_code.Text, 1, 12)
                 End If
             End If
             ' The stored code is whatever survives trimming, so an empty string is stored when the
