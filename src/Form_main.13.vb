@@ -80,8 +80,8 @@ Partial Public Class Form_main
     Private Sub Button_stop_state_Click(sender As Object, e As EventArgs) Handles Button_stop_state.Click
         Try
             ' If SendCommand throws, the button states below are skipped and stay as they were.
-            Mode = 5
-            port.SendCommand("e")
+            Mode = UsbIdleMode
+            port.SendCommand(UsbIdle_Command)
             Button_start.Enabled = True
             Button_start_state.Enabled = True
             Button_stop.Enabled = False

@@ -650,11 +650,11 @@ Partial Public Class Form_main
 
             ' The IMEI, code and server are saved to the registry before any connection attempt,
             ' so they are kept even if connecting fails.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Configurator_MIDALIO", "imei", TextBox_imei.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & MY_REGISTRY_SUBKEY, "imei", TextBox_imei.Text)
 
             online_server = TextBox_tcp_server.Text
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Configurator_MIDALIO", "code", TextBox_code_.Text)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Configurator_MIDALIO", "tcp_server", TextBox_tcp_server.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & MY_REGISTRY_SUBKEY, "code", TextBox_code_.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & MY_REGISTRY_SUBKEY, "tcp_server", TextBox_tcp_server.Text)
 
             If Not connected Then
                 ' The connection is made first, so a server that can't be reached leaves the state
@@ -674,7 +674,7 @@ Partial Public Class Form_main
                     ' Dots in HW, IMEI and SW become underscores, so the only dot left in the file
                     ' name is the one before the extension.
                     File_Name_log = Label_path.Text + "\" + Replace(HW, ".", "_") + "_" + Replace(IMEI, ".", "_") + "_" + Replace(SW, ".", "_") + "_log_" + date_time + ".txt"
-                    Mode = 0
+                    Mode = DebugMode
                 Catch ex As Exception
 
                 End Try
@@ -708,7 +708,7 @@ Partial Public Class Form_main
             Else
 
                 Try
-                    Mode = 5
+                    Mode = UsbIdleMode
                 Catch ex As Exception
 
                 End Try

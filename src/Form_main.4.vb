@@ -120,10 +120,10 @@ Partial Public Class Form_main
                 ' "e" first leaves monitoring in case the device is still in it, then "R" starts
                 ' the HW, IMEI, SW chain handled in ReadData. Mode is set before each send so the
                 ' reply reaches the right branch.
-                Mode = 5 'переходим в командный режим
-                port.SendCommand("e") ' посылаем команду выхода из режима мониторинга
-                Mode = 6 'чтение версий железа
-                port.SendCommand("R") ' посылаем команду чтения версии железа
+                Mode = UsbIdleMode 'переходим в командный режим
+                port.SendCommand(UsbIdle_Command) ' посылаем команду выхода из режима мониторинга
+                Mode = HandshakeMode 'чтение версий железа
+                port.SendCommand(Handshake_Command) ' посылаем команду чтения версии железа
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -141,7 +141,7 @@ Partial Public Class Form_main
     ''' </summary>
     Private Sub ReadData(ByVal RXBuffer As Byte(), ByVal len As Integer)
         Try
-            If Mode = 3 Then
+            If Mode = DownloadConfigMode Then
                 If Button_download.InvokeRequired Then
                     Dim dc As New ReadDataCallback(AddressOf ReadData)
                     Me.Invoke(dc, New Object() {RXBuffer, len})
@@ -161,13 +161,13 @@ Partial Public Class Form_main
                         s = "ОШИБКА ЗАПИСИ В ПАМЯТЬ ПРИБОРА!!!"
                     End If
                     MsgBox(s)
-                    Mode = 5 'переходим в командный режим
-                    port.SendCommand("e") ' посылаем команду выхода из режима мониторинга
+                    Mode = UsbIdleMode 'переходим в командный режим
+                    port.SendCommand(UsbIdle_Command) ' посылаем команду выхода из режима мониторинга
                     Button_download.Enabled = True
                 End If
             End If
 
-            If Mode = 2 Then
+            If Mode = UploadConfigMode Then
                 If Button_upload.InvokeRequired Then
                     Dim dc As New ReadDataCallback(AddressOf ReadData)
                     Me.Invoke(dc, New Object() {RXBuffer, len})
@@ -176,15 +176,15 @@ Partial Public Class Form_main
                         fstream.Write(RXBuffer, 0, len)
                         ' Progress is taken from the total file length, e.g. 4096 of 8193 bytes
                         ' gives 50%.
-                        Button_upload.Text = CStr(Math.Round(100 * fstream.Length / 8193, 0)) & "%"
+                        Button_upload.Text = CStr(Math.Round(100 * fstream.Length / Config_len, 0)) & "%"
                     End Using
                     Using fstream As FileStream = File.OpenRead(File_Name_load)
                         ' A full settings image is 8193 bytes. The length counts everything in
                         ' File_Name_load, so the file must be empty when the read starts. Config
                         ' is filled from the start of the file and then checksum-checked.
-                        If fstream.Length >= 8193 Then
-                            Mode = 5 'переходим в командный режим
-                            port.SendCommand("e") ' посылаем команду выхода из режима мониторинга
+                        If fstream.Length >= Config_len Then
+                            Mode = UsbIdleMode 'переходим в командный режим
+                            port.SendCommand(UsbIdle_Command) ' посылаем команду выхода из режима мониторинга
                             fstream.Read(Config, 0, Config.Length)
                             If Not Check_config() Then
                                 MsgBox("ОШИБКА КОНТРОЛЬНОЙ СУММЫ!!!")
@@ -200,7 +200,7 @@ Partial Public Class Form_main
             End If
 
 
-            If Mode = 4 Then
+            If Mode = StateMode Then
                 If Label_ohrana_state.InvokeRequired Then
                     Dim dc As New ReadDataCallback(AddressOf ReadData)
                     Me.Invoke(dc, New Object() {RXBuffer, len})
@@ -213,13 +213,13 @@ Partial Public Class Form_main
             ' Reply chain started by the open button: Mode 6 takes the "HW:" reply and sends "I",
             ' Mode 7 takes "IMEI:" and sends "h", Mode 1 takes "SW:". A reply without the expected
             ' prefix stores "_" and the chain still moves on.
-            If Mode = 1 Or Mode = 6 Or Mode = 7 Then
+            If Mode = SWConfigMode Or Mode = HandshakeMode Or Mode = IMEIMode Then
                 If Label_version.InvokeRequired Then
                     Dim dc As New ReadDataCallback(AddressOf ReadData)
                     Me.Invoke(dc, New Object() {RXBuffer, len})
                 Else
                     Dim s As String = ""
-                    If Mode = 6 Then
+                    If Mode = HandshakeMode Then
                         HW = System.Text.Encoding.ASCII.GetString(RXBuffer, 0, len)
                         If Mid(HW, 1, 3) = "HW:" And HW.Length > 3 Then
                             HW = Mid(HW, 4, HW.Length - 3)
@@ -235,9 +235,9 @@ Partial Public Class Form_main
                         If HW = "MIDALIO-U2" Then ComboBox_device_type.SelectedIndex = 1
                         If HW = "MIDALIO-PRO" Then ComboBox_device_type.SelectedIndex = 0
                         Label_version.Text = "HW: " & HW
-                        Mode = 7
-                        port.SendCommand("I") ' чтение IMEI
-                    ElseIf Mode = 7 Then
+                        Mode = IMEIMode
+                        port.SendCommand(IMEI_Command) ' чтение IMEI
+                    ElseIf Mode = IMEIMode Then
                         IMEI = System.Text.Encoding.ASCII.GetString(RXBuffer, 0, len)
                         If Mid(IMEI, 1, 5) = "IMEI:" And IMEI.Length > 5 Then
                             IMEI = Mid(IMEI, 6, IMEI.Length - 5)
@@ -246,8 +246,8 @@ Partial Public Class Form_main
                             IMEI = "_"
                         End If
                         Label_version.Text = Label_version.Text & ", IMEI: " & IMEI
-                        Mode = 1
-                        port.SendCommand("h") ' чтение версии ПО
+                        Mode = SWConfigMode
+                        port.SendCommand(SW_Command) ' чтение версии ПО
                     Else
                         SW = System.Text.Encoding.ASCII.GetString(RXBuffer, 0, len)
                         If Mid(SW, 1, 3) = "SW:" And SW.Length > 3 Then
@@ -266,7 +266,7 @@ Partial Public Class Form_main
                 End If
             End If
 
-            If Mode = 0 Then
+            If Mode = DebugMode Then
                 If RichTextBox1.InvokeRequired Then
                     Dim dc As New ReadDataCallback(AddressOf ReadData)
                     Me.Invoke(dc, New Object() {RXBuffer, len})
@@ -486,8 +486,8 @@ Partial Public Class Form_main
                 str_d & ".txt"
 
             ' Mode is set before "d" is sent so the first monitor data goes to the log branch.
-            Mode = 0 'переходим в режим монитора
-            port.SendCommand("d") ' посылаем команду перехода в режим мониторинга
+            Mode = DebugMode 'переходим в режим монитора
+            port.SendCommand(Debug_Command) ' посылаем команду перехода в режим мониторинга
 
             Button_start.Enabled = False
             Button_start_state.Enabled = False
@@ -501,8 +501,8 @@ Partial Public Class Form_main
 
     Private Sub Button_stop_Click(sender As Object, e As EventArgs) Handles Button_stop.Click
         Try
-            Mode = 5 'переходим в командный режим
-            port.SendCommand("e") ' посылаем команду выхода из режима мониторинга
+            Mode = UsbIdleMode 'переходим в командный режим
+            port.SendCommand(UsbIdle_Command) ' посылаем команду выхода из режима мониторинга
             Button_start.Enabled = True
             Button_start_state.Enabled = True
             Button_stop.Enabled = False
@@ -529,8 +529,8 @@ Partial Public Class Form_main
                 Replace(SW, ".", "_") & "_log_" &
                 str_d & ".txt"
 
-            Mode = 0 'переходим в режим монитора
-            port.SendCommand("d") ' посылаем команду перехода в режим мониторинга
+            Mode = DebugMode 'переходим в режим монитора
+            port.SendCommand(Debug_Command) ' посылаем команду перехода в режим мониторинга
 
 
             Button_start.Enabled = False

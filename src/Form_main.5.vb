@@ -116,8 +116,8 @@ Partial Public Class Form_main
                 File_Name_load = Label_path.Text + "\" + Replace(HW, ".", "_") + "_" + Replace(IMEI, ".", "_") + "_" + Replace(SW, ".", "_") + "_u_" + ftime + ".p_c"
                 ' File_Name_load and Mode are set before "U" is sent, so they are already in place
                 ' when the device replies.
-                Mode = 2
-                port.SendCommand("U")
+                Mode = UploadConfigMode
+                port.SendCommand(UploadConfig_Command)
 
 
             ElseIf connected = True Then
