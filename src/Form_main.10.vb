@@ -462,7 +462,7 @@ Partial Public Class Form_main
             ' cut nothing more, because the box is already shorter than their position. Example:
             ' "ab", a tab, then "cd" leaves "ab".
             For i = 1 To Len(str) Step 1
-                If len(str) <> 0 Then
+                If Len(str) <> 0 Then
                     ch = Asc(Mid(str, i, 1))
                     ' Allowed codes form three ranges: 32 up to 64, 65 up to
                     ' &H60, and &H61 to &H7E. Anything else, including control characters below
@@ -475,11 +475,11 @@ Partial Public Class Form_main
             Next i
             ' The limit is 31 characters. The cut raises TextChanged again, and that call passes
             ' on the shorter text. Example: a 40-character entry keeps its first 31.
-            If len(TextBox_Server1.Text) > 31 Then
-                TextBox_Server1.Text = mid(TextBox_Server1.Text, 1, 31)
-                Exit sub
+            If Len(TextBox_Server1.Text) > Server_len Then
+                TextBox_Server1.Text = Mid(TextBox_Server1.Text, 1, Server_len)
+                Exit Sub
             Else
-                Exit sub
+                Exit Sub
             End If
         Catch ex As System.Exception
             MsgBox(ex.Message)
@@ -516,7 +516,7 @@ Partial Public Class Form_main
                 ' Ports above 65535 are replaced by "80", so "70000" gives "80". "0" and leading
                 ' zeros such as "0080" stay as typed. CDbl also takes a digit string too long for
                 ' Integer, so that is replaced too.
-                If CDbl(str) > 65535 then
+                If CDbl(str) > 65535 Then
                     TextBox_Port1.Text = "80"
                 End If
             End If

@@ -66,8 +66,8 @@ Partial Public Class Form_main
 
                 ' Keeps at most 31 characters. The same rule applies to the GPRS username and
                 ' password.
-                If Len(TextBox_Server2.Text) > 31 Then
-                    TextBox_Server2.Text = Mid(TextBox_Server2.Text, 1, 31)
+                If Len(TextBox_Server2.Text) > Server_len Then
+                    TextBox_Server2.Text = Mid(TextBox_Server2.Text, 1, Server_len)
                 Else
                 End If
             Else

@@ -571,8 +571,8 @@ Partial Public Class Form_main
                     End If
                 Next
                 ' Names are capped at 15 characters; a 20-character name keeps its first 15.
-                If Len(TextBox_ibutton_name.Text) > 15 Then
-                    TextBox_ibutton_name.Text = Mid(TextBox_ibutton_name.Text, 1, 15)
+                If Len(TextBox_ibutton_name.Text) > len_ibutton_name Then
+                    TextBox_ibutton_name.Text = Mid(TextBox_ibutton_name.Text, 1, len_ibutton_name)
                 Else
 
                 End If
@@ -608,8 +608,8 @@ Partial Public Class Form_main
                         End If
                     End If
                 Next
-                If Len(TextBox_owner_name.Text) > 15 Then
-                    TextBox_owner_name.Text = Mid(TextBox_owner_name.Text, 1, 15)
+                If Len(TextBox_owner_name.Text) > len_owner_name Then
+                    TextBox_owner_name.Text = Mid(TextBox_owner_name.Text, 1, len_owner_name)
                 Else
 
                 End If

@@ -728,8 +728,8 @@ Partial Public Class Form_main
 
                 ' The 15-character cap is applied after the character check, so a pasted long name
                 ' is cut to its first 15 characters.
-                If Len(TextBox_SSID.Text) > 15 Then
-                    TextBox_SSID.Text = Mid(TextBox_SSID.Text, 1, 15)
+                If Len(TextBox_SSID.Text) > ssid_wifi_len Then
+                    TextBox_SSID.Text = Mid(TextBox_SSID.Text, 1, ssid_wifi_len)
                 Else
                 End If
             Else
@@ -770,8 +770,8 @@ Partial Public Class Form_main
                 Next
 
                 ' The cap here is 23, not the 15 used for the SSID.
-                If Len(TextBox_wifi_password.Text) > 23 Then
-                    TextBox_wifi_password.Text = Mid(TextBox_wifi_password.Text, 1, 23)
+                If Len(TextBox_wifi_password.Text) > pass_wifi_len Then
+                    TextBox_wifi_password.Text = Mid(TextBox_wifi_password.Text, 1, pass_wifi_len)
                 Else
                 End If
             Else

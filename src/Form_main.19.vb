@@ -379,9 +379,9 @@ Partial Public Class Form_main
 
                 ' Alert texts are limited to 14 characters, so a 20-character entry keeps its
                 ' first 14.
-                If Len(TextBox_vxod_ok_ext0.Text) > 14 Then
+                If Len(TextBox_vxod_ok_ext0.Text) > ext0_len_text Then
 
-                    TextBox_vxod_ok_ext0.Text = Mid(TextBox_vxod_ok_ext0.Text, 1, 14)
+                    TextBox_vxod_ok_ext0.Text = Mid(TextBox_vxod_ok_ext0.Text, 1, ext0_len_text)
 
                 Else
 
@@ -438,9 +438,9 @@ Partial Public Class Form_main
                     End If
                 Next
 
-                If Len(TextBox_vxod_no_ext0.Text) > 14 Then
+                If Len(TextBox_vxod_no_ext0.Text) > ext0_len_text Then
 
-                    TextBox_vxod_no_ext0.Text = Mid(TextBox_vxod_no_ext0.Text, 1, 14)
+                    TextBox_vxod_no_ext0.Text = Mid(TextBox_vxod_no_ext0.Text, 1, ext0_len_text)
 
                 Else
 

@@ -1629,7 +1629,7 @@ Partial Public Class Form_main
                 ' Only a code of exactly 16 characters is written. An empty code means no sensor
                 ' and writes nothing. Any other length is cleared in termo_cfg after a warning, so
                 ' a later run passes it silently. j advances only for written records.
-                If Len(termo_cfg(i).code) = 16 Then
+                If Len(termo_cfg(i).code) = max_len_termo_code * 2 Then
                     For k = 0 To 3
                         Config(j + 3) = (100 + k + (i * 8 \ 2)) \ 256
                         Config(j + 2) = (100 + k + (i * 8 \ 2)) Mod 256
@@ -1652,7 +1652,7 @@ Partial Public Class Form_main
             For i = 0 To 11
                 ' The required length is 12 characters. Each key uses three records
                 ' numbered 132 + k + 3i; key 2 (i = 1) uses 135 to 137.
-                If Len(IButton_cfg(i).code) = 12 Then
+                If Len(IButton_cfg(i).code) = max_len_IButton_code * 2 Then
                     For k = 0 To 2
                         Config(j + 3) = (132 + k + (i * 6 \ 2)) \ 256
                         Config(j + 2) = (132 + k + (i * 6 \ 2)) Mod 256
@@ -1863,7 +1863,7 @@ Partial Public Class Form_main
                 ' A radio code needs exactly 8 hex characters, written as two records numbered 192
                 ' + k + 2i. Sensor 16 (i = 15) uses records 222 and 223. Other nonzero lengths are
                 ' cleared after a warning and write nothing.
-                If Len(radio_cfg(i).code) = 8 Then
+                If Len(radio_cfg(i).code) = max_len_radio_code * 2 Then
                     For k = 0 To 1
                         Config(j + 3) = (192 + k + (i * 4 \ 2)) \ 256
                         Config(j + 2) = (192 + k + (i * 4 \ 2)) Mod 256

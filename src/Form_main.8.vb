@@ -158,7 +158,7 @@ Partial Public Class Form_main
     ''' </summary>
     Private Sub TextBox_radio_name_TextChanged(sender As Object, e As EventArgs) Handles TextBox_radio_name.TextChanged
         Try
-            cut_text(TextBox_radio_name, Nothing, 23)
+            cut_text(TextBox_radio_name, Nothing, len_radio_name)
             radio_cfg(sensor - 1).name = TextBox_radio_name.Text
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -182,8 +182,8 @@ Partial Public Class Form_main
                     End If
                 Next
                 ' Caps the code at 16 hex characters.
-                If Len(TextBox_termo_code.Text) > 16 Then
-                    TextBox_termo_code.Text = Mid(TextBox_termo_code.Text, 1, 16)
+                If Len(TextBox_termo_code.Text) > max_len_termo_code * 2 Then
+                    TextBox_termo_code.Text = Mid(TextBox_termo_code.Text, 1, max_len_termo_code * 2)
                 End If
             End If
 
@@ -219,8 +219,8 @@ Partial Public Class Form_main
                 Next
 
                 ' Caps the name at 23 characters after filtering.
-                If (Len(TextBox_termo_name.Text) > 23) Then
-                    TextBox_termo_name.Text = Mid(TextBox_termo_name.Text, 1, 23)
+                If (Len(TextBox_termo_name.Text) > len_termo_name) Then
+                    TextBox_termo_name.Text = Mid(TextBox_termo_name.Text, 1, len_termo_name)
                 Else
                 End If
             End If

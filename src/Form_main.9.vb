@@ -21,8 +21,8 @@ Partial Public Class Form_main
                 Next
                 ' Twelve hex characters hold six bytes. Longer pasted codes keep their first
                 ' twelve characters rather than being rejected.
-                If Len(TextBox_IButton_code.Text) > 12 Then
-                    TextBox_IButton_code.Text = Mid(TextBox_IButton_code.Text, 1, 12)
+                If Len(TextBox_IButton_code.Text) > max_len_IButton_code * 2 Then
+                    TextBox_IButton_code.Text = Mid(TextBox_IButton_code.Text, 1, max_len_IButton_code * 2)
                 End If
             End If
             ' The stored code is whatever survives trimming, so an empty string is stored when the
@@ -129,8 +129,8 @@ Partial Public Class Form_main
                     End If
                 Next
                 ' The APN is held to 31 characters, and longer text keeps its first 31.
-                If Len(TextBox_APN.Text) > 31 Then
-                    TextBox_APN.Text = Mid(TextBox_APN.Text, 1, 31)
+                If Len(TextBox_APN.Text) > APN_len Then
+                    TextBox_APN.Text = Mid(TextBox_APN.Text, 1, APN_len)
                 Else
 
                 End If
