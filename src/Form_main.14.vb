@@ -58,14 +58,14 @@ Partial Public Class Form_main
                                ByVal ftpusername As String, ByVal ftppassword As String)
 
         Dim request As WebClient = New WebClient()
-        Dim ReadData() As Byte
+        Dim data() As Byte
         request.Credentials = New NetworkCredential(ftpusername, ftppassword)
         ' DownloadData sits outside the Try, so a server or network error reaches the caller's
         ' Catch. Errors while writing the local file are shown below.
-        ReadData = request.DownloadData(ftpuri)
+        data = request.DownloadData(ftpuri)
         Try
-            Using fsHhh As FileStream = File.Create(downloadpath)
-                fsHhh.Write(ReadData, 0, ReadData.Length)
+            Using fs As FileStream = File.Create(downloadpath)
+                fs.Write(data, 0, data.Length)
             End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -102,7 +102,7 @@ Partial Public Class Form_main
 
     ' кодирует Config блоками в файл file_name и загружает его на FTP-сервер
     Private Sub upload_config(ByVal file_name As String)
-        Dim arr_start_data_valid(8) As Boolean : Dim start_data_fervent As Byte = 0 : Dim start_data_fervent_byte As Byte
+        Dim bits(8) As Boolean : Dim block_xor As Byte = 0 : Dim header_byte As Byte
 
         Dim str_path As String = Label_path.Text + "\" + file_name
 
@@ -124,31 +124,31 @@ Partial Public Class Form_main
                 If j = 0 Then
                     ' The checksum is reset at the start of every block so that it covers
                     ' only that block's 1024 bytes.
-                    start_data_fervent = 0
-                    start_data_fervent_byte = Asc("s")
-                    writer.Write(start_data_fervent_byte)
-                    start_data_fervent_byte = Asc("T")
-                    writer.Write(start_data_fervent_byte)
-                    start_data_fervent_byte = Asc("a")
-                    writer.Write(start_data_fervent_byte)
-                    start_data_fervent_byte = Asc("r")
-                    writer.Write(start_data_fervent_byte)
+                    block_xor = 0
+                    header_byte = Asc("s")
+                    writer.Write(header_byte)
+                    header_byte = Asc("T")
+                    writer.Write(header_byte)
+                    header_byte = Asc("a")
+                    writer.Write(header_byte)
+                    header_byte = Asc("r")
+                    writer.Write(header_byte)
                     If i > 255 Then
-                        start_data_fervent_byte = i \ 256
-                        writer.Write(start_data_fervent_byte)
-                        start_data_fervent_byte = i Mod 256
-                        writer.Write(start_data_fervent_byte)
+                        header_byte = i \ 256
+                        writer.Write(header_byte)
+                        header_byte = i Mod 256
+                        writer.Write(header_byte)
                     Else
-                        start_data_fervent_byte = 0
-                        writer.Write(start_data_fervent_byte)
-                        start_data_fervent_byte = i
-                        writer.Write(start_data_fervent_byte)
+                        header_byte = 0
+                        writer.Write(header_byte)
+                        header_byte = i
+                        writer.Write(header_byte)
                     End If
                 End If
                 ' The checksum is taken over the raw Config byte before encoding. It is an
                 ' XOR of the block's bytes, so &H01 and &H03 give &H02. The download side
                 ' XORs the decoded bytes, so both sides agree.
-                start_data_fervent = start_data_fervent Xor temp
+                block_xor = block_xor Xor temp
 
                 'reverse
                 Dim number As Byte
@@ -160,8 +160,8 @@ Partial Public Class Form_main
                 ' into &H12.
                 r = number \ 128
                 If r = 1 Then
-                    arr_start_data_valid(7) = True
-                Else : arr_start_data_valid(7) = False
+                    bits(7) = True
+                Else : bits(7) = False
                 End If
                 If r = 0 Then
                     r = number \ 64
@@ -169,8 +169,8 @@ Partial Public Class Form_main
                     r = number \ 64
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(6) = True
-                Else : arr_start_data_valid(6) = False
+                    bits(6) = True
+                Else : bits(6) = False
                 End If
                 If r = 0 Then
                     r = number \ 32
@@ -178,8 +178,8 @@ Partial Public Class Form_main
                     r = number \ 32
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(5) = True
-                Else : arr_start_data_valid(5) = False
+                    bits(5) = True
+                Else : bits(5) = False
                 End If
                 If r = 0 Then
                     r = number \ 16
@@ -187,8 +187,8 @@ Partial Public Class Form_main
                     r = number \ 16
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(4) = True
-                Else : arr_start_data_valid(4) = False
+                    bits(4) = True
+                Else : bits(4) = False
                 End If
                 If r = 0 Then
                     r = number \ 8
@@ -196,8 +196,8 @@ Partial Public Class Form_main
                     r = number \ 8
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(3) = True
-                Else : arr_start_data_valid(3) = False
+                    bits(3) = True
+                Else : bits(3) = False
                 End If
                 If r = 0 Then
                     r = number \ 4
@@ -205,8 +205,8 @@ Partial Public Class Form_main
                     r = number \ 4
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(2) = True
-                Else : arr_start_data_valid(2) = False
+                    bits(2) = True
+                Else : bits(2) = False
                 End If
                 If r = 0 Then
                     r = number \ 2
@@ -214,8 +214,8 @@ Partial Public Class Form_main
                     r = number \ 2
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(1) = True
-                Else : arr_start_data_valid(1) = False
+                    bits(1) = True
+                Else : bits(1) = False
                 End If
                 If r = 0 Then
                     r = number \ 1
@@ -223,33 +223,33 @@ Partial Public Class Form_main
                     r = number \ 1
                 End If
                 If r = 1 Then
-                    arr_start_data_valid(0) = True
-                Else : arr_start_data_valid(0) = False
+                    bits(0) = True
+                Else : bits(0) = False
                 End If
 
                 r = 0
-                If arr_start_data_valid(3) = False Then
+                If bits(3) = False Then
                     r = r + 128
                 End If
-                If arr_start_data_valid(2) = False Then
+                If bits(2) = False Then
                     r = r + 64
                 End If
-                If arr_start_data_valid(1) = False Then
+                If bits(1) = False Then
                     r = r + 32
                 End If
-                If arr_start_data_valid(0) = False Then
+                If bits(0) = False Then
                     r = r + 16
                 End If
-                If arr_start_data_valid(7) = False Then
+                If bits(7) = False Then
                     r = r + 8
                 End If
-                If arr_start_data_valid(6) = False Then
+                If bits(6) = False Then
                     r = r + 4
                 End If
-                If arr_start_data_valid(5) = False Then
+                If bits(5) = False Then
                     r = r + 2
                 End If
-                If arr_start_data_valid(4) = False Then
+                If bits(4) = False Then
                     r = r + 1
                 End If
                 temp = CByte(r)
@@ -261,18 +261,18 @@ Partial Public Class Form_main
                 ' After the 1024th byte, this writes the block checksum unencoded and then
                 ' the "EnD" marker. j is reset and i advances to the next block.
                 If j = BLOCK_SIZE Then
-                    temp = start_data_fervent
+                    temp = block_xor
                     writer.Write(temp)
 
                     j = 0
                     i = i + 1
 
-                    start_data_fervent_byte = Asc("E")
-                    writer.Write(start_data_fervent_byte)
-                    start_data_fervent_byte = Asc("n")
-                    writer.Write(start_data_fervent_byte)
-                    start_data_fervent_byte = Asc("D")
-                    writer.Write(start_data_fervent_byte)
+                    header_byte = Asc("E")
+                    writer.Write(header_byte)
+                    header_byte = Asc("n")
+                    writer.Write(header_byte)
+                    header_byte = Asc("D")
+                    writer.Write(header_byte)
                 End If
 
             Loop
@@ -314,11 +314,11 @@ Partial Public Class Form_main
 
             Dim msg As String = "НЕВЕРНЫЙ ФОРМАТ ФАЙЛА!!!"
             If FTP_done Then
-                Dim arr_start_data_valid(8) As Boolean : Dim start_data_fervent As Byte : Dim start_data_fervent_byte As Byte
+                Dim bits(8) As Boolean : Dim block_xor As Byte
 
-                Dim temp_i As Integer = 0
-                Dim temp_j As Integer = 0
-                Dim temp_k As Integer = 0
+                Dim index As Integer = 0
+                Dim block As Integer = 0
+                Dim k As Integer = 0
 
                 Dim reader As BinaryReader = New BinaryReader(File.Open(str_path, FileMode.Open))
                 Dim temp As Byte : Dim count As Integer
@@ -338,7 +338,7 @@ Partial Public Class Form_main
                 End If
 
                 Using reader
-                    For temp_j = 0 To 7
+                    For block = 0 To 7
 
                         temp = reader.ReadByte
                         If temp <> Asc("s") Then
@@ -368,16 +368,16 @@ Partial Public Class Form_main
                             Exit Try
                         End If
                         temp = reader.ReadByte
-                        If temp <> CByte(temp_j) Then
+                        If temp <> CByte(block) Then
                             MsgBox(msg)
                             Exit Try
                         End If
 
                         ' The checksum restarts for every block, matching how upload computes
                         ' it.
-                        start_data_fervent = 0
+                        block_xor = 0
 
-                        For temp_k = 0 To 1023
+                        For k = 0 To 1023
                             temp = reader.ReadByte
                             'reverse
                             Dim number As Byte
@@ -389,8 +389,8 @@ Partial Public Class Form_main
                             ' for example &HDE -> &H12.
                             r = number \ 128
                             If r = 1 Then
-                                arr_start_data_valid(7) = True
-                            Else : arr_start_data_valid(7) = False
+                                bits(7) = True
+                            Else : bits(7) = False
                             End If
                             If r = 0 Then
                                 r = number \ 64
@@ -398,8 +398,8 @@ Partial Public Class Form_main
                                 r = number \ 64
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(6) = True
-                            Else : arr_start_data_valid(6) = False
+                                bits(6) = True
+                            Else : bits(6) = False
                             End If
                             If r = 0 Then
                                 r = number \ 32
@@ -407,8 +407,8 @@ Partial Public Class Form_main
                                 r = number \ 32
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(5) = True
-                            Else : arr_start_data_valid(5) = False
+                                bits(5) = True
+                            Else : bits(5) = False
                             End If
                             If r = 0 Then
                                 r = number \ 16
@@ -416,8 +416,8 @@ Partial Public Class Form_main
                                 r = number \ 16
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(4) = True
-                            Else : arr_start_data_valid(4) = False
+                                bits(4) = True
+                            Else : bits(4) = False
                             End If
                             If r = 0 Then
                                 r = number \ 8
@@ -425,8 +425,8 @@ Partial Public Class Form_main
                                 r = number \ 8
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(3) = True
-                            Else : arr_start_data_valid(3) = False
+                                bits(3) = True
+                            Else : bits(3) = False
                             End If
                             If r = 0 Then
                                 r = number \ 4
@@ -434,8 +434,8 @@ Partial Public Class Form_main
                                 r = number \ 4
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(2) = True
-                            Else : arr_start_data_valid(2) = False
+                                bits(2) = True
+                            Else : bits(2) = False
                             End If
                             If r = 0 Then
                                 r = number \ 2
@@ -443,8 +443,8 @@ Partial Public Class Form_main
                                 r = number \ 2
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(1) = True
-                            Else : arr_start_data_valid(1) = False
+                                bits(1) = True
+                            Else : bits(1) = False
                             End If
                             If r = 0 Then
                                 r = number \ 1
@@ -452,50 +452,50 @@ Partial Public Class Form_main
                                 r = number \ 1
                             End If
                             If r = 1 Then
-                                arr_start_data_valid(0) = True
-                            Else : arr_start_data_valid(0) = False
+                                bits(0) = True
+                            Else : bits(0) = False
                             End If
 
                             r = 0
-                            If arr_start_data_valid(3) = False Then
+                            If bits(3) = False Then
                                 r = r + 128
                             End If
-                            If arr_start_data_valid(2) = False Then
+                            If bits(2) = False Then
                                 r = r + 64
                             End If
-                            If arr_start_data_valid(1) = False Then
+                            If bits(1) = False Then
                                 r = r + 32
                             End If
-                            If arr_start_data_valid(0) = False Then
+                            If bits(0) = False Then
                                 r = r + 16
                             End If
-                            If arr_start_data_valid(7) = False Then
+                            If bits(7) = False Then
                                 r = r + 8
                             End If
-                            If arr_start_data_valid(6) = False Then
+                            If bits(6) = False Then
                                 r = r + 4
                             End If
-                            If arr_start_data_valid(5) = False Then
+                            If bits(5) = False Then
                                 r = r + 2
                             End If
-                            If arr_start_data_valid(4) = False Then
+                            If bits(4) = False Then
                                 r = r + 1
                             End If
                             temp = CByte(r)
                             'reverse end
 
-                            start_data_fervent = start_data_fervent Xor temp
+                            block_xor = block_xor Xor temp
 
                             ' Config is overwritten block by block as data is read. If a later
                             ' block fails, the bytes from earlier blocks have already been
                             ' replaced, but show_config is not called.
-                            Config(temp_i) = temp
-                            temp_i = temp_i + 1
+                            Config(index) = temp
+                            index = index + 1
 
                         Next
 
                         temp = reader.ReadByte
-                        If temp <> start_data_fervent Then
+                        If temp <> block_xor Then
                             MsgBox(msg)
                             Exit Try
                         End If
@@ -534,7 +534,6 @@ Partial Public Class Form_main
             Button_server_upload_file.Enabled = False
 
             If TextBox_server_file_name.Text.Length > 0 Then
-                Dim str_path As String = Label_path.Text + "\" + TextBox_server_file_name.Text
                 FTP_done = False
                 Call FtpDeleteFile(FTP_URI + TextBox_server_file_name.Text, FTP_USERNAME, FTP_PASSWORD)
             Else : MsgBox("Введите имя файла!")

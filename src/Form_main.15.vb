@@ -5,7 +5,7 @@ Partial Public Class Form_main
 
 #Region "incoming messages"
 
-    Private Sub messageReceived_(sender As ConnectedClient, message As String, remove_client As Boolean, imei As String)
+    Private Sub processMessage(sender As ConnectedClient, message As String, remove_client As Boolean, imei As String)
 
         Try
 
@@ -13,7 +13,7 @@ Partial Public Class Form_main
             If remove_client = True Then
                 Dim mp As New mesage_properties_str
                 mp.message = imei
-                mp.options = 0
+                mp.options = REMOVE_CLIENT_GUI
                 doGUI(mp)
                 RemoveClient(sender, imei)
 
@@ -45,7 +45,7 @@ Partial Public Class Form_main
                 Else
                     Dim mp As New mesage_properties_str
                     mp.message = message
-                    mp.options = 1
+                    mp.options = APPEND_OUTPUT
                     doGUI(mp)
 
                 End If
@@ -70,13 +70,13 @@ Partial Public Class Form_main
                                 ' displayed and acknowledged below.
                                 Dim mp As New mesage_properties_str
                                 mp.message = "Ошибка в сокете " & sender.imei & ", получен пакет: " & message
-                                mp.options = 2
+                                mp.options = APPEND_INFO
                                 doGUI(mp)
                             End If
 
                             Dim mp2 As New mesage_properties_str
                             mp2.message = parts1(0)
-                            mp2.options = 3
+                            mp2.options = REFRESH_GUI
                             doGUI(mp2)
 
                             ' Every packet with at least two comma fields gets this reply,
@@ -111,7 +111,7 @@ Partial Public Class Form_main
                 If unknownMessage Then
                     Dim mp As New mesage_properties_str
                     mp.message = "Неизвестный формат пакета: " & message
-                    mp.options = 2
+                    mp.options = APPEND_INFO
                     doGUI(mp)
 
                 End If
@@ -159,8 +159,8 @@ Partial Public Class Form_main
 
         Try
 
-            ' Only options 3 reaches the screen; options 0, 1 and 2 are ignored here.
-            If data.options = 3 Then
+            ' Only REFRESH_GUI reaches the screen; the other options are ignored here.
+            If data.options = REFRESH_GUI Then
                 RefreshGUI(data.message)
 
             End If
