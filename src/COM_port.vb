@@ -34,13 +34,9 @@ Public Class COM_port
     End Sub
 
     Public Sub SendCommand(ByVal Command As String) ' this method trasmits commands over the current port
-        Dim data_to_send As String = Nothing
-
-        data_to_send = Command
-
         If (IsOpen) Then
             ' Write does not append NewLine, so callers must include vbCrLf themselves.
-            Port.Write(data_to_send)
+            Port.Write(Command)
         End If
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class Form_main
         Try
 
             Dim text_need As String
-            Dim i, len_need As Integer
+            Dim i As Integer
             text_need = TextBox_Port2.Text
 
             If text_need <> "" Then
@@ -101,7 +101,7 @@ Partial Public Class Form_main
         Try
 
             Dim text_need As String
-            Dim i, len_need As Integer
+            Dim i As Integer
             text_need = TextBox_ID.Text
 
             If text_need <> "" Then
@@ -347,7 +347,7 @@ Partial Public Class Form_main
         Try
 
             Dim text_need As String
-            Dim i, len_need As Integer
+            Dim i As Integer
             text_need = TextBox_owner_code.Text
 
             If text_need <> "" Then

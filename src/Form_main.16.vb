@@ -389,7 +389,7 @@ Partial Public Class Form_main
     ''' </summary>
     Private Sub plot_ext_board(ByVal ext_board As Integer, ByVal row_board As String)
         Try
-            Dim myBytes As String, myBytes_vxod As String
+            Dim myBytes As String
             myBytes = to_bin("&H" & Mid(row_board, 1, 2), 8)
             ' The low two characters of the first byte select the board mode (work), and
             ' characters 3 to 6 (vxod1) mark which of channels 5 to 8 are also inputs. For
@@ -477,21 +477,19 @@ Partial Public Class Form_main
 
     ''' <summary>
     ''' Handles at most one queued message per tick, so a burst of n messages takes n ticks to show.
-    ''' Tick runs on the UI thread, so messageReceived_ may update controls directly. Unlike the
+    ''' Tick runs on the UI thread, so processMessage may update controls directly. Unlike the
     ''' plot methods, errors here are shown in a message box, which repeats on every tick while the
     ''' cause persists.
     ''' </summary>
     Private Sub Timer_check_data_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_check_data.Tick
 
         Try
-            Static cntr1 As Integer = 0
-            Dim arr(4) As Object
+            Dim arr() As Object
             If DataQueue.Count > 0 Then
                 ' Each queued item must be an array with at least four elements, and its first
-                ' four are passed on as the message arguments. The dequeued object replaces the
-                ' array allocated above.
+                ' four are passed on as the message arguments.
                 arr = DataQueue.Dequeue
-                messageReceived_(arr(0), arr(1), arr(2), arr(3))
+                processMessage(arr(0), arr(1), arr(2), arr(3))
             End If
             ' The connection count is refreshed on every tick, even when the queue is empty.
             ' DataQueue and clients must exist before the timer starts, or every tick raises an

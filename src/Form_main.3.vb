@@ -254,7 +254,7 @@ Partial Public Class Form_main
     '-----------------------ТЕСТ СВЯЗИ ПО RS232-----------------------
     Private Sub com_protocol_timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_check_data.Tick
         'Если обратного ответа от МК не пришло за 1 с то разоединяемся
-        Dim com_ans, x As Integer 'принятые данные
+        Dim com_ans As Integer 'принятые данные
         ' The link check runs only in TX_MODE_COMM_STATUS. In any other mode a tick does nothing
         ' and the timer stays enabled.
         If Mode = TX_MODE_COMM_STATUS Then 'Активный тест связи по RS232
@@ -266,7 +266,7 @@ Partial Public Class Form_main
                 ' the port box turns NEGATIV_COLOR. No further checks run until the timer is
                 ' enabled again.
                 Timer_check_data.Enabled = False 'отключаем таймер
-                x = MsgBox("Связь потеряна!", 0, "Ошибка чтения")
+                MsgBox("Связь потеряна!", 0, "Ошибка чтения")
                 ComboBox_port.BackColor = NEGATIV_COLOR
             End If
         End If
@@ -312,7 +312,7 @@ Partial Public Class Form_main
     Private Sub state_port_scan_i(ByVal state_direct_scan As Integer, ByVal state_invert_scan As Integer, ByVal port_address_scan As Integer)
         ' Shows one byte of port states. state_direct_scan and state_invert_scan each hold 8 bits
         ' for ports port_address_scan to port_address_scan + 7.
-        Dim b, x As Integer
+        Dim b As Integer
         For i = 0 To 7 Step 1
             ' The mask is 1, 2, 4 up to 128 for i = 0 to 7; the Double from "^" is stored in an
             ' Integer. Bit i belongs to port port_address_scan + i. For example, with address 9

@@ -15,9 +15,7 @@ Partial Public Class Form_main
             ' Copies the current culture and only swaps the decimal separator to ".", so numbers
             ' formatted on this thread, such as weights, use "." while other regional settings
             ' stay.
-            Dim ci As System.Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-            Dim ss As String = ci.Name
-            Dim newCI As New System.Globalization.CultureInfo(ss)
+            Dim newCI As New System.Globalization.CultureInfo(Threading.Thread.CurrentThread.CurrentCulture.Name)
             If Not newCI.NumberFormat.NumberDecimalSeparator.Equals(".") Then
                 newCI.NumberFormat.NumberDecimalSeparator = "."
                 Threading.Thread.CurrentThread.CurrentCulture = newCI
@@ -85,8 +83,6 @@ Partial Public Class Form_main
             set_tips()
             set_default()
             Find_Ports()
-            If ComboBox_port.Items.Count = 1 Then
-            End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -290,7 +286,6 @@ Partial Public Class Form_main
                         If len >= 2 AndAlso RXBuffer(len - 2) = 13 AndAlso RXBuffer(len - 1) = 10 Then
                             Dim rx_time As DateTime = DateTime.Now
                             Dim s As String = vbCrLf & "Configurator_date: " & rx_time & END_OF_LINE
-                            Dim data(s.Length) As Byte
                             RichTextBox1.Text = RichTextBox1.Text & s
                             Using writer As New StreamWriter(File_Name_log, True, System.Text.Encoding.UTF8)
                                 writer.Write(s)
@@ -453,7 +448,6 @@ Partial Public Class Form_main
     Private Sub Find_Ports()
         Try
             ComboBox_port.Items.Clear()
-            Dim sp As New System.IO.Ports.SerialPort
             'Наполняем ComboBox
             For Each s As String In SerialPort.GetPortNames
                 ComboBox_port.Items.Add(s)
