@@ -333,12 +333,12 @@ Partial Public Class Form_main
                 search = "ВКЛ"
                 find = InStr(cell.Value, search)
                 If find > 0 Then
-                    connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (CInt(cell.ColumnIndex) + 5) & "#" & CInt(CInt(cell.RowIndex) + 1) & "0;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
+                    connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (cell.ColumnIndex + 5) & "#" & (cell.RowIndex + 1) & "0;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
                 Else
                     search = "выкл"
                     find = InStr(cell.Value, search)
                     If find > 0 Then
-                        connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (CInt(cell.ColumnIndex) + 5) & "#" & CInt(CInt(cell.RowIndex) + 1) & "9;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
+                        connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (cell.ColumnIndex + 5) & "#" & (cell.RowIndex + 1) & "9;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
                     End If
                 End If
             End If
@@ -370,12 +370,12 @@ Partial Public Class Form_main
                 search = "ВКЛ"
                 find = InStr(cell.Value, search)
                 If find > 0 Then
-                    connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & CInt(CInt(cell.ColumnIndex) \ 2 + 1) & "#" & CInt(CInt(cell.RowIndex) + 1) & "0;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
+                    connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (cell.ColumnIndex \ 2 + 1) & "#" & (cell.RowIndex + 1) & "0;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
                 Else
                     search = "выкл"
                     find = InStr(cell.Value, search)
                     If find > 0 Then
-                        connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & CInt(CInt(cell.ColumnIndex) \ 2 + 1) & "#" & CInt(CInt(cell.RowIndex) + 1) & "9;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
+                        connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*" & (cell.ColumnIndex \ 2 + 1) & "#" & (cell.RowIndex + 1) & "9;/MIDALIO-CONFIGURATOR" & "}" & vbCrLf)
                     End If
                 End If
             End If
