@@ -27,10 +27,6 @@ Public Class COM_port
             ' This also sizes the array used by ReadPort.
             .ReadBufferSize = 1024 * 10
         End With
-
-        'config read thread
-        ReadThread = New Thread(AddressOf ReadPort)
-
     End Sub
 
     Public Sub SendCommand(ByVal Command As String) ' this method trasmits commands over the current port

@@ -15,8 +15,8 @@ Partial Public Class Form_main
         Try
             ' The index itself is stored, so reordering or inserting entries in
             ' ComboBox_device_type changes which model a saved value selects.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Configurator_MIDALIO", "device_type", CInt(ComboBox_device_type.SelectedIndex))
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Configurator_MIDALIO", "creation", True)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & MY_REGISTRY_SUBKEY, "device_type", ComboBox_device_type.SelectedIndex)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" & MY_REGISTRY_SUBKEY, "creation", True)
             set_default()
             refresh_config()
             Dim str As String
@@ -447,7 +447,7 @@ Partial Public Class Form_main
     End Sub
 
 
-    Private Sub TextBox_Server_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Server1.TextChanged
+    Private Sub TextBox_Server1_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Server1.TextChanged
         Try
             Dim str As String
             Dim i As Integer, ch As Integer
@@ -486,7 +486,7 @@ Partial Public Class Form_main
         End Try
     End Sub
 
-    Private Sub TextBox_Port_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Port1.TextChanged
+    Private Sub TextBox_Port1_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Port1.TextChanged
         Try
             Dim str As String
             Dim i As Integer

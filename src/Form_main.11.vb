@@ -65,8 +65,8 @@ Partial Public Class Form_main
                     If (Mid(s, i, 1) <> "0") And (Mid(s, i, 1) <> "1") And (Mid(s, i, 1) <> "2") And (Mid(s, i, 1) <> "3") And (Mid(s, i, 1) <> "4") And (Mid(s, i, 1) <> "5") And (Mid(s, i, 1) <> "6") And (Mid(s, i, 1) <> "7") And (Mid(s, i, 1) <> "8") And (Mid(s, i, 1) <> "9") Then
                         s = Mid(s, 1, i - 1)
                         If i = 1 Then
-                            ' Input number 10 defaults to 1000. All other inputs default to
-                            ' 10.
+                            ' Sensor 10, the 220 V input, defaults to 1000. All other inputs
+                            ' default to 10.
                             If (sensor = 10) Then
                                 s = "1000"
                             Else

@@ -277,7 +277,7 @@ Partial Public Class Form_main
             End If
             ' Numbers above 6 use seven rows of 48 cells, packed into 42 bytes at index b + a * 6.
             ' Lower numbers use row 0 only, columns 0 to 23, packed into 3 bytes.
-            If sensor > 6 Then
+            If sensor > timetable_simple Then
 
                 For a = 0 To 6
                     For b = 0 To 5

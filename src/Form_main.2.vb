@@ -69,6 +69,4 @@ Partial Public Class Form_main
         End Try
     End Sub
 
-    'Является обязательной для конструктора форм Windows Forms
-
 End Class

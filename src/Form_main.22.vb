@@ -34,16 +34,16 @@ Partial Public Class Form_main
             vxod_cfg(8).vxod_no = cfg_text(1184, 10)
             vxod_cfg(8).vxod_ok = cfg_text(1216, 10)
             For i = 0 To 7
-                termo_cfg(i).name = cfg_text(TERMO_NAME_START + i * 24, 0)
+                termo_cfg(i).name = cfg_text(TERMO_NAME_START + i * TERMO_DS1820_NAME_LEN, 0)
             Next
             For i = 0 To 11
-                IButton_cfg(i).name = cfg_text(IBUTTON_NAME_START + i * 16, 0)
+                IButton_cfg(i).name = cfg_text(IBUTTON_NAME_START + i * IBUTTON_NAME_LEN, 0)
             Next
             For i = 0 To 7
-                owner_cfg(i).name = cfg_text(OWNER_NAME_START + i * 16, 0)
+                owner_cfg(i).name = cfg_text(OWNER_NAME_START + i * OWNER_NAME_LEN, 0)
             Next
             For i = 0 To 15
-                radio_cfg(i).name = cfg_text(RADIO_NAME_START + i * 24, 0)
+                radio_cfg(i).name = cfg_text(RADIO_NAME_START + i * RADIO_SENSOR_NAME_LEN, 0)
             Next
 
             ' коды по 4 символа; нули - код не задан

@@ -297,7 +297,7 @@ Partial Public Class Form_main
 
     ''' <summary>
     ''' Asks the panel for its input states when the cable is open and no other exchange runs;
-    ''' ReadData's Mode 4 branch shows the answer.
+    ''' ReadData's StateMode branch shows the answer.
     ''' </summary>
     Private Sub Download_state()
         Try

@@ -220,30 +220,30 @@ Partial Public Class Form_main
                     ' names have 24-byte slots (23 characters); key and owner names have 16-byte
                     ' slots (15 characters). Lengths must stay within these limits to keep
                     ' neighbouring slots apart.
-                    Config(TERMO_NAME_START + i * 24 + k) = Asc(Mid(termo_cfg(i).name, k + 1, 1))
+                    Config(TERMO_NAME_START + i * TERMO_DS1820_NAME_LEN + k) = Asc(Mid(termo_cfg(i).name, k + 1, 1))
                 Next
-                Config(TERMO_NAME_START + i * 24 + k) = &H0
+                Config(TERMO_NAME_START + i * TERMO_DS1820_NAME_LEN + k) = &H0
             Next
             'имя iButton
             For i = 0 To 11
                 For k = 0 To IButton_cfg(i).name.Length - 1
-                    Config(IBUTTON_NAME_START + i * 16 + k) = Asc(Mid(IButton_cfg(i).name, k + 1, 1))
+                    Config(IBUTTON_NAME_START + i * IBUTTON_NAME_LEN + k) = Asc(Mid(IButton_cfg(i).name, k + 1, 1))
                 Next
-                Config(IBUTTON_NAME_START + i * 16 + k) = &H0
+                Config(IBUTTON_NAME_START + i * IBUTTON_NAME_LEN + k) = &H0
             Next
             'имя и пин пользователей
             For i = 0 To 7
                 For k = 0 To owner_cfg(i).name.Length - 1
-                    Config(OWNER_NAME_START + i * 16 + k) = Asc(Mid(owner_cfg(i).name, k + 1, 1))
+                    Config(OWNER_NAME_START + i * OWNER_NAME_LEN + k) = Asc(Mid(owner_cfg(i).name, k + 1, 1))
                 Next
-                Config(OWNER_NAME_START + i * 16 + k) = &H0
+                Config(OWNER_NAME_START + i * OWNER_NAME_LEN + k) = &H0
             Next
             'имя радиоборков
             For i = 0 To 15
                 For k = 0 To radio_cfg(i).name.Length - 1
-                    Config(RADIO_NAME_START + i * 24 + k) = Asc(Mid(radio_cfg(i).name, k + 1, 1))
+                    Config(RADIO_NAME_START + i * RADIO_SENSOR_NAME_LEN + k) = Asc(Mid(radio_cfg(i).name, k + 1, 1))
                 Next
-                Config(RADIO_NAME_START + i * 24 + k) = &H0
+                Config(RADIO_NAME_START + i * RADIO_SENSOR_NAME_LEN + k) = &H0
             Next
 
 
@@ -1469,8 +1469,8 @@ Partial Public Class Form_main
                 ' Example: owner 2 (i = 1) with "12345" writes record 9 ("1","2") and record 10
                 ' ("3","4") here, and record 11 in the odd-length step below.
                 For k = 0 To (Len(owner_cfg(i).phone) \ 2) - 1
-                    Config(j + 3) = (1 + k + (i * 16 \ 2)) \ 256
-                    Config(j + 2) = (1 + k + (i * 16 \ 2)) Mod 256
+                    Config(j + 3) = (OWNER1_PHONE_W1 + k + (i * 16 \ 2)) \ 256
+                    Config(j + 2) = (OWNER1_PHONE_W1 + k + (i * 16 \ 2)) Mod 256
                     Config(j + 1) = Asc(Mid(owner_cfg(i).phone, 1 + k * 2, 1))
                     Config(j + 0) = Asc(Mid(owner_cfg(i).phone, 1 + k * 2 + 1, 1))
                     j = j + 4
@@ -1479,8 +1479,8 @@ Partial Public Class Form_main
                 ' character. That character is written with a 0 as its second byte. For "12345", k
                 ' is 2 and the record holds "5" and 0.
                 If Len(owner_cfg(i).phone) Mod 2 = 1 Then
-                    Config(j + 3) = (1 + k + (i * 16 \ 2)) \ 256
-                    Config(j + 2) = (1 + k + (i * 16 \ 2)) Mod 256
+                    Config(j + 3) = (OWNER1_PHONE_W1 + k + (i * 16 \ 2)) \ 256
+                    Config(j + 2) = (OWNER1_PHONE_W1 + k + (i * 16 \ 2)) Mod 256
                     Config(j + 1) = Asc(Mid(owner_cfg(i).phone, 1 + k * 2, 1))
                     Config(j + 0) = 0
                     j = j + 4
@@ -1631,8 +1631,8 @@ Partial Public Class Form_main
                 ' a later run passes it silently. j advances only for written records.
                 If Len(termo_cfg(i).code) = max_len_termo_code * 2 Then
                     For k = 0 To 3
-                        Config(j + 3) = (100 + k + (i * 8 \ 2)) \ 256
-                        Config(j + 2) = (100 + k + (i * 8 \ 2)) Mod 256
+                        Config(j + 3) = (START_T_ADDR + k + (i * 8 \ 2)) \ 256
+                        Config(j + 2) = (START_T_ADDR + k + (i * 8 \ 2)) Mod 256
                         ' VB converts the string "&H" followed by two hex digits to that number,
                         ' for example "&H1F" to 31, so each line stores one byte. A character that
                         ' is not a hex digit throws and ends in the Catch. The 16 hex characters
@@ -1654,8 +1654,8 @@ Partial Public Class Form_main
                 ' numbered 132 + k + 3i; key 2 (i = 1) uses 135 to 137.
                 If Len(IButton_cfg(i).code) = max_len_IButton_code * 2 Then
                     For k = 0 To 2
-                        Config(j + 3) = (132 + k + (i * 6 \ 2)) \ 256
-                        Config(j + 2) = (132 + k + (i * 6 \ 2)) Mod 256
+                        Config(j + 3) = (START_IBUTTON_ADDR + k + (i * 6 \ 2)) \ 256
+                        Config(j + 2) = (START_IBUTTON_ADDR + k + (i * 6 \ 2)) Mod 256
                         ' Unlike the thermometer and radio codes, the 4-character groups are taken
                         ' from the end. Record k reads the group starting at character (2 - k)*4 +
                         ' 1. Within a group the first pair goes to j+0 and the second to j+1.
@@ -1865,8 +1865,8 @@ Partial Public Class Form_main
                 ' cleared after a warning and write nothing.
                 If Len(radio_cfg(i).code) = max_len_radio_code * 2 Then
                     For k = 0 To 1
-                        Config(j + 3) = (192 + k + (i * 4 \ 2)) \ 256
-                        Config(j + 2) = (192 + k + (i * 4 \ 2)) Mod 256
+                        Config(j + 3) = (START_RADIO_ADDR + k + (i * 4 \ 2)) \ 256
+                        Config(j + 2) = (START_RADIO_ADDR + k + (i * 4 \ 2)) Mod 256
                         Config(j + 1) = "&H" & Mid(radio_cfg(i).code, 1 + (k * 4), 2)
                         Config(j + 0) = "&H" & Mid(radio_cfg(i).code, 1 + (k * 4) + 2, 2)
                         j = j + 4

@@ -287,9 +287,8 @@ Partial Public Class Form_main
                         Else
                             s = Mid(s, 1, i - 1)
                             If i = 1 Then
-                                ' Tmin fallback is 5, assigned as an Integer and turned into text;
-                                ' the stored default below uses the same 5.
-                                s = 5
+                                ' Tmin falls back to T_MIN, the same default as stored below.
+                                s = T_MIN
                             End If
                             TextBox_termo_Tmin.Text = s
                             Exit For
@@ -301,14 +300,14 @@ Partial Public Class Form_main
                 If (s = "-" Or s = "+" Or s = "") Then
                 Else
                     If (Len(s) > 3 OrElse CInt(s) > 125 OrElse CInt(s) < -55) Then
-                        TextBox_termo_Tmin.Text = 5
+                        TextBox_termo_Tmin.Text = T_MIN
                     End If
                 End If
 
             End If
 
             If (TextBox_termo_Tmin.Text = "" Or TextBox_termo_Tmin.Text = "+" Or TextBox_termo_Tmin.Text = "-") Then
-                termo_cfg(sensor - 1).Tmin = 5
+                termo_cfg(sensor - 1).Tmin = T_MIN
             Else
                 termo_cfg(sensor - 1).Tmin = CInt(TextBox_termo_Tmin.Text)
             End If

@@ -356,7 +356,7 @@ Partial Public Class Form_main
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Sub CheckBox_arm_control_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_arm_wire_control.CheckedChanged
+    Private Sub CheckBox_arm_wire_control_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_arm_wire_control.CheckedChanged
 
     End Sub
     Private Sub CheckBox_clear_buffer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_clear_buffer.CheckedChanged
