@@ -55,8 +55,8 @@ Partial Public Class Form_main
     Const PAGE_SIZE As Integer = &H800 ' 2048 byte page
 
     ''' <summary>
-    ''' Eight inputs × 32 bytes = 256, so slots of this size from vxod_start_address fill &amp;H000
-    ''' to &amp;H0FF.
+    ''' Eight inputs × two texts × 32 bytes = 512, so slots of this size from vxod_start_address
+    ''' fill &amp;H000 to &amp;H1FF, up to OWNER_NAME_START.
     ''' </summary>
     Const max_vxod_text_len As Integer = 32 'max symbol inside inputs name 
     Const len_text As Integer = 14 ' max unicode symbol inside input name 
@@ -139,8 +139,8 @@ Partial Public Class Form_main
     Const TAMPER_NORMA_EVENT As Integer = 38
 
     ''' <summary>
-    ''' &amp;H3B0 − &amp;H390 = 32 bytes for ext0_vyxod_max = 8 outputs, which is four bytes per
-    ''' output. EXT_OUTPUT_PULSE_ADDRESS_START uses two per output.
+    ''' Two bytes per output for ext0_vyxod_max = 8, &amp;H390 to &amp;H39F, as
+    ''' EXT_OUTPUT_PULSE_ADDRESS_START uses two per output.
     ''' </summary>
     Const EXT0_OUTPUT_PULSE_ADDRESS_START As Integer = &H390
     ''' <summary>
@@ -160,15 +160,16 @@ Partial Public Class Form_main
     Const EXT0_VXOD_MODE_ADDRESS_START As Integer = &H410
 
     ''' <summary>
-    ''' The ext0 table spans &amp;H418 to &amp;H42F. EXT1 starts at &amp;H430 and EXT2 eight bytes
-    ''' later at &amp;H438.
+    ''' The ext0 table spans &amp;H418 to &amp;H41F, one byte per output. EXT1 starts at
+    ''' &amp;H430 and EXT2 eight bytes later at &amp;H438.
     ''' </summary>
     Const EXT0_OUTPUT_TIMETABLE_ADDRESS_START As Integer = &H418 'ext board timetable start address
     Const EXT1_OUTPUT_TIMETABLE_ADDRESS_START As Integer = &H430 'ext1 board timetable start address
     Const EXT2_OUTPUT_TIMETABLE_ADDRESS_START As Integer = &H438 'ext2 board timetable start address
 
     ''' <summary>
-    ''' Pulse and timetable take 32 bytes each, one per entry for expert_max = 32, up to &amp;H490.
+    ''' The pulses of expert entries 9 to 16 take two bytes each, &amp;H450 to &amp;H45F. The
+    ''' timetable takes one byte for each of entries 1 to 16, &amp;H470 to &amp;H47F.
     ''' </summary>
     Const EXPERT_PULSE_ADDRESS_START As Integer = &H450 'expert start address
     Const EXPERT_TIMETABLE_ADDRESS_START As Integer = &H470 'start timetable address
@@ -239,8 +240,8 @@ Partial Public Class Form_main
     Const RF_BRELOK_DISARM_BUTTON_GROUP_ADDRESS_START As Integer = &H858
     Const RF_BRELOK_HOME_BUTTON_GROUP_ADDRESS_START As Integer = &H868
     ''' <summary>
-    ''' The one-byte flags sit in a row from &amp;H878 to &amp;H87E. &amp;H87F is unassigned, and
-    ''' the extension input names start at &amp;H880.
+    ''' The flags sit in a row from &amp;H878, one byte each; the radio freeze flags take two,
+    ''' &amp;H87E and &amp;H87F, one bit per sensor. The extension input names start at &amp;H880.
     ''' </summary>
     Const _24H_ADDRESS_START As Integer = &H878
     Const _SMS_ADDRESS_START As Integer = &H879
@@ -250,8 +251,9 @@ Partial Public Class Form_main
     Const _1WIRE_FREEZ_ADDRESS_START As Integer = &H87D
     Const RADIO_FREEZ_ADDRESS_START As Integer = &H87E
     ''' <summary>
-    ''' Suppose each of the ext_board_max boards stores ext_input_max names of max_ext_vxod_text_len
-    ''' bytes. The names then take 4 × 8 × 16 = 512 bytes (&amp;H200), from &amp;H880 to &amp;HA7F.
+    ''' Each of the ext_board_max boards stores two texts for each of its ext_input_max inputs, in
+    ''' slots of max_ext_vxod_text_len bytes: 4 × 8 × 2 × 16 = 1024 bytes (&amp;H400), from
+    ''' &amp;H880 to &amp;HC7F.
     ''' </summary>
     Const EXT_TEXT_ADDRESS_START As Integer = &H880 'ext inputs names
 
