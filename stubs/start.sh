@@ -16,10 +16,10 @@ mkdir -p "$run" bin
 
 # the program's own constants
 val() { sed -n "s/.*$1[^=]*= *\"\([^\"]*\)\".*/\1/p" "../src/$2" | head -n 1; }
-ftp_uri=$(val 'Const FTP_URI ' Form_main.14.vb)
+ftp_uri=$(val 'Const FTP_URI ' Form_main.FtpGprs.vb)
 ftp_user=$(val 'Const FTP_USERNAME ' Form_main.vb)
 ftp_pass=$(val 'Const FTP_PASSWORD ' Form_main.vb)
-relay_host=$(val 'Dim online_server ' Form_main.2.vb)
+relay_host=$(val 'Dim online_server ' Form_main.Fields.vb)
 ftp_path=${ftp_uri#ftp://}
 ftp_host=${ftp_path%%/*}
 ftp_dir=${ftp_path#*/}
