@@ -506,7 +506,7 @@ Partial Public Class Form_main
         End Try
     End Sub
 
-    Private Sub Button_get_state_Click(sender As Object, e As EventArgs) Handles Button_start_state.Click
+    Private Sub Button_start_state_Click(sender As Object, e As EventArgs) Handles Button_start_state.Click
         Try
             Dim d As DateTime = DateTime.Now
             Dim str_d As String
